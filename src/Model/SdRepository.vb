@@ -1,0 +1,30 @@
+Imports cspModCommon
+
+Namespace Model
+Public Class SdRepository
+
+    Friend Shared Function IsSdExistsWithJupsuSave(chart As String, ymd As String) As Boolean
+        Dim SQL As String = $"
+SELECT sd_chart FROM sd  
+WHERE sd_chart = '{chart}'  
+AND sd_ymd =  '{ymd}'  "
+
+        Dim DtTmp As DataTable = My_SELECT(myCon, SQL, WSREC.DBDir)
+        Dim ret As Boolean = DtTmp.Rows.Count > 0
+        DtTmp.Dispose()
+
+        Return ret
+    End Function
+
+    Friend Shared Sub SdUpdateWithJupsuSave(chart As String, ymd As String, suname As String, userId As String)
+        Dim SQL As String = $"
+UPDATE sd SET 
+  sd_suname = '{suname}' 
+, sd_username = '{userId}'  
+WHERE sd_chart = '{chart}'  
+AND  sd_ymd = '{ymd}'  "
+
+        My_EXECUTE(myCon, SQL, WSREC.DBDir)
+    End Sub
+End Class
+End Namespace
