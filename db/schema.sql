@@ -630,10 +630,42 @@ CREATE TABLE IF NOT EXISTS member (
   PRIMARY KEY (user_id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- server settings; '00'/'080' = NHIS portal password (frmGongDanPw.vb:70). WSREC.SetupNNN presumably loaded from here by the missing lib
+-- program permissions of a user (authReadFromID): ua_run '1' = may open the program; the others fill userRecord.a*
+CREATE TABLE IF NOT EXISTS userauth (
+  ua_id VARCHAR(20) NOT NULL DEFAULT '',
+  ua_program VARCHAR(50) NOT NULL DEFAULT '',
+  ua_run VARCHAR(1) NOT NULL DEFAULT '0',
+  ua_insert VARCHAR(1) NOT NULL DEFAULT '0',
+  ua_update VARCHAR(1) NOT NULL DEFAULT '0',
+  ua_delete VARCHAR(1) NOT NULL DEFAULT '0',
+  ua_print VARCHAR(1) NOT NULL DEFAULT '0',
+  PRIMARY KEY (ua_id, ua_program)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- program start log (LoginLogInsert); ll_auto = userRecord.plogAuto = loginacclog.lal_llauto
+CREATE TABLE IF NOT EXISTS loginlog (
+  ll_auto BIGINT NOT NULL AUTO_INCREMENT,
+  ll_date CHAR(14) NOT NULL DEFAULT '',
+  ll_user VARCHAR(20) NOT NULL DEFAULT '',
+  ll_name VARCHAR(50) NOT NULL DEFAULT '',
+  ll_computer VARCHAR(50) NOT NULL DEFAULT '',
+  ll_computerip VARCHAR(50) NOT NULL DEFAULT '',
+  ll_program VARCHAR(50) NOT NULL DEFAULT '',
+  PRIMARY KEY (ll_auto)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- patient classes of a chart (GetList_WjBunryu): wb_code = kt_code 62xx
+CREATE TABLE IF NOT EXISTS wjbunryu (
+  wb_chart VARCHAR(8) NOT NULL DEFAULT '',
+  wb_code VARCHAR(10) NOT NULL DEFAULT '',
+  PRIMARY KEY (wb_chart, wb_code)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- server settings, loaded by modCommon.SetupLoad: su_kwamok '00' = WSREC (su_no 'NNN' -> SetupNNN, '080' = Setup63 the
+-- NHIS portal password (frmGongDanPw.vb:70), named fields by name, 'EncKey' = resident-number key); '01'.. = WKSREC(site)
 CREATE TABLE IF NOT EXISTS setup (
   su_kwamok VARCHAR(2) NOT NULL DEFAULT '',
-  su_no VARCHAR(3) NOT NULL DEFAULT '',
+  su_no VARCHAR(30) NOT NULL DEFAULT '',
   su_value VARCHAR(255) NOT NULL DEFAULT '',
   PRIMARY KEY (su_kwamok, su_no)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -796,7 +828,10 @@ CREATE TABLE IF NOT EXISTS optometry (
   KEY ix_op (op_chart, op_ymd)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- [inferred table name] used through missing BaseListData/clsBaseList: bl_gubun 'JS' codes BR/JW; Seeks('검진실','검진API인증키1..4','bl_myung') = NHIS API keys. BaseListR.실손보험청구.IP/Port (MediHome TCP) and SocketDaemon.ID presumably live here too
+-- base list (BaseListData, clsBaseList.Seeks, modCommon.BaseListR): bl_gubun = group, bl_code = item, bl_myung = value. Groups: 실손보험청구
+-- (IP, Port, ClwaitTime, CIGWdrive, CIcorpName), 검진실 (검진사용 Y, 검진기관기호, 자격확인API인증키, 검진API인증키1..4), 접수실 (접수구분 Y,
+-- 예약구분), 접수구분 (the kinds, by code), EMR서식 (Web연동동의서서명사용연동 Y), KHealth (사용여부, 개인정보재동의), SocketDaemon (ID),
+-- JS (codes BR/JW), 유형 / 종별 (code -> name for CodeMyungSeek)
 CREATE TABLE IF NOT EXISTS baselist (
   bl_gubun VARCHAR(50) NOT NULL DEFAULT '',
   bl_code VARCHAR(50) NOT NULL DEFAULT '',
@@ -812,6 +847,7 @@ CREATE TABLE IF NOT EXISTS mrform (
   mrf_file LONGBLOB NULL,  -- [inferred]
   mrf_xml LONGTEXT NULL,  -- [inferred]
   mrf_etc3 VARCHAR(100) NOT NULL DEFAULT '',  -- [inferred]
+  mrf_etc6 VARCHAR(10) NOT NULL DEFAULT '',  -- option flags read by frmPIFormMake.6
   PRIMARY KEY (mrf_code)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 

@@ -1,4 +1,4 @@
-Imports cspModCommon
+Imports pelnodexModCommon
 
 Partial Public Class AlertList2
 
@@ -331,7 +331,7 @@ Partial Public Class AlertList2
         Dim dt As DataTable
         Dim aDate As Date = Date.Now
         Dim vdate As String = aDate.ToString("yyyyMMdd")
-        Dim clsSeek = DllReflection("cspSeek.dll", "clsSeek")
+        Dim clsSeek = DllReflection("pelnodexSeek.dll", "clsSeek")
         Dim myBound As Rectangle = Screen.PrimaryScreen.WorkingArea
         Dim myPoint As New Point(myBound.Top + 200, myBound.Bottom - 800)
 

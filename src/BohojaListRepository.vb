@@ -5,7 +5,7 @@ Imports MySql.Data.MySqlClient
 ''' MySqlHelper.EscapeString; auto and seq are numbers and go in unquoted.
 ''' </summary>
 Public Class BohojalistRepository
-    Public Shared Sub Save(bo As cspModCommon.BohojaListModel)
+    Public Shared Sub Save(bo As pelnodexModCommon.BohojaListModel)
 
         ' If the key already exists, the row is updated in place. bo_auto and bo_chart keep their
         ' stored values; only the fields listed after UPDATE change.
@@ -39,13 +39,13 @@ ON DUPLICATE KEY UPDATE
                                           MySqlHelper.EscapeString("" & bo.post), MySqlHelper.EscapeString("" & bo.sms),
                                           MySqlHelper.EscapeString("" & bo.etc1))
 
-        cspModCommon.modCommon.My_EXECUTE(cspModCommon.modCommon.myCon, sql, cspModCommon.modCommon.WSREC.DBDir)
+        pelnodexModCommon.modCommon.My_EXECUTE(pelnodexModCommon.modCommon.myCon, sql, pelnodexModCommon.modCommon.WSREC.DBDir)
     End Sub
 
     Public Shared Sub Delete(boAuto As Long)
         Dim sql As String = String.Format(" DELETE FROM bohojalist WHERE bo_auto = {0} ", boAuto)
 
-        cspModCommon.modCommon.My_EXECUTE(cspModCommon.modCommon.myCon, sql, cspModCommon.modCommon.WSREC.DBDir)
+        pelnodexModCommon.modCommon.My_EXECUTE(pelnodexModCommon.modCommon.myCon, sql, pelnodexModCommon.modCommon.WSREC.DBDir)
     End Sub
 
     ''' <summary>
@@ -54,6 +54,6 @@ ON DUPLICATE KEY UPDATE
     Public Shared Sub Delete(chart As String)
         Dim sql As String = String.Format(" DELETE FROM bohojalist WHERE bo_chart = '{0}'  ", MySqlHelper.EscapeString("" & chart))
 
-        cspModCommon.modCommon.My_EXECUTE(cspModCommon.modCommon.myCon, sql, cspModCommon.modCommon.WSREC.DBDir)
+        pelnodexModCommon.modCommon.My_EXECUTE(pelnodexModCommon.modCommon.myCon, sql, pelnodexModCommon.modCommon.WSREC.DBDir)
     End Sub
 End Class

@@ -40,7 +40,7 @@ Public Class jsdRepository
     Public Sub New(jinchal As String, Ymd As String, hanbang As Boolean)
         ' The business number is resolved once from doctor and day, and every query from this
         ' instance reuses it.
-        _saup = cspModCommon.DoctorData.GetSaup(jinchal, Ymd)
+        _saup = pelnodexModCommon.DoctorData.GetSaup(jinchal, Ymd)
         _ymd = Ymd
         _hanbang = hanbang
     End Sub
@@ -59,7 +59,7 @@ AND ch_kwamok {2}'80' ", safeYmd, MySqlHelper.EscapeString("" & _saup), If(_hanb
 
         ' These conditions sit in the LEFT JOIN's ON clause, so they must be appended before ",
         ' jsd" below. Setup168 "Y" also admits ch_jabo '4'.
-        If UCase(cspModCommon.modCommon.WSREC.Setup168) = "Y" Then
+        If UCase(pelnodexModCommon.modCommon.WSREC.Setup168) = "Y" Then
             sql += "AND (ch_jabo < '2' OR ch_jabo = '4' ) "
         Else
             sql += " AND ch_jabo < '2' "
@@ -79,7 +79,7 @@ GROUP BY it_chart, it_ibymd, ch_saup, ch_yuhyung, ch_jabo ORDER BY NULL ", safeY
     Public Function GetDataOfJsdModels() As List(Of JsdModels)
         Dim sql = GetQueryStringOfJsd()
         Dim Jsds As New List(Of JsdModels)
-        Using dr = cspModCommon.modCommon.My_Reader(cspModCommon.modCommon.myCon, sql, cspModCommon.modCommon.WSREC.DBDir)
+        Using dr = pelnodexModCommon.modCommon.My_Reader(pelnodexModCommon.modCommon.myCon, sql, pelnodexModCommon.modCommon.WSREC.DBDir)
             Do While dr.Read
                 Dim jsd As New JsdModels
                 jsd.SetDataOfList(dr)

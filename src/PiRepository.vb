@@ -1,4 +1,4 @@
-Imports cspModCommon
+Imports pelnodexModCommon
 Imports MySql.Data.MySqlClient
 
 ''' <summary>

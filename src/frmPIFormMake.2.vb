@@ -3,8 +3,8 @@ Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
 Imports FarPoint.Win
 Imports MySql.Data.MySqlClient
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 
 
 Partial Public Class frmPIFormMake

@@ -1,7 +1,7 @@
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 
 Partial Public Class frmPIFormMake
     Inherits DevComponents.DotNetBar.OfficeForm

@@ -10,13 +10,13 @@ Imports VB = Microsoft.VisualBasic
 Imports Newtonsoft.Json
 Imports System.Data.SqlClient
 Imports MySql.Data.MySqlClient
-Imports cspModCommon
-Imports cspModCommon.modCommon
+Imports pelnodexModCommon
+Imports pelnodexModCommon.modCommon
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
-Imports cspModComSpread.modComSpread
-Imports cspControls
-Imports cspControls.clsDevControl
+Imports pelnodexModComSpread.modComSpread
+Imports pelnodexControls
+Imports pelnodexControls.clsDevControl
 Imports System.Data
 
 Partial Public Class frmPIFormMake

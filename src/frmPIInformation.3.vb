@@ -1,6 +1,6 @@
-Imports cspModCommon.modCommon
-Imports cspCalculateStructure
-Imports cspRemoteSign.Lib
+Imports pelnodexModCommon.modCommon
+Imports pelnodexCalculateStructure
+Imports pelnodexRemoteSign.Lib
 Imports System.IO
 Imports System.Xml
 

@@ -3,9 +3,9 @@ Imports FarPoint.Win.Spread
 Imports System.Drawing
 Imports System.IO
 Imports System.Xml
-Imports cspModels
-Imports cspModComSpread.modComSpread
-Imports cspModCommon.modCommon
+Imports pelnodexModels
+Imports pelnodexModComSpread.modComSpread
+Imports pelnodexModCommon.modCommon
 Imports FarPoint.Win.Spread.CellType
 Imports DevComponents.DotNetBar.Rendering
 

@@ -1,12 +1,12 @@
-Imports cspModels
-Imports cspModCommon.modInterface
-Imports cspModCommon.modCommon
-Imports cspModCommon.BaseListData
-Imports cspCalculateStructure.CalculateRepository
-Imports cspControls
-Imports cspModels.Inside
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexModels
+Imports pelnodexModCommon.modInterface
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModCommon.BaseListData
+Imports pelnodexCalculateStructure.CalculateRepository
+Imports pelnodexControls
+Imports pelnodexModels.Inside
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 Imports Newtonsoft.Json.Linq
 
 Partial Public Class frmSprDaegi

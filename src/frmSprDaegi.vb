@@ -1,18 +1,18 @@
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
 Imports FarPoint.Win.Spread.SheetView
-Imports ComQuery = cspModCommon.clsCommSeverQuery
-Imports CommFunction = cspModCommon.CommonFunctions
+Imports ComQuery = pelnodexModCommon.clsCommSeverQuery
+Imports CommFunction = pelnodexModCommon.CommonFunctions
 Imports Newtonsoft.Json
-Imports ComGlobal = cspModCommon.GlobalVariable
-Imports cspModels
-Imports cspModels.Model
-Imports ComDbB = cspModCommon.DbHelper
-Imports cspModels.CommonModel
+Imports ComGlobal = pelnodexModCommon.GlobalVariable
+Imports pelnodexModels
+Imports pelnodexModels.Model
+Imports ComDbB = pelnodexModCommon.DbHelper
+Imports pelnodexModels.CommonModel
 Imports System.ComponentModel
 Imports Spd = FarPoint.Win.Spread
-Imports ComQuery1 = cspCalculateStructure.ClsCalculateStructureQuery
-Imports cspRemoteSign
+Imports ComQuery1 = pelnodexCalculateStructure.ClsCalculateStructureQuery
+Imports pelnodexRemoteSign
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmSprDaegi

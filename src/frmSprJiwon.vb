@@ -1,8 +1,8 @@
 Option Strict Off
 Option Explicit On
 
-Imports cspModCommon.modCommon
-Imports cspModComSpread.ModComSpread
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModComSpread.ModComSpread
 
 Public Class frmSprJiwon
 

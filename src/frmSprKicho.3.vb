@@ -1,5 +1,5 @@
-Imports cspModCommon
-Imports cspModCommon.modCommon
+Imports pelnodexModCommon
+Imports pelnodexModCommon.modCommon
 Partial Public Class frmSprKicho
     Inherits System.Windows.Forms.Form
 
@@ -69,7 +69,7 @@ Partial Public Class frmSprKicho
                         If .ActiveColumnIndex = .Columns("예약사유").Index Then
                             Dim strKind As String
                             strKind = "13"
-                            Call DllReflection("cspSeek.dll", "clsSeek").KtSearch(WSREC, myCon, "Y", RECODE, strKind)
+                            Call DllReflection("pelnodexSeek.dll", "clsSeek").KtSearch(WSREC, myCon, "Y", RECODE, strKind)
                             ' An empty RECODE means nothing was picked, so the cell is left as is.
                             If RECODE <> "" Then
                                 REMYUNG = ktMyungSeek(strKind & RECODE)

@@ -1,5 +1,5 @@
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 
 Partial Public Class frmSprSd
     Inherits System.Windows.Forms.Form

@@ -1,10 +1,10 @@
 Option Strict Off
 Option Explicit On
 
-Imports cspVarSetup.clsVarSetup
-Imports cspCalculateStructure.clsCalculateStructure
-Imports cspModCommon.modCommon
-Imports cspModComSpread.modComSpread
+Imports pelnodexVarSetup.clsVarSetup
+Imports pelnodexCalculateStructure.clsCalculateStructure
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModComSpread.modComSpread
 
 Partial Public Class frmSprSd
     Inherits System.Windows.Forms.Form
@@ -34,7 +34,7 @@ Partial Public Class frmSprSd
 
             If Trim(snum) = "" Then Exit Sub
 
-            Call DllReflection("cspAccounting.dll", "clsBill").yongsuPrintFromUnite(myCon, WSREC, WKSREC, jUsrR, wrtno, snum, Ymd, BasePath)
+            Call DllReflection("pelnodexAccounting.dll", "clsBill").yongsuPrintFromUnite(myCon, WSREC, WKSREC, jUsrR, wrtno, snum, Ymd, BasePath)
         End With
     End Sub
 

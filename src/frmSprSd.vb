@@ -7,7 +7,7 @@ Partial Public Class frmSprSd
         InitializeComponent()
 
         ' InitializeComponent() 호출 뒤에 초기화 코드를 추가하세요.
-        cspModComSpread.modComSpread.SprHeader_Ctrl(sprSd, 1, txtsdChart, 0, -1)
+        pelnodexModComSpread.modComSpread.SprHeader_Ctrl(sprSd, 1, txtsdChart, 0, -1)
     End Sub
 
     Private Sub btnEnd2_Click(sender As Object, e As EventArgs) Handles btnEnd2.Click
@@ -31,9 +31,9 @@ Partial Public Class frmSprSd
                 ' Numeric text is searched in column 2 and anything else in column 1, so digits
                 ' never match against the column 1 text.
                 If IsNumeric(strWorkTxt) = True Then
-                    cspModComSpread.modComSpread.SpreadSeek(sprSd, 2, strWorkTxt, True, False)
+                    pelnodexModComSpread.modComSpread.SpreadSeek(sprSd, 2, strWorkTxt, True, False)
                 Else
-                    cspModComSpread.modComSpread.SpreadSeek(sprSd, 1, strWorkTxt, True, False)
+                    pelnodexModComSpread.modComSpread.SpreadSeek(sprSd, 1, strWorkTxt, True, False)
                 End If
         End Select
 
@@ -61,13 +61,13 @@ Partial Public Class frmSprSd
                 ' Right-clicking the column 1 or 2 header opens the search box over that column
                 ' and still sets the usual menu.
                 If e.Column = 1 Then
-                    cspModComSpread.modComSpread.SprHeader_Ctrl(sprSd, e.Column, txtsdChart, intSheetIndex, -1)
+                    pelnodexModComSpread.modComSpread.SprHeader_Ctrl(sprSd, e.Column, txtsdChart, intSheetIndex, -1)
                     txtsdChart.Text = ""
                     txtsdChart.Visible = True
                     txtsdChart.Focus()
                     MenuBar.SetContextMenuEx(sprSd, mnuSee)
                 ElseIf e.Column = 2 Then
-                    cspModComSpread.modComSpread.SprHeader_Ctrl(sprSd, e.Column, txtsdChart, intSheetIndex, -1)
+                    pelnodexModComSpread.modComSpread.SprHeader_Ctrl(sprSd, e.Column, txtsdChart, intSheetIndex, -1)
                     txtsdChart.Text = ""
                     txtsdChart.Visible = True
                     txtsdChart.Focus()

@@ -1,9 +1,9 @@
-Imports cspModCommon
+Imports pelnodexModCommon
 
 Namespace Model
 Public Class WjRepository
 
-    Public Shared Function WjReplace(wjR As cspCalculateStructure.clsCalculateStructure.wjRecord, ddocdocID As String) As Long
+    Public Shared Function WjReplace(wjR As pelnodexCalculateStructure.clsCalculateStructure.wjRecord, ddocdocID As String) As Long
         Dim SQL As String = $"
 REPLACE INTO wj( 
 wj_auto, wj_chart, wj_suname, wj_csuname, wj_jumin, wj_tel,
@@ -29,7 +29,7 @@ NULL, '{wjR.Chart}', '{wjR.suname}', '{wjR.cSuname}', {Encryptsql(wjR.Jumin)}, '
 
     End Function
 
-    Public Shared Sub WjUpdate(wjR As cspCalculateStructure.clsCalculateStructure.wjRecord, ddocdocID As String, isChamgoUpdate As Boolean)
+    Public Shared Sub WjUpdate(wjR As pelnodexCalculateStructure.clsCalculateStructure.wjRecord, ddocdocID As String, isChamgoUpdate As Boolean)
         Dim SQL As String = $"
 UPDATE  wj SET 
   wj_enctype = '{WSREC.Setup237}' 

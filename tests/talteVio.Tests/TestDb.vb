@@ -1,7 +1,9 @@
 Imports MySql.Data.MySqlClient
+Imports pelnodexModCommon.modCommon
 
 ''' <summary>
-''' Points the code at the test database that .ci/run builds from db/ (TALTE_DB overrides the connection string).
+''' Points the code at the test database that .ci/run builds from db/ (TALTE_DB overrides the connection string):
+''' opens the shared connection and loads the setup, as the host program does.
 ''' </summary>
 Public Module TestDb
     Public ReadOnly Property ConnectionString As String
@@ -11,9 +13,10 @@ Public Module TestDb
         End Get
     End Property
 
-    Public Function Open() As MySqlConnection
-        Dim con As New MySqlConnection(ConnectionString)
-        con.Open()
-        Return con
-    End Function
+    Public Sub Connect()
+        If myCon IsNot Nothing AndAlso myCon.State = ConnectionState.Open Then Return
+        myCon = New MySqlConnection(ConnectionString)
+        myCon.Open()
+        SetupLoad(Path.GetTempPath())
+    End Sub
 End Module

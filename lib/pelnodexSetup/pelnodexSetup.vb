@@ -1,0 +1,5 @@
+' pelnodexSetup: imported by the code; no member is used.
+Namespace pelnodexSetup
+    Public Class clsSetup
+    End Class
+End Namespace
