@@ -630,6 +630,21 @@ CREATE TABLE IF NOT EXISTS member (
   PRIMARY KEY (user_id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
+-- certificates issued for a visit (제증명), listed by pelnodexControls.UserCertificateList
+CREATE TABLE IF NOT EXISTS js (
+  js_auto INT NOT NULL AUTO_INCREMENT,
+  js_chart VARCHAR(8) NOT NULL DEFAULT '',
+  js_ymd CHAR(8) NOT NULL DEFAULT '',
+  js_jinchal VARCHAR(2) NOT NULL DEFAULT '',
+  js_yuhyung VARCHAR(2) NOT NULL DEFAULT '',
+  js_code VARCHAR(10) NOT NULL DEFAULT '',
+  js_myung VARCHAR(100) NOT NULL DEFAULT '',
+  js_user VARCHAR(20) NOT NULL DEFAULT '',
+  js_indate CHAR(14) NOT NULL DEFAULT '',
+  PRIMARY KEY (js_auto),
+  KEY ix_js (js_chart, js_ymd)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
 -- program permissions of a user (authReadFromID): ua_run '1' = may open the program; the others fill userRecord.a*
 CREATE TABLE IF NOT EXISTS userauth (
   ua_id VARCHAR(20) NOT NULL DEFAULT '',

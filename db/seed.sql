@@ -9,3 +9,7 @@ INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES
   ('01', 'SangHo', '예시의원'), ('01', 'Yoyangno', '12345678');
 INSERT IGNORE INTO member (user_id, user_name, user_part) VALUES ('admin', '관리자', '');
 INSERT IGNORE INTO userauth (ua_id, ua_program, ua_run, ua_insert, ua_update, ua_delete, ua_print) VALUES ('admin', '접수실', '1', '1', '1', '1', '1');
+
+-- issue 7 (frmJupsu run): consulting rooms (진료실) for cmbJinchal, the per-room waiting sheets and JinchalSaupSeek.
+INSERT IGNORE INTO doctor (doctor_code, doctor_ymd, doctor_myung, doctor_saup, doctor_kwamok, doctor_jungji) VALUES
+  ('01', '20200101', '김내과', '01', '01', ''), ('02', '20200101', '이소아', '01', '11', '');

@@ -278,7 +278,7 @@ Public Class frmDaegiP
 
                 .Cells(nRow, 9).Text = Format(Val(wjJuminSeek(Trim(dr.Item("jd_chart") & ""), "")), "000000-0000000") '주민번호
                 If IsDBNull(dr.Item("jd_nai")) = False Then
-                    strAge = Left(Trim(dr.Item("jd_nai")), 3)           '나이
+                    strAge = Strings.Left(Trim(dr.Item("jd_nai")), 3)           '나이
                     strAge = RSet(Val(strAge), 3)
                     If Val(strAge) < 8 Then
                         strHui = RSet(Mid(Trim(dr.Item("jd_nai")), 4, 2), 2)           '나이
@@ -374,7 +374,7 @@ Public Class frmDaegiP
                 '수납 여부는 sn 테이블로 확인
                 strChart = Trim(dr.Item("jd_chart") & "")
 
-                strSQL = " SELECT sn_chart  FROM   sn" & Left(dr.Item("jd_ymd") & "", 4)
+                strSQL = " SELECT sn_chart  FROM   sn" & Strings.Left(dr.Item("jd_ymd") & "", 4)
                 strSQL = strSQL & "  WHERE  sn_chart = '" & strChart & "'   "
                 strSQL = strSQL & "  AND sn_ymd = '" & dr.Item("jd_ymd") & "'  "
 
@@ -420,7 +420,7 @@ Public Class frmDaegiP
                     If IsDBNull(dr.Item("jd_suname")) = False Then .Cells(nRow, 6).Text = dr.Item("jd_suname") '수진자
                     If IsDBNull(dr.Item("jd_time")) = False Then .Cells(nRow, 7).Text = Format(dr.Item("jd_time"), "HH:mm") '시간
                     If IsDBNull(dr.Item("jd_nai")) = False Then
-                        strAge = Left(Trim(dr.Item("jd_nai")), 3)           '나이
+                        strAge = Strings.Left(Trim(dr.Item("jd_nai")), 3)           '나이
                         strAge = RSet(Val(strAge), 3)
                         If Val(strAge) < 8 Then
                             strHui = RSet(Mid(Trim(dr.Item("jd_nai")), 4, 2), 2)           '나이

@@ -493,7 +493,7 @@ Partial Public Class frmPIFormMake
 
     Private Sub SpreadCellSpan(Optional ByVal notSpan As Boolean = False)
         Dim sRow, sCol, rowCnt, colCnt As Integer
-        Dim Sel As Model.CellRange
+        Dim Sel As FarPoint.Win.Spread.Model.CellRange
 
         Try
             With sprForm.ActiveSheet

@@ -20,7 +20,7 @@ Partial Public Class frmPIFormMake
                     TRowHeight = CInt(vRowHeight)
                 End If
 
-                Dim Range As Model.CellRange
+                Dim Range As FarPoint.Win.Spread.Model.CellRange
                 Dim CellRowCnt As Integer = Nothing
 
                 '범위 지정시 select 범위 구하기
@@ -54,7 +54,7 @@ Partial Public Class frmPIFormMake
                     TColWidth = CInt(vColWidth)
                 End If
 
-                Dim Range As Model.CellRange
+                Dim Range As FarPoint.Win.Spread.Model.CellRange
                 Dim CellRowCnt As Integer = Nothing
 
                 '범위 지정시 select 범위 구하기
@@ -88,7 +88,7 @@ Partial Public Class frmPIFormMake
                 Dim ir As DialogResult = .ShowDialog
                 ' Cancel leaves the cells unchanged.
                 If ir = DialogResult.OK Then
-                    Dim Range As Model.CellRange
+                    Dim Range As FarPoint.Win.Spread.Model.CellRange
                     Dim CellRowCnt As Integer = Nothing
                     '범위 지정시 select 범위 구하기
                     Range = sheet.GetSelection(CellRowCnt)
@@ -154,7 +154,7 @@ Partial Public Class frmPIFormMake
         Dim tRow As Integer
         Dim tCol As Integer
         Dim CellRowCnt As Integer = Nothing
-        Dim Range As Model.CellRange
+        Dim Range As FarPoint.Win.Spread.Model.CellRange
         Try
             With sprForm.ActiveSheet
                 ' The lambda reads tRow and tCol when it runs, so they must be set before every

@@ -95,12 +95,12 @@ ORDER BY pcl_ymd ASC, pcl_suname ASC "
                 modComSpread.CellX(sprList.Sheets(0), r, "수진자명").Value = Trim(pcl.Suname)
                 ' Keeps the first 6 characters and the 7th, masks the rest, e.g. "AAAAAABCCCCCC"
                 ' becomes "AAAAAA-B******".
-                modComSpread.CellX(sprList.Sheets(0), r, "주민등록번호").Value = Left(pcl.Jumin, 6) & "-" & Mid(pcl.Jumin, 7, 1) & "******"
+                modComSpread.CellX(sprList.Sheets(0), r, "주민등록번호").Value = Strings.Left(pcl.Jumin, 6) & "-" & Mid(pcl.Jumin, 7, 1) & "******"
                 modComSpread.CellX(sprList.Sheets(0), r, "유효일자").Value = Format(Val(pcl.Eymd), "0000-00-00")
                 ' pcl.Exception is a positional flag string, one character per column, "1" meaning
                 ' set. A shorter string leaves the missing positions False, e.g. "011" ticks only
                 ' the 2nd and 3rd.
-                modComSpread.CellX(sprList.Sheets(0), r, "만19세미만").Value = (Left(pcl.Exception, 1) = "1")
+                modComSpread.CellX(sprList.Sheets(0), r, "만19세미만").Value = (Strings.Left(pcl.Exception, 1) = "1")
                 modComSpread.CellX(sprList.Sheets(0), r, "진료의뢰및회송").Value = (Mid(pcl.Exception, 2, 1) = "1")
                 modComSpread.CellX(sprList.Sheets(0), r, "응급환자").Value = (Mid(pcl.Exception, 3, 1) = "1")
                 modComSpread.CellX(sprList.Sheets(0), r, "이외고시사항").Value = (Mid(pcl.Exception, 4, 1) = "1")

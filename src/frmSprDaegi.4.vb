@@ -15,7 +15,7 @@ Partial Public Class frmSprDaegi
     ''' Gubun 0 loads waiting rows and 1 loads on-hold rows; any other value filters by exam room
     ''' (Jinchal) instead. An empty result returns early only when dgChoice is "0".
     ''' </summary>
-    Friend Sub SprDaegiListLoad(ByVal Gubun As Int16, Optional ByVal Jinchal As String = "01", Optional SheetNum As Int32 = 2, Optional ByVal dgChoice As String = "0")
+    Friend Sub SprDaegiListLoad(Optional ByVal Gubun As Int16 = 0, Optional ByVal Jinchal As String = "01", Optional SheetNum As Int32 = 2, Optional ByVal dgChoice As String = "0")
 
         '/// JD에서 대기리스트 SELECT
         '2018-03-16

@@ -63,14 +63,14 @@ Public Class frmVaccineYeyak
             ' "19850315". Any other character leaves SugaName empty, so the query then looks for
             ' an empty birthday.
             If Mid(txtJumin.Text, 8, 1) = "1" Or Mid(txtJumin.Text, 8, 1) = "2" Or Mid(txtJumin.Text, 8, 1) = "5" Or Mid(txtJumin.Text, 8, 1) = "6" Then
-                SugaName = "19" & Left(txtJumin.Text, 6)
+                SugaName = "19" & Strings.Left(txtJumin.Text, 6)
             ElseIf Mid(txtJumin.Text, 8, 1) = "3" Or Mid(txtJumin.Text, 8, 1) = "4" Or Mid(txtJumin.Text, 8, 1) = "7" Or Mid(txtJumin.Text, 8, 1) = "8" Then
-                SugaName = "20" & Left(txtJumin.Text, 6)
+                SugaName = "20" & Strings.Left(txtJumin.Text, 6)
             End If
 
             ' This is the first six digits plus the 8th character, e.g. "8503151". It assumes
             ' exactly one separator at position 7.
-            Juminno = Left(txtJumin.Text, 6) & Mid(txtJumin.Text, 8, 1)
+            Juminno = Strings.Left(txtJumin.Text, 6) & Mid(txtJumin.Text, 8, 1)
 
             ' The name is a prefix match and the birthday is an exact match. The subquery takes
             ' only the newest bh row per chart (by bh_chymd) and joins three fields with '|'.
@@ -126,7 +126,7 @@ Public Class frmVaccineYeyak
                         wRecord.Sex = Trim(R("wj_sex") & "")
 
                         '4 나이 
-                        Dim Age As Integer = Val(Left(AgeCalculate(Format(Date.Now, "yyyyMMdd"), wRecord.birthDay), 3))
+                        Dim Age As Integer = Val(Strings.Left(AgeCalculate(Format(Date.Now, "yyyyMMdd"), wRecord.birthDay), 3))
 
 
                         '5 전화번호

@@ -1250,7 +1250,7 @@ goodLoginLog:
     ''' Reverse direction: "11" gives "5". An empty or unlisted code falls back to the age rule and
     ''' gives "6". Gongsang changes stay local because it is ByVal.
     ''' </summary>
-    Public Function bohunIndexSeek(ByVal Yuhyung As String, ByVal Ymd As String, ByVal Gongsang As String, ByVal bohunGubun As String, ByVal Wj12 As String, ByVal Age As Integer) As String
+    Public Function bohunIndexSeek(ByVal Yuhyung As String, ByVal Ymd As String, ByVal Gongsang As String, ByVal bohunGubun As String, Optional ByVal Wj12 As String = "", Optional ByVal Age As Integer = 0) As String
         Dim result As String
 
         result = "0"

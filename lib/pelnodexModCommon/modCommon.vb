@@ -329,6 +329,11 @@ Namespace pelnodexModCommon
         End Sub
 
         ''' <summary>This PC's setting section/key in BasePath\suclient.ini.</summary>
+        ''' <summary>Stores now as the last activity time (최종시간) that the auto-login check reads from SuClient.ini.</summary>
+        Public Sub custTimeSave()
+            IniFile_Write(BasePath & "\SuClient.ini", "0002", "최종시간", Format(Now, "yyyy-MM-dd HH:mm:ss"))
+        End Sub
+
         Public Function clientSetupRead(section As String, key As String) As String
             Return IniFile_Read(BasePath & "\suclient.ini", section, key)
         End Function
