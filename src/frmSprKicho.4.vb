@@ -211,6 +211,65 @@ Partial Public Class frmSprKicho
 
     End Sub
 
+    ''' <summary>
+    ''' Fills sheet 2 + kind with the open bookings (yk_dc '0', yk_check not 'C') of the reception date.
+    ''' yk_gubun splits them: '5' (건강검진) on sheet 4, '4' (수술, 내시경, 초음파) on sheet 3, the rest on
+    ''' sheet 2. Rows with a chart come first, so YkJdQuery meets the first-visit rows ("O") last.
+    ''' </summary>
+    Friend Sub YkQuery(ByVal kind As Integer)
+        Dim sql As String = " SELECT * FROM yk WHERE yk_ykymd = @ymd AND yk_dc = '0' AND yk_check <> 'C' "
+        Select Case kind
+            Case 0 : sql &= " AND yk_gubun NOT IN ('4', '5') "
+            Case 1 : sql &= " AND yk_gubun = '4' "
+            Case Else : sql &= " AND yk_gubun = '5' "
+        End Select
+        sql &= " ORDER BY yk_chart = '', yk_yktime, yk_auto "
+
+        Dim ymd As String = Replace(MainForm.lblJupymd.Text, "-", "")
+        If Trim(ymd) = "" Then ymd = Date.Today.ToString("yyyyMMdd")
+
+        If myCon.State <> ConnectionState.Open Then myCon.Open()
+        If WSREC.DBDir <> "" AndAlso myCon.Database <> WSREC.DBDir Then myCon.ChangeDatabase(WSREC.DBDir)
+        Dim dt As New DataTable
+        Using cmd As New MySql.Data.MySqlClient.MySqlCommand(sql, myCon), da As New MySql.Data.MySqlClient.MySqlDataAdapter(cmd)
+            cmd.Parameters.AddWithValue("@ymd", ymd)
+            da.Fill(dt)
+        End Using
+
+        Dim sv As FarPoint.Win.Spread.SheetView = sprKicho.Sheets(2 + kind)
+        sv.RowCount = 0
+        sv.RowCount = dt.Rows.Count
+        For i As Integer = 0 To dt.Rows.Count - 1
+            Dim dR As DataRow = dt.Rows(i)
+            Dim r As YeyakRecord = YkRecordSet(dR)
+            r.ykEtc6 = Trim(dR("yk_etc6") & "")
+            sv.Rows(i).Tag = r
+            ' A booking without a chart is a first visit; only sheet 2 has the 초진 column.
+            If kind = 0 AndAlso r.Chart = "" Then CellX(sv, i, "초진").Value = "O"
+            CellX(sv, i, "수진자명").Value = r.Suname
+            CellX(sv, i, "차트번호").Value = r.Chart
+            CellX(sv, i, "생년월일").Value = Dtrim(r.birthDay)
+            CellX(sv, i, "예약일자").Value = Dtrim(r.ykYmd)
+            CellX(sv, i, "예약시간").Value = If(r.ykTime = "", "", Format(Val(r.ykTime), If(Len(r.ykTime) > 4, "00:00:00", "00:00")))
+            CellX(sv, i, "예약사유").Value = r.Sayu
+            CellX(sv, i, "진료실").Value = r.Jinchal
+            CellX(sv, i, "예약코드").Value = r.SayuCode
+            CellX(sv, i, "등록일자").Value = Dtrim(r.dYmd)
+            CellX(sv, i, "등록시간").Value = If(r.dTime = "", "", Format(Val(r.dTime), If(Len(r.dTime) > 4, "00:00:00", "00:00")))
+            CellX(sv, i, "유형").Value = r.YuhyungMyung
+            CellX(sv, i, "유형").Tag = r.Yuhyung
+            CellX(sv, i, "예약자").Value = r.ykName
+            CellX(sv, i, "UserName").Value = r.UserName
+            CellX(sv, i, "사유구분").Value = r.SayuGubun
+            CellX(sv, i, "auto").Value = r.Auto
+            ' Booking-service rows (as YeDelete tells them apart); sprKicho_CellClick matches this exact colour.
+            If r.ykEtc6 = "1" OrElse Trim(dR("yk_etc9") & "") <> "" Then
+                CellX(sv, i, "차트번호").BackColor = Color.FromArgb(231, 193, 76)
+            End If
+        Next
+        dt.Dispose()
+    End Sub
+
     Public Function MediYKalarm(dR As DataRow) As Boolean
 
         Dim sendMsg As String = ""

@@ -48,7 +48,7 @@ Public Class frmYKchg
         dtiHm.Text = ykR.yktime
 
         If Trim(ykR.jinchal) <> "" Then
-            GubunAuto(cmbJinchal, ykR.jinchal)
+            ComboSet_Jinchal(Mtrim(ykR.ykymd), Trim(ykR.jinchal))
         End If
 
         If Trim(ykR.sayucode) <> "" Then
@@ -218,6 +218,43 @@ Public Class frmYKchg
         Return value.Replace("'", "''")
     End Function
 
+
+    ' Joined by AddHandler in New, so no Handles clause here.
+    Private Sub btnSave_Click(sender As Object, e As EventArgs)
+        If Trim(jUsrR.aUpdate) <> "1" Then
+            Msg(jUsrR.Name & "님은 `수정`권한이 없습니다.!!" & vbCrLf & vbCrLf & "권한관리자에게 문의하세요.!!", MessageBoxButtons.OK, 1, "")
+            Exit Sub
+        End If
+
+        Dim ymd As String = Format(dtiYmd.Value, "yyyyMMdd")
+        ' The time keeps the stored length: HHmm, or HHmmss when the booking had seconds.
+        Dim hm As String = Format(dtiHm.Value, If(Len(Replace(yk.yktime & "", ":", "")) > 4, "HHmmss", "HHmm"))
+        Dim jinchal As String = Strings.Left(Trim(cmbJinchal.Text), 2)
+        Dim sayucode As String = yk.sayucode & ""
+        If cmbSayuCode.SelectedValue IsNot Nothing Then sayucode = Split(cmbSayuCode.SelectedValue.ToString(), ",")(0)
+
+        Dim other As Integer = YkAutoSeek(yk.chart, ymd, hm)
+        If other <> 0 AndAlso other <> Job Then
+            Msg("같은 시간에 이미 예약이 있습니다.", MessageBoxButtons.OK, 1, "")
+            Exit Sub
+        End If
+
+        If myCon.State <> ConnectionState.Open Then myCon.Open()
+        If WSREC.DBDir <> "" AndAlso myCon.Database <> WSREC.DBDir Then myCon.ChangeDatabase(WSREC.DBDir)
+        Using cmd As New MySql.Data.MySqlClient.MySqlCommand("UPDATE yk SET yk_ykymd = @ymd, yk_yktime = @hm, yk_jinchal = @jinchal, yk_sayucode = @code, yk_sayu = @sayu WHERE yk_auto = @auto", myCon)
+            cmd.Parameters.AddWithValue("@ymd", ymd)
+            cmd.Parameters.AddWithValue("@hm", hm)
+            cmd.Parameters.AddWithValue("@jinchal", jinchal)
+            cmd.Parameters.AddWithValue("@code", sayucode)
+            cmd.Parameters.AddWithValue("@sayu", Trim(txtSayu.Text))
+            cmd.Parameters.AddWithValue("@auto", Job)
+            cmd.ExecuteNonQuery()
+        End Using
+        pelnodexModCommon.CsLog.Save(WSREC.DBDir, "yk", pelnodexModCommon.SaveLogKind.Update, jUsrR.ID, $"AND yk_auto = {Job}")
+
+        DialogResult = DialogResult.OK
+        Close()
+    End Sub
 
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
         Dispose()

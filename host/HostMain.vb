@@ -1,0 +1,32 @@
+Imports MySql.Data.MySqlClient
+Imports pelnodexModCommon.modCommon
+Imports pelnodexVarSetup.clsVarSetup
+
+''' <summary>
+''' Stand-in for the host EMR: opens the database of suclient.ini, loads the setup, reads the user given on the
+''' command line and opens the reception window (clsEMRJupsu.JupsuStart) until it closes.
+''' Usage: Host.exe userId [chart]
+''' </summary>
+Module HostMain
+    <STAThread>
+    Sub Main(args As String())
+        ' The plug-in formats dates with the current culture and expects yyyy-MM-dd.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ko-KR")
+        Application.EnableVisualStyles()
+        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c)
+
+        myCon = New MySqlConnection(IniFile_Read(dir & "\suclient.ini", "DB", "ConnectionString"))
+        myCon.Open()
+        SetupLoad(dir)
+
+        Dim usr As New userRecord With {.ID = If(args.Length > 0, args(0), "")}
+        usr.Name = userNameSeek(usr.ID)
+        Dim emr As New talteVio.clsEMRJupsu
+        emr.JupsuStart(myCon, WSREC, WKSREC, usr, BasePath, If(args.Length > 1, args(1), ""))
+
+        ' JupsuStart only shows the window (none when the permission check refused it).
+        Dim f = Application.OpenForms.OfType(Of talteVio.frmJupsu)().FirstOrDefault()
+        If f IsNot Nothing Then Application.Run(f)
+        myCon.Close()
+    End Sub
+End Module
