@@ -18,6 +18,11 @@ Namespace pelnodexModComSpread
             Return sheet.Cells(row, col.Index)
         End Function
 
+        ''' <summary>The cell in row of the column at index col (callers that already know the column).</summary>
+        Public Function CellX(sheet As SheetView, row As Integer, col As Integer) As Cell
+            Return sheet.Cells(row, col)
+        End Function
+
         ''' <summary>Gives every grid on the form the house cursor: an arrow instead of the grid's cross.</summary>
         Public Sub SpreadSetCursor(frm As Control)
             For Each c As Control In frm.Controls
