@@ -1053,8 +1053,13 @@ CREATE TABLE IF NOT EXISTS exam_gumjin (
 
 -- health-check history (SUGUM rows); only created via TableCreate, read by missing UserGumjinInfo.SugumListLoadFromDB
 CREATE TABLE IF NOT EXISTS exam_sugum (
-  es_auto INT NOT NULL AUTO_INCREMENT,  -- [inferred] structure unknown
-  es_eiauto INT NOT NULL DEFAULT 0,  -- [inferred]
+  es_auto INT NOT NULL AUTO_INCREMENT,
+  es_eiauto INT NOT NULL DEFAULT 0,
+  es_hc_dt CHAR(8) NOT NULL DEFAULT '',  -- ExamSugumRow: WB_HC_DT, WB_PLC_TYPE, WB_HCC_NO, WB_HCC_NM, HC_KIND_CD
+  es_plc_type VARCHAR(4) NOT NULL DEFAULT '',
+  es_hcc_no VARCHAR(20) NOT NULL DEFAULT '',
+  es_hcc_nm VARCHAR(100) NOT NULL DEFAULT '',
+  es_hc_kind_cd VARCHAR(4) NOT NULL DEFAULT '',
   PRIMARY KEY (es_auto)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -1062,6 +1067,7 @@ CREATE TABLE IF NOT EXISTS exam_sugum (
 CREATE TABLE IF NOT EXISTS exam_gumjinorder (
   go_auto INT NOT NULL AUTO_INCREMENT,  -- [inferred]
   go_ejauto INT NOT NULL DEFAULT 0,
+  go_pttn_cd VARCHAR(4) NOT NULL DEFAULT '',  -- the screening kind ordered (HC_TGT_PTTN_CD); read by UserGumjinInfo
   go_dc VARCHAR(1) NOT NULL DEFAULT '',
   go_dcuser VARCHAR(20) NOT NULL DEFAULT '',
   go_dcdate CHAR(14) NOT NULL DEFAULT '',
