@@ -1,0 +1,94 @@
+Imports pelnodexModCommon.modCommon
+Imports pelnodexVarSetup.clsVarSetup
+
+''' <summary>
+''' The reception window as the host opens it (clsEMRJupsu.JupsuStart): the permission, a new chart, the search and
+''' display of a patient, and a reception that the waiting list then shows.
+''' </summary>
+<Collection("db")>
+Public Class ReceptionWindowTests
+    Public Sub New()
+        TestDb.Connect()
+    End Sub
+
+    Private Shared Function Open(id As String) As frmJupsu
+        For Each f In Application.OpenForms.OfType(Of frmJupsu).ToList()
+            f.Close()
+        Next
+        Call New clsEMRJupsu().JupsuStart(myCon, WSREC, WKSREC, New userRecord With {.ID = id}, BasePath)
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of frmJupsu).FirstOrDefault()
+    End Function
+
+    ' The handlers the window joins to its controls (Handles), called as a key press or click would.
+    Private Shared Sub Raise(f As frmJupsu, handler As String, e As EventArgs)
+        f.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f, e})
+    End Sub
+
+    Private Shared Function NewPatient(f As frmJupsu, name As String, jumin As String) As String
+        f.btnNewChart_Click(f.btnNewChart, EventArgs.Empty)
+        f.txtSuname.Text = name
+        f.txtJumin.Text = jumin
+        Raise(f, "btnSave_Click", EventArgs.Empty)
+        Return f.txtChartNum.Text
+    End Function
+
+    <Fact>
+    Public Sub Opening_NeedsTheReceptionPermission()
+        My_EXECUTE(myCon, "REPLACE INTO member (user_id, user_name, user_part) VALUES ('nurse1', '간호사', '')")
+        Using d As New Dialogs
+            Assert.Null(Open("nurse1"))
+            Assert.Contains(d.Texts, Function(t) t.Contains("사용권한이 없습니다"))
+        End Using
+        Dim w = Open("admin")
+        Assert.NotNull(w)
+        Assert.True(My_SELECT(myCon, "SELECT 1 FROM loginlog WHERE ll_user = 'admin'").Rows.Count > 0)
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub NewChart_IsSavedWithItsResidentNumberEncrypted()
+        Using d As New Dialogs
+            Dim w = Open("admin")
+            Dim chart = NewPatient(w, "Kim Newchart", "8502152345678")
+            Dim dt = My_SELECT(myCon, "SELECT wj_suname, wj_birthday, " & Decryptsql("wj_jumin", "jumin") & ", HEX(wj_jumin) AS raw FROM wj WHERE wj_chart = '" & chart & "'")
+            Assert.Equal("Kim Newchart", dt.Rows(0)("wj_suname"))
+            Assert.Equal("19850215", dt.Rows(0)("wj_birthday"))
+            Assert.Equal("8502152345678", Replace(dt.Rows(0)("jumin"), "-", ""))
+            Assert.DoesNotContain("2345678", dt.Rows(0)("raw").ToString)
+            Assert.NotEqual(chart, NewPatient(w, "Kim Second", "8502152345679"))
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SearchByName_LoadsThePatientIntoTheFields()
+        Using d As New Dialogs
+            Dim w = Open("admin")
+            Dim name = "Park" & Now.Ticks
+            Dim chart = NewPatient(w, name, "7703031234567")
+            w.btnNewChart_Click(w.btnNewChart, EventArgs.Empty)
+            w.txtJo.Text = Left(name, name.Length - 2)
+            Raise(w, "txtJo_KeyDown", New KeyEventArgs(Keys.Enter))
+            Assert.Equal(chart, w.txtChartNum.Text)
+            Assert.Equal(name, w.txtSuname.Text)
+            Assert.Equal("770303-1234567", w.txtJumin.Text)
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Reception_WritesTheJdRow_ThatTheWaitingListShows()
+        Using d As New Dialogs
+            Dim w = Open("admin")
+            Dim chart = NewPatient(w, "Lee Waiting", "9107072234567")
+            Raise(w, "btnJupsu_Click", EventArgs.Empty)
+            Dim jd = My_SELECT(myCon, "SELECT jd_check, jd_jinchal, jd_yuhyung FROM jd WHERE jd_chart = '" & chart & "' AND jd_ymd = '" & Format(Date.Today, "yyyyMMdd") & "'")
+            Assert.Equal(1, jd.Rows.Count)
+            Assert.Equal("0", jd.Rows(0)("jd_check"))
+            Dim sheet = w._frmSprDaegi.sprDaegi.Sheets(0)
+            Assert.Contains(chart, Enumerable.Range(0, sheet.RowCount).Select(Function(r) sheet.Cells(r, sheet.Columns("차트번호").Index).Text))
+            w.Close()
+        End Using
+    End Sub
+End Class
