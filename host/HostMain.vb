@@ -14,6 +14,8 @@ Module HostMain
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ko-KR")
         Application.EnableVisualStyles()
         Dim dir As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c)
+        ' Windows finds regsvr32.exe on the PATH (DllReg); here its stand-in sits beside Host.exe.
+        Environment.SetEnvironmentVariable("PATH", dir & IO.Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
 
         myCon = New MySqlConnection(IniFile_Read(dir & "\suclient.ini", "DB", "ConnectionString"))
         myCon.Open()

@@ -195,6 +195,7 @@ Partial Class frmJupsu
         Me.mnuDaegiJsd = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuGongDanPw = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuJupCapSet = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuCertificate = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuBohumAdd = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuBohumDel = New DevComponents.DotNetBar.ButtonItem()
         Me.MenuBar = New DevComponents.DotNetBar.ContextMenuBar()
@@ -1730,6 +1731,12 @@ Partial Class frmJupsu
         Me.mnuJupCapSet.Name = "mnuJupCapSet"
         Me.mnuJupCapSet.Text = "캡쳐설정"
         '
+        'mnuCertificate
+        '
+        Me.mnuCertificate.Name = "mnuCertificate"
+        Me.mnuCertificate.Text = "제증명"
+        Me.Bar1.Items.Add(Me.mnuCertificate)
+        '
         'mnuBohumAdd
         '
         Me.mnuBohumAdd.Name = "mnuBohumAdd"
@@ -2001,6 +2008,7 @@ Partial Class frmJupsu
     Public WithEvents mnuDaegiJsd As DevComponents.DotNetBar.ButtonItem
     Public WithEvents mnuGongDanPw As DevComponents.DotNetBar.ButtonItem
     Public WithEvents mnuJupCapSet As DevComponents.DotNetBar.ButtonItem
+    Public WithEvents mnuCertificate As DevComponents.DotNetBar.ButtonItem
     Public WithEvents mnuBohumAdd As DevComponents.DotNetBar.ButtonItem
     Public WithEvents mnuBohumDel As DevComponents.DotNetBar.ButtonItem
     Public WithEvents MenuBar As DevComponents.DotNetBar.ContextMenuBar

@@ -82,6 +82,11 @@ Public Class frmJupsu
         DateLabels()
         ComboSet()
         InjukClear()
+        ' Start-up housekeeping: this year's tables, the camera settings, the opening time, idle tracking (SuClient.ini 0002).
+        modEMRJupsu.KichoTableCreate()
+        modEMRJupsu.CapSetRead()
+        modEMRJupsu.openTimeSeek()
+        modEMRJupsu.autoLoginCheck_sub("0002")
 
         ' The panels read MainForm from their first event on, so it is set before they are shown.
         _frmSprDaegi = New frmSprDaegi(Me) With {.MainForm = Me} : Embed(_frmSprDaegi, pnlDaegi)
@@ -114,6 +119,7 @@ Public Class frmJupsu
         Timer1.Interval = 10000
         Timer1.Start()
         If sChart <> "" Then LinkChartSelect(sChart)
+        modEMRJupsu.DllReg()
     End Sub
 
     Private Sub Embed(f As Control, pnl As Control)
@@ -362,6 +368,7 @@ Public Class frmJupsu
         txtEmail.Text = Trim(dR("wj_email") & "")
         lblDdocdocid.Text = Trim(dR("wj_etc16") & "")
         txtNewon.Text = Sayu
+        modEMRJupsu.lalRecordSetting(jUsrR.plogAuto, PGNAME, "1", "수진자조회", txtChartNum.Text, txtSuname.Text, Trim(dR("wj_sex") & ""), Trim(dR("wj_birthday") & ""))
         Dim jin As String = Trim(dR("wj_jinchal") & "")
         For i = 0 To cmbJinchal.Items.Count - 1
             If cmbJinchal.Items(i).Value = jin Then cmbJinchal.SelectedIndex = i
@@ -518,7 +525,7 @@ Public Class frmJupsu
         If jumin.Length <> 13 OrElse Not IsNumeric(jumin) Then Msg("주민번호를 확인하세요.", MessageBoxButtons.OK, 1, "") : txtJumin.Focus() : Return False
 
         ' Fields not on screen keep their stored values.
-        Dim o As Object = New wjRecord
+        Dim o As ValueType = New wjRecord ' ValueType: an Object variable would be copied at each SetValue call
         If curRow IsNot Nothing Then
             For Each f In GetType(wjRecord).GetFields()
                 Dim col As String = If(WjAlias.ContainsKey(f.Name), WjAlias(f.Name), "wj_" & f.Name.ToLower)
@@ -554,6 +561,10 @@ Public Class frmJupsu
         Else
             Model.WjRepository.WjUpdate(wjR, lblDdocdocid.Text, False)
         End If
+        ' 인적사항 변경이력 (frmWjLogList): the saved row, its time and PC, into wjlog.
+        Dim cols As String = String.Join(", ", Sel("SELECT column_name FROM information_schema.columns WHERE table_schema = DATABASE() AND table_name = 'wjlog' AND column_name IN " &
+            "(SELECT column_name FROM information_schema.columns WHERE table_schema = DATABASE() AND table_name = 'wj')").AsEnumerable.Select(Function(r) r(0).ToString))
+        Exe("INSERT INTO wjlog (" & cols & ", wj_logtime, wj_comname) SELECT " & cols & ", DATE_FORMAT(NOW(), '%Y%m%d%H%i%s'), @p1 FROM wj WHERE wj_auto = @p0", wjAuto, COMNAME & "")
         curRow = WjSelect("wj_auto = @p0", wjAuto).AsEnumerable.FirstOrDefault
         chkChartChng.Checked = False
         txtCSuname.Text = wjR.cSuname
@@ -852,6 +863,7 @@ Public Class frmJupsu
     Private Sub mnuQRScan_Click(sender As Object, e As EventArgs) Handles mnuQRScan.Click
         Dim code As String = patientCheckListProcedure.QRScanShow()
         If code = "" Then Exit Sub
+        If Not patientCheckListProcedure.isQRCode(code) Then Msg("모바일 건강보험증 QR코드가 아닙니다.", MessageBoxButtons.OK, 1, "") : Exit Sub
         Dim chart As String = patientCheckListProcedure.chartSeekFromJumin(code)
         If chart <> "" AndAlso chart <> "NEW" Then LinkChartSelect(chart)
     End Sub
@@ -878,6 +890,24 @@ Public Class frmJupsu
     Private Sub mnuJupCapSet_Click(sender As Object, e As EventArgs) Handles mnuJupCapSet.Click
         Dim f As New frmJupCapSet With {.MainForm = Me}
         f.ShowDialog()
+    End Sub
+
+    ' 환자 사진: double-clicking the camera box saves its frame as BasePath\Photo\<chart>.jpg.
+    Private Sub capCapture_DoubleClick(sender As Object, e As EventArgs) Handles capCapture.DoubleClick
+        If Not PatientShown() OrElse Not modCapture.Connect(capCapture) Then Exit Sub
+        IO.Directory.CreateDirectory(BasePath & "\Photo")
+        capCapture.CaptureFrameTo(VidGrab.TFrameCaptureDest.fc_JpegFile, BasePath & "\Photo\" & txtChartNum.Text & ".jpg")
+        modCapture.DisConnect(capCapture)
+    End Sub
+
+    ' 제증명 drop-down: the certificates issued to the patient shown on the reception date.
+    Private ReadOnly cerManager As New CertificateControlManager
+    Private Sub mnuCertificate_Click(sender As Object, e As EventArgs) Handles mnuCertificate.Click
+        If Not PatientShown() Then Exit Sub
+        Dim ymd As String = ""
+        JupYmd(ymd)
+        cerManager.StopTickAndHide()
+        cerManager.LoadCertificateList(Me, New jrRecord With {.Chart = txtChartNum.Text, .Jinchal = CodeOf(cmbJinchal), .Yuhyung = CodeOf(cmbYuhyung), .Ymd = ymd}, jUsrR, Nothing)
     End Sub
 #End Region
 

@@ -234,6 +234,16 @@ Partial Class frmPatientCheckList
         Me.sprList.Name = "sprList"
         Me.sprList.Size = New System.Drawing.Size(1101, 605)
         Me.sprList.TabIndex = 0
+        ' The sheet's layout was kept in the resources; the columns the code finds by tag (column 0 the check).
+        Dim pclCols() As String = {"C", "확인일자", "수진자명", "주민등록번호", "유효일자", "만19세미만", "진료의뢰및회송", "응급환자", "이외고시사항", "본인확인예외대상", "확인일시"}
+        Me.sprList_Sheet1.ColumnCount = pclCols.Length
+        For i As Integer = 0 To pclCols.Length - 1
+            Me.sprList_Sheet1.Columns.Get(i).Label = If(i = 0, "", pclCols(i))
+            Me.sprList_Sheet1.Columns.Get(i).Tag = pclCols(i)
+            Me.sprList_Sheet1.Columns.Get(i).Width = If(i = 0, 24, If(i = 10, 140, 100))
+            If i = 0 OrElse (i >= 5 AndAlso i <= 9) Then Me.sprList_Sheet1.Columns.Get(i).CellType = New FarPoint.Win.Spread.CellType.CheckBoxCellType()
+            Me.sprList_Sheet1.Columns.Get(i).Locked = i > 0
+        Next
         '
         'mnuMenu
         '

@@ -18,7 +18,7 @@ Public Class frmQRScan
         txtQRCode.ImeMode = Windows.Forms.ImeMode.Alpha
     End Sub
 
-    Private Sub txtQRCode_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtQRCode_GotFocus(sender As Object, e As EventArgs) Handles txtQRCode.GotFocus
         txtQRCode.ImeMode = Windows.Forms.ImeMode.Alpha
     End Sub
 

@@ -225,7 +225,7 @@ Module modEMRJupsu
         Dim AppValue As String
         Dim Temp As String
 
-        AppValue = ""
+        AppValue = "Devices"
         sFile = BasePath & "\CapSet.ini"
         Section = "Jup Capture Setting"
         Temp = IniFile_Read(sFile, Section, AppValue)

@@ -39,7 +39,10 @@ Namespace VidGrab
         Public Function CaptureFrameTo(dest As TFrameCaptureDest, fileName As String) As Boolean
             Using bmp As New Bitmap(640, 480), g = Graphics.FromImage(bmp)
                 g.Clear(Color.Black)
-                bmp.Save(fileName, If(dest = TFrameCaptureDest.fc_JpegFile, Imaging.ImageFormat.Jpeg, Imaging.ImageFormat.Bmp))
+                ' Through a FileStream, so the file name is mapped as other file access is (MONO_IOMAP).
+                Using fs = IO.File.Create(fileName)
+                    bmp.Save(fs, If(dest = TFrameCaptureDest.fc_JpegFile, Imaging.ImageFormat.Jpeg, Imaging.ImageFormat.Bmp))
+                End Using
             End Using
             Return True
         End Function
