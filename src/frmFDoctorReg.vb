@@ -74,7 +74,7 @@ Public Class frmFDoctorReg
 
         Msg("주치의가 설정되었습니다.", MessageBoxButtons.OK, 1, "")
 
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnFDdel_Click(sender As Object, e As EventArgs) Handles btnFDdel.Click
@@ -92,7 +92,7 @@ Public Class frmFDoctorReg
 
         Msg("주치의가 삭제되었습니다.", MessageBoxButtons.OK, 1, "")
 
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub FDocSave(ByVal JinCode As String)

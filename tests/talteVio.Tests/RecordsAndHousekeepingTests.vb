@@ -177,8 +177,7 @@ Public Class RecordsAndHousekeepingTests
                 Raise(w, "btnFdoctor_Click", w.btnFdoctor, EventArgs.Empty)
             End Using
             Assert.Equal("02", My_SELECT(myCon, $"SELECT wj_pdoctor FROM wj WHERE wj_chart = '{chart}'").Rows(0)(0))
-            ' After the dialog disposed itself in its own click, Close leaves the window among Mono's open forms.
-            w.Dispose()
+            w.Close()
         End Using
     End Sub
 
