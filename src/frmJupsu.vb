@@ -94,6 +94,7 @@ Public Class frmJupsu
         _frmSprJiwon = New frmSprJiwon(Me) With {.MainForm = Me} : Embed(_frmSprJiwon, pnlJiwon)
         _frmExamDaegi = New frmExamDaegi(Me) With {.MainForm = Me} : Embed(_frmExamDaegi, pnlExamDaegi)
 
+        If New My.MySettings().DgChoiceJin?.Count > 0 Then dgchoices = "1"
         _frmSprDaegi.SprDaegiSetup(0, dgchoices)
         _frmSprKicho.Init()
         _frmSprKicho.KcLoad()

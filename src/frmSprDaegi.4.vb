@@ -8,9 +8,6 @@ Imports pelnodexModComSpread.modComSpread
 Partial Public Class frmSprDaegi
     Inherits UserControl
 
-    Private alertListWindow As AlertList
-    Private alertList2Window As AlertList2
-
     ''' <summary>
     ''' Gubun 0 loads waiting rows and 1 loads on-hold rows; any other value filters by exam room
     ''' (Jinchal) instead. An empty result returns early only when dgChoice is "0".
@@ -194,6 +191,8 @@ Partial Public Class frmSprDaegi
 
                 If jdItem.etc8 = "1" Then   '<----2017/10/31
                     CellX(daegiSheet, ComNum, "예약").Value = "Y"
+                    ' The colour CellClick reads to offer 자격확인리스트 on same-day booking rows.
+                    daegiSheet.Cells(ComNum, 0, ComNum, daegiSheet.Columns("진찰실").Index).BackColor = Color.FromArgb(255, 192, 192)
                 Else
                     CellX(daegiSheet, ComNum, "예약").Value = ""
                 End If
@@ -403,18 +402,18 @@ Partial Public Class frmSprDaegi
         Dim openForm As System.Windows.Forms.Form = System.Windows.Forms.Application.OpenForms("AlertList2")
         Try
             If openForm Is Nothing OrElse openForm.IsDisposed Then
-                alertList2Window = New AlertList2()
-                alertList2Window.MainForm = MainForm
-                alertList2Window.sprDaegiForm = Me
-                If alertList2Window.listShow Then
+                alertList2 = New AlertList2()
+                alertList2.MainForm = MainForm
+                alertList2.sprDaegiForm = Me
+                If alertList2.listShow Then
                     ' Placed two window heights above the bottom of the work area, so it sits
                     ' above AlertList, which uses the bottom corner.
-                    alertList2Window.Location = New Point(workArea.Right - alertList2Window.Width, workArea.Bottom - (Val(alertList2Window.Height) * 2 + 1))
-                    alertList2Window.TopMost = True
-                    alertList2Window.Show()
+                    alertList2.Location = New Point(workArea.Right - alertList2.Width, workArea.Bottom - (Val(alertList2.Height) * 2 + 1))
+                    alertList2.TopMost = True
+                    alertList2.Show()
                 End If
             Else
-                alertList2Window.listShow()
+                alertList2.listShow()
             End If
         Catch ex As Exception
 
@@ -428,10 +427,10 @@ Partial Public Class frmSprDaegi
 
         ' An already open alert window is reused. Only the jd flag below is written in that case.
         If openForm Is Nothing OrElse openForm.IsDisposed Then
-            alertListWindow = New AlertList()
-            AlertListShow(alertListWindow, 0, ymd)
-            alertListWindow.Location = New Point(workArea.Right - alertListWindow.Width, workArea.Bottom - alertListWindow.Height)
-            alertListWindow.Show()
+            alertList = New AlertList()
+            AlertListShow(alertList, 0, ymd)
+            alertList.Location = New Point(workArea.Right - alertList.Width, workArea.Bottom - alertList.Height)
+            alertList.Show()
         End If
         ' gubun "1" holds the app's ID, which is matched on jd_etc9. Otherwise JupsuId must be
         ' "chart&ymd&time&yuhyung"; fewer than four parts throws.

@@ -158,12 +158,12 @@ Partial Public Class frmSprDaegi
         End If
     End Sub
 
-    Private Sub sprDaegi_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub sprDaegi_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles sprDaegi.Enter
         MainForm.Timer1.Stop()
         sprDaegi.ImeMode = System.Windows.Forms.ImeMode.Hangul
     End Sub
 
-    Private Sub sprDaegi_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub sprDaegi_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles sprDaegi.Leave
         MainForm.Timer1.Start()
     End Sub
 

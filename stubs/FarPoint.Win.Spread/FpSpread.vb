@@ -577,6 +577,8 @@ Namespace FarPoint.Win.Spread
             If s Is Nothing Then Return False
             Select Case keyData And Keys.KeyCode
                 Case Keys.Enter, Keys.Tab, Keys.Escape, Keys.Up, Keys.Down, Keys.Left, Keys.Right
+                    ' Keys that leave the cell hand the edited text to the cell before DialogKey reads it.
+                    If editing AndAlso Array.IndexOf({Keys.Enter, Keys.Tab, Keys.Up, Keys.Down}, keyData And Keys.KeyCode) >= 0 Then StopEdit(True)
                     Dim dk As New DialogKeyEventArgs(keyData)
                     RaiseEvent DialogKey(Me, dk)
                     If dk.Handled Then Return True

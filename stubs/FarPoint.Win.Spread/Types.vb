@@ -713,9 +713,28 @@ Namespace FarPoint.Win.Spread.CellType
         Public Property Multiline As Boolean = True
     End Class
 
+    ''' <summary>The value holds the typed characters without the mask's literals ("0930__" for "09:30:__" under "##:##:##").</summary>
     Public Class MaskCellType
         Inherits EditBaseCellType
         Public Property Mask As String = ""
+        Public Property MaskChar As Char = "_"c
+        Private Shared Function IsSlot(ch As Char) As Boolean
+            Return "#?AaULHh".IndexOf(ch) >= 0
+        End Function
+        Friend Overrides Function Format(value As Object) As String
+            Dim s = MyBase.Format(value), k = 0
+            If Mask.Count(AddressOf IsSlot) = 0 OrElse s.Length <> Mask.Count(AddressOf IsSlot) Then Return s
+            Dim sb As New Text.StringBuilder
+            For Each ch In Mask
+                If IsSlot(ch) Then sb.Append(s(k)) : k += 1 Else sb.Append(ch)
+            Next
+            Return sb.ToString()
+        End Function
+        Friend Overrides Function Parse(text As String) As Object
+            If text Is Nothing OrElse text = "" Then Return Nothing
+            Dim s = String.Concat(text.Where(Function(ch) IsSlot(ch) OrElse Mask.IndexOf(ch) < 0))
+            Return s.PadRight(Mask.Count(AddressOf IsSlot), MaskChar)
+        End Function
     End Class
 
     Public Class NumberCellType
