@@ -90,6 +90,17 @@ Public Class WaitingListTests
             d.txtJdChart.Text = chart
             Raise(d, "txtJdChart_KeyDown", New KeyEventArgs(Keys.Enter))
             Assert.Equal(RowOf(s0, chart), s0.ActiveRowIndex)
+
+            ' Screening items show as a tool tip only when they run over several lines.
+            Dim c = s0.Columns("검사항목").Index, tip As New TextTipFetchEventArgs(r, c, False, False)
+            s0.Cells(r, c).Value = "혈액" & vbLf & "소변"
+            Raise(d, "sprDaegi_TextTipFetch", tip)
+            Assert.True(tip.ShowTip)
+            Assert.Equal("혈액" & vbLf & "소변", tip.TipText)
+            tip = New TextTipFetchEventArgs(r, c, False, False)
+            s0.Cells(r, c).Value = "혈액"
+            Raise(d, "sprDaegi_TextTipFetch", tip)
+            Assert.False(tip.ShowTip)
             w.Close()
         End Using
     End Sub
@@ -109,6 +120,21 @@ Public Class WaitingListTests
             st.DgChoiceJin = Nothing
             st.Save()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub NightMode_ListsYesterdaysReceptionsToo()
+        Using dl As New Dialogs
+            Dim w = Open("admin"), d = w._frmSprDaegi
+            Dim chart = Receive(w, "01", "cough")
+            Exec("UPDATE jd SET jd_ymd = @p0 WHERE jd_ymd = @p1 AND jd_chart = @p2", Format(Date.Today.AddDays(-1), "yyyyMMdd"), Today, chart)
+            Raise(w, "Timer1_Tick", EventArgs.Empty)
+            Assert.Equal(-1, RowOf(d.sprDaegi.Sheets(0), chart))
+            w.chkNight.Checked = True
+            Raise(w, "Timer1_Tick", EventArgs.Empty)
+            Assert.True(RowOf(d.sprDaegi.Sheets(0), chart) >= 0)
+            w.Close()
+        End Using
     End Sub
 
     <Fact>
