@@ -62,8 +62,8 @@ Public Class frmFamily
                         strJinchal = .Cells(i, .Columns("진찰실").Index).Value?.Substring(0, 2)
                         Patname = .Cells(i, .Columns("csuname").Index).Value
                         If Trim(strJinchal) = "" Then
-                            ' Takes characters two and three of the main form's exam room text.
-                            strJinchal = MainForm.cmbJinchal.Text.Substring(1, 2)
+                            ' The main form's room: the code is the first two characters of "code name".
+                            strJinchal = Strings.Left(MainForm.cmbJinchal.Text, 2)
                         End If
                         ' Rows are newest first, so row 0 holds the latest bh_chymd for this chart
                         ' and insurance type.

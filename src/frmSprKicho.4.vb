@@ -124,6 +124,38 @@ Partial Public Class frmSprKicho
         End If
     End Sub
 
+    ''' <summary>
+    ''' A double-click on a booking row (sheets 2-4) loads that patient into the reception form, as the other lists
+    ''' do: a first visit opens the new-chart form filled from the booking. Sheets 0 and 1 keep their own behaviour.
+    ''' </summary>
+    Private Sub sprKicho_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprKicho.CellDoubleClick
+        If e.ColumnHeader OrElse e.RowHeader OrElse sprKicho.ActiveSheetIndex < 2 Then Exit Sub
+        e.Cancel = True
+        If TypeOf sprKicho.ActiveSheet.Rows(e.Row).Tag IsNot YeyakRecord Then Exit Sub
+        Dim yk As YeyakRecord = sprKicho.ActiveSheet.Rows(e.Row).Tag
+        With MainForm
+            If yk.Chart = "" Then
+                .sTabInjuk.SelectedTabIndex = 1
+                .btnNewChart_Click(.btnNewChart, Nothing)
+                .txtSuname.Text = yk.Suname
+                .txtCSuname.Text = yk.Suname
+                .txtJumin.Text = yk.Jumin
+                .mtxtBirth.Text = yk.birthDay
+                .txtHp.Text = yk.HpTel
+                .txtJuso.Text = yk.Juso
+                .txtBunji.Text = yk.SebuJuso
+            Else
+                .sYuhyung = yk.Yuhyung
+                .LinkChartSelect(yk.Chart)
+            End If
+            .txtNewon.Text = yk.Sayu
+            For k = 0 To .cmbJinchal.Items.Count - 1
+                If .cmbJinchal.Items(k).Value = yk.Jinchal Then .cmbJinchal.SelectedIndex = k : Exit For
+            Next
+            .lblykAuto.Text = yk.Auto
+        End With
+    End Sub
+
     Private Sub sprKicho_KeyDown(sender As Object, e As KeyEventArgs) Handles sprKicho.KeyDown
         Dim ActRow As Integer
         Dim ActColumn As Integer
@@ -212,12 +244,12 @@ Partial Public Class frmSprKicho
     End Sub
 
     ''' <summary>
-    ''' Fills sheet 2 + kind with the open bookings (yk_dc '0', yk_check not 'C') of the reception date.
+    ''' Fills sheet 2 + kind with the open bookings (yk_dc '0') not yet received (yk_check '0') of the reception date.
     ''' yk_gubun splits them: '5' (건강검진) on sheet 4, '4' (수술, 내시경, 초음파) on sheet 3, the rest on
     ''' sheet 2. Rows with a chart come first, so YkJdQuery meets the first-visit rows ("O") last.
     ''' </summary>
     Friend Sub YkQuery(ByVal kind As Integer)
-        Dim sql As String = " SELECT * FROM yk WHERE yk_ykymd = @ymd AND yk_dc = '0' AND yk_check <> 'C' "
+        Dim sql As String = " SELECT * FROM yk WHERE yk_ykymd = @ymd AND yk_dc = '0' AND yk_check = '0' "
         Select Case kind
             Case 0 : sql &= " AND yk_gubun NOT IN ('4', '5') "
             Case 1 : sql &= " AND yk_gubun = '4' "
@@ -397,6 +429,8 @@ Partial Public Class frmSprKicho
                     ' A five-digit time is taken to have lost its leading zero, so it is compared
                     ' as HHmmss with tTime.
                     If Len(rTime) = 5 Then rTime = "0" & rTime
+                    ' A time booked as HHmm is compared as HHmm00.
+                    If Len(rTime) = 4 Then rTime &= "00"
                     If Trim(rYMD) = Trim(tYmd) And Val(rTime) <= Val(tTime) Then
                         ' Each row's Tag must hold a YeyakRecord.
                         wYR = .Rows(i).Tag

@@ -40,8 +40,9 @@ Partial Public Class frmSprKicho
         arg.TopMost = True
         arg.yk = yk
         arg.Job = yk.auto
-        ' Modal, so this handler waits until the dialog closes.
+        ' Modal, so this handler waits until the dialog closes; the list then shows the change.
         arg.ShowDialog()
+        YeyakListLoad(sprKicho.ActiveSheetIndex)
     End Sub
 
     Private Sub sprKicho_Change(sender As Object, e As ChangeEventArgs) Handles sprKicho.Change

@@ -252,8 +252,8 @@ Public Class frmYKchg
         End Using
         pelnodexModCommon.CsLog.Save(WSREC.DBDir, "yk", pelnodexModCommon.SaveLogKind.Update, jUsrR.ID, $"AND yk_auto = {Job}")
 
+        ' Ends the modal dialog; FormClosed then disposes the form.
         DialogResult = DialogResult.OK
-        Close()
     End Sub
 
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click

@@ -1,0 +1,254 @@
+Imports MySql.Data.MySqlClient
+Imports pelnodexModCommon.modCommon
+Imports pelnodexVarSetup.clsVarSetup
+
+''' <summary>
+''' The booking sheets, basic measurements, eligibility records and family screen of the reception window
+''' (frmSprKicho, frmYKchg, frmFamily), driven through their own handlers as a user would.
+''' </summary>
+<Collection("db")>
+Public Class BookingTests
+    Private ReadOnly Today As String = Format(Date.Today, "yyyyMMdd")
+
+    Public Sub New()
+        TestDb.Connect()
+    End Sub
+
+    Private Shared Function Open() As frmJupsu
+        For Each f In Application.OpenForms.OfType(Of frmJupsu).ToList()
+            f.Close()
+        Next
+        Call New clsEMRJupsu().JupsuStart(myCon, WSREC, WKSREC, New userRecord With {.ID = "admin"}, BasePath)
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of frmJupsu).First()
+    End Function
+
+    Private Shared Sub Raise(target As Object, handler As String, e As EventArgs)
+        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {target, e})
+    End Sub
+
+    Private Shared Function Exec(sql As String, ParamArray args() As Object) As Long
+        Using cmd As New MySqlCommand(sql, myCon)
+            For i = 0 To args.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, args(i))
+            Next
+            cmd.ExecuteNonQuery()
+            Return cmd.LastInsertedId
+        End Using
+    End Function
+
+    Private Shared Function Value(sql As String, ParamArray args() As Object) As String
+        Using cmd As New MySqlCommand(sql, myCon)
+            For i = 0 To args.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, args(i))
+            Next
+            Return cmd.ExecuteScalar() & ""
+        End Using
+    End Function
+
+    ' A saved patient with an insurance row (type 04), as the reception window makes one.
+    Private Shared Function NewPatient(w As frmJupsu, name As String, jumin As String, Optional tel As String = "") As String
+        w.btnNewChart_Click(w.btnNewChart, EventArgs.Empty)
+        w.txtSuname.Text = name
+        w.txtJumin.Text = jumin
+        w.txtTel.Text = tel
+        Raise(w, "btnSave_Click", EventArgs.Empty)
+        Exec("INSERT INTO bh (bh_chart, bh_chymd, bh_yuhyung, bh_kwange) VALUES (@p0, '20240101', '04', '1')", w.txtChartNum.Text)
+        Return w.txtChartNum.Text
+    End Function
+
+    Private Function Book(chart As String, name As String, gubun As String, time As String, Optional sayu As String = "") As Integer
+        Return Exec("INSERT INTO yk (yk_gubun, yk_chart, yk_suname, yk_ykymd, yk_yktime, yk_jinchal, yk_sayu, yk_yuhyung, yk_dc, yk_check) " &
+                    "VALUES (@p0, @p1, @p2, @p3, @p4, '01', @p5, '04', '0', '0')", gubun, chart, name, Today, time, sayu)
+    End Function
+
+    Private Shared Function RowOf(sheet As FarPoint.Win.Spread.SheetView, auto As Integer) As Integer
+        For r = 0 To sheet.RowCount - 1
+            If Val(sheet.Cells(r, sheet.Columns("auto").Index).Text) = auto Then Return r
+        Next
+        Return -1
+    End Function
+
+    <Fact>
+    Public Sub BookingList_PutsEachKindOnItsSheet()
+        Using d As New Dialogs
+            Dim w = Open()
+            Dim chart = NewPatient(w, "Yk List" & Now.Ticks, "8001011234567")
+            Dim clinic = Book(chart, "Yk List", "2", "2359"), surgery = Book(chart, "Yk List", "4", "2359"),
+                checkup = Book(chart, "Yk List", "5", "2359"), first = Book("", "Yk First", "2", "2359")
+            Dim k = w._frmSprKicho
+            k.YeyakListLoad(2) : k.YeyakListLoad(3) : k.YeyakListLoad(4)
+            Dim s = k.sprKicho.Sheets
+            Assert.True(RowOf(s(2), clinic) >= 0 AndAlso RowOf(s(3), surgery) >= 0 AndAlso RowOf(s(4), checkup) >= 0)
+            Assert.Equal(-1, RowOf(s(2), surgery))
+            Assert.Equal("O", s(2).Cells(RowOf(s(2), first), s(2).Columns("초진").Index).Text)
+            Assert.Equal("23:59", s(2).Cells(RowOf(s(2), clinic), s(2).Columns("예약시간").Index).Text)
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReceivingABooking_PutsThePatientOnTheWaitingList()
+        Using d As New Dialogs
+            Dim w = Open()
+            Dim chart = NewPatient(w, "Yk Receive", "8102021234567")
+            Dim auto = Book(chart, "Yk Receive", "2", "2359")
+            Dim k = w._frmSprKicho
+            k.YeyakListLoad(2)
+            k.sprKicho.ActiveSheetIndex = 2
+            k.sprKicho.Sheets(2).SetActiveCell(RowOf(k.sprKicho.Sheets(2), auto), 0)
+            Raise(k, "mnuYJup_Click", EventArgs.Empty)
+            Assert.Equal("01", Value("SELECT jd_jinchal FROM jd WHERE jd_chart = @p0 AND jd_ymd = @p1", chart, Today))
+            Assert.Equal("1", Value("SELECT yk_check FROM yk WHERE yk_auto = @p0", auto))
+            k.YeyakListLoad(2)
+            Assert.Equal(-1, RowOf(k.sprKicho.Sheets(2), auto))
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DueBookings_AreReceivedWhenTheListLoads()
+        Using d As New Dialogs
+            Dim w = Open()
+            Dim chart = NewPatient(w, "Yk Due", "8203031234567"), later = NewPatient(w, "Yk Later", "8203031234568")
+            Dim due = Book(chart, "Yk Due", "2", "0000"), notDue = Book(later, "Yk Later", "2", "2359")
+            w._frmSprKicho.YeyakListLoad(2)
+            Assert.Equal("1", Value("SELECT yk_check FROM yk WHERE yk_auto = @p0", due))
+            Assert.Equal("1", Value("SELECT COUNT(*) FROM jd WHERE jd_chart = @p0 AND jd_ymd = @p1", chart, Today))
+            Assert.Equal("0", Value("SELECT yk_check FROM yk WHERE yk_auto = @p0", notDue))
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CancellingABooking_MarksItCancelledAndLogsIt()
+        Using d As New Dialogs
+            Dim w = Open()
+            Dim chart = NewPatient(w, "Yk Cancel", "8304041234567")
+            Dim auto = Book(chart, "Yk Cancel", "4", "2359")
+            Dim k = w._frmSprKicho
+            k.YeyakListLoad(3)
+            k.sprKicho.ActiveSheetIndex = 3
+            k.sprKicho.Sheets(3).SetActiveCell(RowOf(k.sprKicho.Sheets(3), auto), 0)
+            Raise(k, "mnuYCan_Click", EventArgs.Empty)
+            Assert.Equal("1", Value("SELECT yk_dc FROM yk WHERE yk_auto = @p0", auto))
+            Assert.Equal("admin", Value("SELECT yk_canceluser FROM yk WHERE yk_auto = @p0", auto))
+            Assert.Equal("1", Value("SELECT COUNT(*) FROM yklog WHERE yk_auto = @p0", auto))
+            Assert.Equal(-1, RowOf(k.sprKicho.Sheets(3), auto))
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BookingFromTheReceptionWindow_WritesAnOpenBooking()
+        Using d As New Dialogs
+            Dim w = Open()
+            Dim chart = NewPatient(w, "Yk New", "8506061234567")
+            ' clsWonmu asks for the date, time and reason in its own small form.
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Text.StartsWith("예약")).ToList()
+                                       f.Controls.OfType(Of TextBox)().ElementAt(1).Text = "2358"
+                                       f.DialogResult = DialogResult.OK
+                                   Next
+                               End Sub
+            t.Start()
+            ' The host keeps the reflection-loaded libraries beside it; here they are where the build puts them.
+            Dim keep = BasePath, cfg = New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory).Parent.Name
+            BasePath = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../lib/pelnodexWonmu/bin", cfg, "net48"))
+            Try
+                w.YeyakInsert(chart, "04", Today, "Yk New", "8506061234567", "02 이소아")
+            Finally
+                BasePath = keep
+                t.Dispose()
+            End Try
+            Dim yk = My_SELECT(myCon, "SELECT yk_auto, yk_jinchal, yk_yktime, yk_dc, yk_check FROM yk WHERE yk_chart = '" & chart & "'").Rows(0)
+            Assert.Equal({"02", "2358", "0", "0"}, {yk("yk_jinchal"), yk("yk_yktime"), yk("yk_dc"), yk("yk_check")})
+            Assert.True(RowOf(w._frmSprKicho.sprKicho.Sheets(2), yk("yk_auto")) >= 0)
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DoubleClickOnABooking_LoadsThePatientForReception()
+        Using d As New Dialogs
+            Dim w = Open()
+            Dim chart = NewPatient(w, "Yk Click", "8607071234567")
+            Dim auto = Book(chart, "Yk Click", "2", "2359", "checkup"), first = Book("", "Yk Firstvisit", "2", "2359")
+            w.btnNewChart_Click(w.btnNewChart, EventArgs.Empty)
+            Dim k = w._frmSprKicho
+            k.YeyakListLoad(2)
+            k.sprKicho.ActiveSheetIndex = 2
+            Dim click = Sub(row As Integer) Raise(k, "sprKicho_CellDoubleClick",
+                                                  New FarPoint.Win.Spread.CellClickEventArgs(Nothing, row, 1, 0, 0, MouseButtons.Left, False, False))
+            click(RowOf(k.sprKicho.Sheets(2), auto))
+            Assert.Equal({chart, "checkup", auto.ToString}, {w.txtChartNum.Text, w.txtNewon.Text, w.lblykAuto.Text})
+            ' Loading the patient turns the panel to the measurements; the user comes back to the bookings.
+            k.sprKicho.ActiveSheetIndex = 2
+            click(RowOf(k.sprKicho.Sheets(2), first))
+            Assert.NotEqual(chart, w.txtChartNum.Text)
+            Assert.Equal({"Yk Firstvisit", first.ToString}, {w.txtSuname.Text, w.lblykAuto.Text})
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BasicMeasurements_AreSavedWithTheReceptionAndDeleted()
+        Using d As New Dialogs
+            Dim w = Open()
+            Dim chart = NewPatient(w, "Kc Patient", "8708081234567")
+            w.LinkChartSelect(chart)
+            Dim sheet = w._frmSprKicho.sprKicho.Sheets(0)
+            sheet.Cells(0, 2).Text = "120"
+            Raise(w, "btnJupsu_Click", EventArgs.Empty)
+            Assert.Equal("120", Value("SELECT kc_kc1 FROM kc WHERE kc_chart = @p0", chart))
+            w.LinkChartSelect(chart)
+            Assert.Equal("120", sheet.Cells(1, 2).Text)
+            Raise(w._frmSprKicho, "mnuKDelAll_Click", EventArgs.Empty)
+            Assert.Equal("0", Value("SELECT COUNT(*) FROM kc WHERE kc_chart = @p0", chart))
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EligibilityRecords_AreShownAndDeleted()
+        Using d As New Dialogs
+            Dim w = Open()
+            Dim jumin = "88090912" & Format(Now.Ticks Mod 100000, "00000")
+            Dim chart = NewPatient(w, "Ndis Patient", jumin)
+            Exec("DELETE FROM nmsgdis WHERE ndis_jumin = " & Encryptsql(jumin))
+            Exec("INSERT INTO nmsgdis (ndis_jumin, ndis_index, ndis_symd, ndis_eymd, ndis_number) VALUES (" & Encryptsql(jumin) & ", '4', '20240101', '20991231', 'V193')")
+            w.LinkChartSelect(chart)
+            Dim sheet = w._frmSprKicho.sprKicho.Sheets(1)
+            Assert.Equal("V193", sheet.Cells(0, sheet.Columns("등록번호").Index).Text)
+            sheet.SetActiveCell(0, 0)
+            Raise(w._frmSprKicho, "mnuJagukDelete_Click", EventArgs.Empty)
+            Assert.Equal("0", Value("SELECT COUNT(*) FROM nmsgdis WHERE ndis_jumin = " & Encryptsql(jumin)))
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FamilyReception_ReceivesTheTickedMembersInTheMainWindowsRoom()
+        Using d As New Dialogs
+            Dim w = Open()
+            Dim tel = "02-" & Now.Ticks Mod 10000000
+            Dim mother = NewPatient(w, "Fam Mother", "7001012234567", tel), child = NewPatient(w, "Fam Child", "1501013234567", tel)
+            ' No room of their own in the family grid: the main window's room applies.
+            Exec("UPDATE wj SET wj_jinchal = '' WHERE wj_chart IN (@p0, @p1)", mother, child)
+            w.LinkChartSelect(mother)
+            w.cmbJinchal.SelectedIndex = 1
+            Raise(w, "mnuFamily_Click", EventArgs.Empty)
+            Dim f = Application.OpenForms.OfType(Of frmFamily).First()
+            With f.sprF.ActiveSheet
+                Assert.Equal(2, .RowCount)
+                .Cells(0, 0).Value = True : .Cells(1, 0).Value = True
+            End With
+            Raise(f, "btnOk_Click", EventArgs.Empty)
+            For Each c In {mother, child}
+                Assert.Equal("02", Value("SELECT jd_jinchal FROM jd WHERE jd_chart = @p0 AND jd_ymd = @p1", c, Today))
+            Next
+            w.Close()
+        End Using
+    End Sub
+End Class
