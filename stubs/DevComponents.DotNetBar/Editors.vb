@@ -47,6 +47,21 @@ Namespace DevComponents.Editors.DateTimeAdv
         Public Property IsPopupCalendarOpen As Boolean
         Public Property Style As DevComponents.DotNetBar.eDotNetBarStyle
 
+        Public Sub New()
+            MyBase.Format = DateTimePickerFormat.Short
+        End Sub
+
+        ''' <summary>Text sets the value from any date text (e.g. "2026-12-15"), as the library's input does.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                Dim d As Date
+                If Date.TryParse(value, d) Then Me.Value = d
+            End Set
+        End Property
+
         Public Shadows Property Format As eDateTimePickerFormat
             Get
                 Return CType(Array.IndexOf(formats, MyBase.Format), eDateTimePickerFormat)

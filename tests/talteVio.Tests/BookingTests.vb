@@ -153,13 +153,9 @@ Public Class BookingTests
                                    Next
                                End Sub
             t.Start()
-            ' The host keeps the reflection-loaded libraries beside it; here they are where the build puts them.
-            Dim keep = BasePath, cfg = New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory).Parent.Name
-            BasePath = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../lib/pelnodexWonmu/bin", cfg, "net48"))
             Try
                 w.YeyakInsert(chart, "04", Today, "Yk New", "8506061234567", "02 이소아")
             Finally
-                BasePath = keep
                 t.Dispose()
             End Try
             Dim yk = My_SELECT(myCon, "SELECT yk_auto, yk_jinchal, yk_yktime, yk_dc, yk_check FROM yk WHERE yk_chart = '" & chart & "'").Rows(0)

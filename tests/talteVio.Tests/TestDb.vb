@@ -3,7 +3,8 @@ Imports pelnodexModCommon.modCommon
 
 ''' <summary>
 ''' Points the code at the test database that .ci/run builds from db/ (TALTE_DB overrides the connection string):
-''' opens the shared connection and loads the setup, as the host program does.
+''' opens the shared connection and loads the setup, as the host program does (BasePath = the test folder, where the
+''' libraries loaded by file name are copied, as beside the host).
 ''' </summary>
 Public Module TestDb
     Public ReadOnly Property ConnectionString As String
@@ -17,6 +18,6 @@ Public Module TestDb
         If myCon IsNot Nothing AndAlso myCon.State = ConnectionState.Open Then Return
         myCon = New MySqlConnection(ConnectionString)
         myCon.Open()
-        SetupLoad(Path.GetTempPath())
+        SetupLoad()
     End Sub
 End Module
