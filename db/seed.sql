@@ -13,3 +13,8 @@ INSERT IGNORE INTO userauth (ua_id, ua_program, ua_run, ua_insert, ua_update, ua
 -- issue 7 (frmJupsu run): consulting rooms (진료실) for cmbJinchal, the per-room waiting sheets and JinchalSaupSeek.
 INSERT IGNORE INTO doctor (doctor_code, doctor_ymd, doctor_myung, doctor_saup, doctor_kwamok, doctor_jungji) VALUES
   ('01', '20200101', '김내과', '01', '01', ''), ('02', '20200101', '이소아', '01', '11', '');
+
+-- issue 13: the NHIS id and password frmGongDanPw checks (Setup62, Setup63 in su_no '080'), and the screening API key
+-- of site 01 that HsApi sends (the stand-in server in stubs/NhisExamApi accepts any).
+INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES ('00', '062', 'clinic01'), ('00', '080', 'Nhis1234');
+INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('검진실', '검진API인증키1', 'stand-in-key');

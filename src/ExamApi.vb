@@ -138,7 +138,9 @@ Public Class HsApi
         Dim Err As String = ""
         Dim ecRecord = New ExamCheckRecord
         Dim result As New CheckExamResult
-        ecRecord.ExamUrl = "https://sis.nhis.or.kr/openapi/hpte100/provideHccInfo.do"
+        ' suclient.ini [NHIS] ExamApiUrl may name another address of the service.
+        ecRecord.ExamUrl = IniFile_Read(BasePath & "\suclient.ini", "NHIS", "ExamApiUrl")
+        If ecRecord.ExamUrl = "" Then ecRecord.ExamUrl = "https://sis.nhis.or.kr/openapi/hpte100/provideHccInfo.do"
         Err = IsValidArgsCheck(args, ecRecord) '입력값 체크
         ' Validation failures surface as ExamValidException, and the caller must catch it.
         If Err <> "" Then Throw New ExamValidException(Err)

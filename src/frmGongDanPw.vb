@@ -91,28 +91,28 @@ Public Class frmGongDanPw
         Call Me.Dispose()
     End Sub
 
-    Private Sub txtId_GotFocus()
+    Private Sub txtId_GotFocus() Handles txtID.GotFocus
         With txtID
             .SelectionStart = 0
             .SelectionLength = txtID.Text.Length
         End With
     End Sub
 
-    Private Sub txtPw_GotFocus()
+    Private Sub txtPw_GotFocus() Handles txtPw.GotFocus
         With txtPw
             .SelectionStart = 0
             .SelectionLength = Len(txtPw.Text)
         End With
     End Sub
 
-    Private Sub txtNewPw_GotFocus()
+    Private Sub txtNewPw_GotFocus() Handles txtNewPw.GotFocus
         With txtNewPw
             .SelectionStart = 0
             .SelectionLength = Len(txtNewPw.Text)
         End With
     End Sub
 
-    Private Sub txtNewPw1_GotFocus()
+    Private Sub txtNewPw1_GotFocus() Handles txtNewPw1.GotFocus
         With txtNewPw1
             .SelectionStart = 0
             .SelectionLength = Len(txtNewPw1.Text)

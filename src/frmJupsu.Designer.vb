@@ -194,6 +194,8 @@ Partial Class frmJupsu
         Me.mnuDaegiSd = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuDaegiJsd = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuGongDanPw = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuJagyok = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuExamCheck = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuJupCapSet = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuBohumAdd = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuBohumDel = New DevComponents.DotNetBar.ButtonItem()
@@ -1652,7 +1654,7 @@ Partial Class frmJupsu
         'Bar1
         '
         Me.Bar1.Dock = System.Windows.Forms.DockStyle.Top
-        Me.Bar1.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.mnuFamily, Me.mnuJupHis, Me.mnuYuhyung, Me.mnuAlertList3, Me.mnuVaccineYeyak, Me.mnuPIInformation, Me.mnuPIFormList, Me.mnuWjLogList, Me.mnuPatientCheckList, Me.mnuQRScan, Me.mnuDaegiSd, Me.mnuDaegiJsd, Me.mnuGongDanPw, Me.mnuJupCapSet})
+        Me.Bar1.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.mnuFamily, Me.mnuJupHis, Me.mnuYuhyung, Me.mnuAlertList3, Me.mnuVaccineYeyak, Me.mnuPIInformation, Me.mnuPIFormList, Me.mnuWjLogList, Me.mnuPatientCheckList, Me.mnuQRScan, Me.mnuDaegiSd, Me.mnuDaegiJsd, Me.mnuGongDanPw, Me.mnuJagyok, Me.mnuExamCheck, Me.mnuJupCapSet})
         Me.Bar1.Location = New System.Drawing.Point(0, 0)
         Me.Bar1.Name = "Bar1"
         Me.Bar1.Size = New System.Drawing.Size(1900, 26)
@@ -1724,6 +1726,16 @@ Partial Class frmJupsu
         '
         Me.mnuGongDanPw.Name = "mnuGongDanPw"
         Me.mnuGongDanPw.Text = "공단비밀번호"
+        '
+        'mnuJagyok
+        '
+        Me.mnuJagyok.Name = "mnuJagyok"
+        Me.mnuJagyok.Text = "자격조회"
+        '
+        'mnuExamCheck
+        '
+        Me.mnuExamCheck.Name = "mnuExamCheck"
+        Me.mnuExamCheck.Text = "검진조회"
         '
         'mnuJupCapSet
         '
@@ -2000,6 +2012,8 @@ Partial Class frmJupsu
     Public WithEvents mnuDaegiSd As DevComponents.DotNetBar.ButtonItem
     Public WithEvents mnuDaegiJsd As DevComponents.DotNetBar.ButtonItem
     Public WithEvents mnuGongDanPw As DevComponents.DotNetBar.ButtonItem
+    Public WithEvents mnuJagyok As DevComponents.DotNetBar.ButtonItem
+    Public WithEvents mnuExamCheck As DevComponents.DotNetBar.ButtonItem
     Public WithEvents mnuJupCapSet As DevComponents.DotNetBar.ButtonItem
     Public WithEvents mnuBohumAdd As DevComponents.DotNetBar.ButtonItem
     Public WithEvents mnuBohumDel As DevComponents.DotNetBar.ButtonItem

@@ -684,6 +684,18 @@ Public Class frmJupsu
             If chkDdocdoc.Checked Then ddid = lblDdocdocJupsuid.Text : ddnonftf = lblddNonftf.Text
         End If
 
+        ' 의료급여 needs today's eligibility reply (asked when none); insured patients are held to their latest reply.
+        If IsNumeric(saup) AndAlso (Yuhyung = "05" OrElse Yuhyung = "04") Then
+            Dim cs As String = CSuname, eg As String = "", em As String = ""
+            If Not If(Yuhyung = "05", modEMRJupsu.Message2Read(ymd, Jumin, saup, Jinchal, Yuhyung, cs, eg, em),
+                      modEMRJupsu.Message2ReadRestrict(ymd, Jumin, saup, Jinchal, Yuhyung, CSuname, gongsang, eg, em)) Then
+                If eg <> "Y" Then Msg(em, MessageBoxButtons.OK, 1, "") : Return False
+                If Interactive AndAlso Msg(em & If(em.Contains("접수하시겠습니까"), "", vbCrLf & "그래도 접수하시겠습니까?"), MessageBoxButtons.YesNo, 2, "") <> DialogResult.Yes Then Return False
+            ElseIf em <> "" AndAlso Interactive Then
+                Msg(em, MessageBoxButtons.OK, 1, "")
+            End If
+        End If
+
         Dim jdAuto = Exe("INSERT INTO jd (jd_ymd, jd_time, jd_chart, jd_jinchal, jd_saup, jd_check, jd_suname, jd_jumin, jd_sex, jd_nai, jd_boryu, jd_yuhyung, " &
                          " jd_chymd, jd_sayu, jd_username, jd_er, jd_chojae, jd_gongsang, jd_yewe, jd_etc1, jd_etc2, jd_etc3, jd_etc4, jd_etc8, jd_etc14, jd_etc15, " &
                          " jd_ddnonftf, jd_indate) VALUES (@p0, @p1, @p2, @p3, @p4, '0', @p5, " & Encryptsql(Jumin) & ", @p6, @p7, '0', @p8, @p9, @p10, @p11, @p12, " &
@@ -722,10 +734,42 @@ Public Class frmJupsu
         If _frmSprKicho IsNot Nothing Then _frmSprKicho.nMsgdisplay()
     End Function
 
-    ''' <summary>NHIS eligibility query; needs no window state (careSupply). No NHIS link here yet: not qualified.</summary>
+    ''' <summary>
+    ''' NHIS eligibility query to the service named in suclient.ini [NHIS] QualifyUrl; needs no window state (careSupply).
+    ''' The reply goes to nmessage2 (Message2Read) and nmsgdis (자격확인내역). True when the person is insured and has not
+    ''' lost coverage. A newborn (Baby) without a resident number is looked up under the mother's. Flag: no messages.
+    ''' </summary>
     Function qualifySeek(Jumin As String, Suname As String, Saup As String, yoyangKiho As String, Ymd As String, Jinchal As String, Baby As String,
                          motherJumin As String, motherName As String, Flag As Boolean, s1 As String, s2 As String, s3 As String) As Boolean
-        Return False
+        Dim url As String = IniFile_Read(BasePath & "\suclient.ini", "NHIS", "QualifyUrl")
+        Jumin = Replace(Trim(Jumin), "-", "") & ""
+        If Trim(Baby) <> "" AndAlso Jumin.Length <> 13 Then Jumin = Replace(Trim(motherJumin), "-", "") : Suname = Trim(motherName)
+        Dim p As XElement
+        Try
+            Using c As New Net.WebClient
+                p = XElement.Parse(System.Text.Encoding.UTF8.GetString(c.UploadValues(url, New Specialized.NameValueCollection From {
+                    {"jumin", Jumin}, {"name", Trim(Suname)}, {"ymd", Ymd}, {"yoyangkiho", yoyangKiho}})))
+            End Using
+        Catch ex As Exception
+            If Not Flag Then Msg("자격조회를 할 수 없습니다." & vbCrLf & ex.Message, MessageBoxButtons.OK, 1, "")
+            Return False
+        End Try
+        If p.@found <> "Y" Then
+            If Not Flag Then Msg(Suname & "님은 자격조회 대상자가 아닙니다.", MessageBoxButtons.OK, 1, "")
+            Return False
+        End If
+        Exe("DELETE FROM nmessage2 WHERE msg2_ymd = @p0 AND msg2_jumin = " & Encryptsql(Jumin) & " AND msg2_saup = @p1", Ymd, Saup)
+        Exe("INSERT INTO nmessage2 (msg2_ymd, msg2_jumin, msg2_saup, msg2_yuhyung, msg2_suname, msg2_jinchal, msg2_dprtyn, msg2_resymd, msg2_specialcode, " &
+            " msg2_ykiho1, msg2_ykiho2, msg2_requestyn, msg2_etc3, msg2_etc5, msg2_etc11, msg2_etc17, msg2_etc40) VALUES (@p0, " & Encryptsql(Jumin) &
+            ", @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @p14, @p15)", Ymd, Saup, p.@yuhyung & "", Trim(Suname), Jinchal,
+            p.@dprtyn & "", p.@resymd & "", p.@specialcode & "", p.@ykiho1 & "", p.@ykiho2 & "", p.@requestyn & "", p.@etc3 & "", p.@etc5 & "", p.@etc11 & "", p.@etc17 & "", p.@etc40 & "")
+        For Each d In p.Elements("DIS")
+            Exe("REPLACE INTO nmsgdis (ndis_jumin, ndis_index, ndis_symd, ndis_eymd, ndis_specialkiho, ndis_gongsang, ndis_jongbl, ndis_number, ndis_skcode1, ndis_skcode2) " &
+                " VALUES (" & Encryptsql(Jumin) & ", @p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8)", d.@index & "", d.@symd & "", d.@eymd & "", d.@specialkiho & "",
+                d.@gongsang & "", d.@jongbl & "", d.@number & "", d.@skcode1 & "", d.@skcode2 & "")
+        Next
+        qualifySeek = Not {"01", "03", "04", "05"}.Contains(p.@etc17 & "") AndAlso (p.@resymd & "" = "" OrElse p.@resymd > Ymd)
+        If Not Flag Then Msg(Suname & "님은 " & If(qualifySeek, "자격이 확인되었습니다.", "자격을 상실하였습니다."), MessageBoxButtons.OK, 1, "")
     End Function
 
     ''' <summary>Outpatient booking from a payment row (frmSprSd).</summary>
@@ -872,6 +916,27 @@ Public Class frmJupsu
 
     Private Sub mnuGongDanPw_Click(sender As Object, e As EventArgs) Handles mnuGongDanPw.Click
         Dim f As New frmGongDanPw
+        f.ShowDialog()
+    End Sub
+
+    Private Sub mnuJagyok_Click(sender As Object, e As EventArgs) Handles mnuJagyok.Click
+        If PatientShown() Then JagyokSeek()
+    End Sub
+
+    ''' <summary>검진대상자 조회 of the patient shown; the items picked in frmExamCheck2 go to sprGumjin.</summary>
+    Private Async Sub mnuExamCheck_Click(sender As Object, e As EventArgs) Handles mnuExamCheck.Click
+        If Not PatientShown() Then Exit Sub
+        Dim ymd As String = ""
+        JupYmd(ymd)
+        Dim args As New CheckExamArgs With {.Jinchal = CodeOf(cmbJinchal), .Jumin = Replace(txtJumin.Text, "-", ""), .Ymd = ymd, .Suname = Trim(txtSuname.Text)}
+        Dim r As CheckExamResult
+        Try
+            r = Await HsApi.FetchCheckExam(args)
+        Catch ex As Exception
+            Msg(ex.Message, MessageBoxButtons.OK, 1, "")
+            Exit Sub
+        End Try
+        Dim f As New frmExamCheck2(r.ServiceType, r.InjukDataList, r.GumjinDataList, r.SugumDataList, Me, "접수실", 0, args)
         f.ShowDialog()
     End Sub
 
