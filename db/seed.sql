@@ -18,3 +18,7 @@ INSERT IGNORE INTO doctor (doctor_code, doctor_ymd, doctor_myung, doctor_saup, d
 -- of site 01 that HsApi sends (the stand-in server in stubs/NhisExamApi accepts any).
 INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES ('00', '062', 'clinic01'), ('00', '080', 'Nhis1234');
 INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('검진실', '검진API인증키1', 'stand-in-key');
+
+-- issue 8: names of the insurance types (CodeMyungSeek "유형") that the waiting list shows in its 유형 column.
+INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES
+  ('유형', '04', '보험'), ('유형', '05', '의료급여'), ('유형', '06', '일반'), ('유형', '07', '자보'), ('유형', '08', '산재'), ('유형', '09', '100%');

@@ -72,10 +72,12 @@ Public Class WaitingListTests
     <Fact>
     Public Sub WaitingList_ShowsTheReception_OnItsRoomSheet_WithCounts_AndHeaderSearch()
         Using dl As New Dialogs
+            Exec("INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('유형', '04', '보험')")
             Dim w = Open("admin"), d = w._frmSprDaegi
             Dim chart = Receive(w, "02", "cough")
             Dim s0 = d.sprDaegi.Sheets(0), r = RowOf(s0, chart)
             Assert.Equal("cough", s0.Cells(r, s0.Columns("내원사유").Index).Text)
+            Assert.Equal("보험", s0.Cells(r, s0.Columns("유형").Index).Text)
             Dim waiting = My_SELECT(myCon, "SELECT COUNT(*) FROM jd WHERE jd_ymd = '" & Today & "' AND jd_check IN ('0','6') AND jd_boryu <> '1' AND IFNULL(jd_etc7,'') <> '1'").Rows(0)(0)
             Assert.Equal(waiting & " 명", w.lblJupWe.Text)
 
