@@ -13,3 +13,7 @@ INSERT IGNORE INTO userauth (ua_id, ua_program, ua_run, ua_insert, ua_update, ua
 -- issue 7 (frmJupsu run): consulting rooms (진료실) for cmbJinchal, the per-room waiting sheets and JinchalSaupSeek.
 INSERT IGNORE INTO doctor (doctor_code, doctor_ymd, doctor_myung, doctor_saup, doctor_kwamok, doctor_jungji) VALUES
   ('01', '20200101', '김내과', '01', '01', ''), ('02', '20200101', '이소아', '01', '11', '');
+
+-- issue 10 (payment panel): the names of the insurance types (유형) that the payment lists show (CodeMyungSeek).
+INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES
+  ('유형', '04', '보험'), ('유형', '05', '의료급여'), ('유형', '06', '일반'), ('유형', '07', '자보'), ('유형', '08', '산재'), ('유형', '09', '100%');

@@ -758,7 +758,8 @@ Public Class frmJupsu
     End Sub
 
     Function restKumakSeek(Chart As String) As String
-        Return ""
+        ' What the chart's inpatient bills still waiting in sd (weibgu 1, not paid) come to.
+        Return Sel("SELECT IFNULL(SUM(sd_sunapkumak), 0) FROM sd WHERE sd_chart = @p0 AND sd_weibgu = '1' AND sd_sunapchk <> '1'", Chart).Rows(0)(0) & ""
     End Function
 
     ''' <summary>An unknown 사업장기호 can be registered in jh with the type on screen.</summary>

@@ -183,6 +183,17 @@ Partial Public Class frmSprSd
         End With
     End Sub
 
+    ''' <summary>A double-click on a visit row loads that patient into the reception form, as 환자정보보기 does.</summary>
+    Private Sub sprSd_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprSd.CellDoubleClick
+        If e.ColumnHeader OrElse e.RowHeader OrElse e.Row < 0 Then Exit Sub
+        With sprSd.ActiveSheet
+            If Trim(.Cells(e.Row, .Columns("차트번호").Index).Text) = "" Then Exit Sub
+            .SetActiveCell(e.Row, e.Column)
+        End With
+        e.Cancel = True
+        mnuPinfo_Click(mnuPinfo, EventArgs.Empty)
+    End Sub
+
     Private Sub cmdChange_Click(sender As Object, e As EventArgs) Handles cmdChange.Click
         Dim Sabun As String = ""
         Dim JS As String = ""

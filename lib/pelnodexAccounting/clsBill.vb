@@ -12,8 +12,8 @@ Namespace pelnodexAccounting
 
         ''' <summary>
         ''' Changes how a payment (row snAuto of sn&lt;yyyy&gt; of snymd) was paid: cash, card, cash
-        ''' receipt, discount and unpaid amounts with their reasons. The paid parts must add up to the
-        ''' patient's share.
+        ''' receipt, discount and unpaid amounts with their reasons. The paid parts (the payment list adds cash, card
+        ''' and cash receipt apart) must add up to the patient's share.
         ''' </summary>
         Public Sub SunapChangModule(con As MySqlConnection, ws As Object, wks As Object, usr As Object, saup As String, weibgu As String, chart As String,
                                     yuhyung As String, jinchal As String, snymd As String, snAuto As Double, hanbang As Boolean, basePath As String)
@@ -29,14 +29,18 @@ Namespace pelnodexAccounting
             End If
             Dim r As DataRow = dt.Rows(0)
             Dim bonin As Long = CLng(Val(r("sn_boninkumak") & ""))
+            ' Each entry of a split payment (same sn_num1) carries the whole share; the other entries count towards it.
+            Dim others As Long = CLng(Val(Sel(con, db, $"SELECT IFNULL(SUM(sn_cash + sn_card + sn_cashyongkumak + sn_dckumak + sn_misukumak), 0) FROM {table} " &
+                "WHERE sn_saup = @p0 AND sn_weibgu = @p1 AND sn_chart = @p2 AND sn_ymd = @p3 AND sn_num1 = @p4 AND sn_auto <> @p5",
+                r("sn_saup"), r("sn_weibgu"), r("sn_chart"), r("sn_ymd"), r("sn_num1"), r("sn_auto")).Rows(0)(0) & ""))
             Dim v As String() = {r("sn_cash") & "", r("sn_card") & "", r("sn_cashyongkumak") & "", r("sn_dckumak") & "", r("sn_dcsayu") & "", r("sn_misukumak") & "", r("sn_misusayu") & ""}
             Do
                 v = Ask($"수납내역변경  {chart} {r("sn_suname")}  본인부담 {Won(bonin)}",
                         "현금=" & v(0), "카드=" & v(1), "현금영수증=" & v(2), "할인금액=" & v(3), "할인사유=" & v(4), "미수금액=" & v(5), "미수사유=" & v(6))
                 If v Is Nothing Then Return
-                Dim paid As Long = CLng(Val(v(0)) + Val(v(1)) + Val(v(3)) + Val(v(5)))
+                Dim paid As Long = others + CLng(Val(v(0)) + Val(v(1)) + Val(v(2)) + Val(v(3)) + Val(v(5)))
                 If paid = bonin Then Exit Do
-                MessageBox.Show($"현금 + 카드 + 할인 + 미수 = {Won(paid)} 이 본인부담 {Won(bonin)} 과 다릅니다.", "수납내역변경")
+                MessageBox.Show($"현금 + 카드 + 현금영수증 + 할인 + 미수{If(others > 0, $" (분할수납 {Won(others)} 포함)", "")} = {Won(paid)} 이 본인부담 {Won(bonin)} 과 다릅니다.", "수납내역변경")
             Loop
             Exec(con, db, $"UPDATE {table} SET sn_cash = @p0, sn_card = @p1, sn_cashyongkumak = @p2, sn_dckumak = @p3, sn_dcsayu = @p4, sn_misukumak = @p5, sn_misusayu = @p6, sn_username = @p7 WHERE sn_auto = @p8",
                  CLng(Val(v(0))), CLng(Val(v(1))), CLng(Val(v(2))), CLng(Val(v(3))), v(4), CLng(Val(v(5))), v(6), usr.ID & "", CLng(r("sn_auto")))
