@@ -8,21 +8,12 @@ Imports pelnodexVarSetup.clsVarSetup
 ''' </summary>
 <Collection("db")>
 Public Class PaymentTests
-    Implements IDisposable
     Private ReadOnly today As String = Format(Date.Today, "yyyyMMdd")
-    Private ReadOnly basePathBefore As String
 
     Public Sub New()
         TestDb.Connect()
-        ' DllReflection loads clsBill, clsChPrint and clsWonmu from BasePath; they sit beside the tests.
-        basePathBefore = BasePath
-        BasePath = AppDomain.CurrentDomain.BaseDirectory
         My_EXECUTE(myCon, $"CREATE TABLE IF NOT EXISTS sn{Left(today, 4)} LIKE tpl_sn")
         My_EXECUTE(myCon, $"CREATE TABLE IF NOT EXISTS {WSREC.JinryoDir}01.kb{Left(today, 6)} LIKE {WSREC.JinryoDir}01.tpl_kb")
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        BasePath = basePathBefore
     End Sub
 
     ''' <summary>
