@@ -14,7 +14,7 @@ INSERT IGNORE INTO userauth (ua_id, ua_program, ua_run, ua_insert, ua_update, ua
 INSERT IGNORE INTO doctor (doctor_code, doctor_ymd, doctor_myung, doctor_saup, doctor_kwamok, doctor_jungji) VALUES
   ('01', '20200101', '김내과', '01', '01', ''), ('02', '20200101', '이소아', '01', '11', '');
 
--- issue 10 (payment panel): the names of the insurance types (유형) that the payment lists show (CodeMyungSeek).
+-- the names of the insurance types (유형, CodeMyungSeek) that the waiting and payment lists show.
 INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES
   ('유형', '04', '보험'), ('유형', '05', '의료급여'), ('유형', '06', '일반'), ('유형', '07', '자보'), ('유형', '08', '산재'), ('유형', '09', '100%');
 
@@ -23,6 +23,3 @@ INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES
 INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES ('00', '062', 'clinic01'), ('00', '080', 'Nhis1234');
 INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('검진실', '검진API인증키1', 'stand-in-key');
 
--- issue 8: names of the insurance types (CodeMyungSeek "유형") that the waiting list shows in its 유형 column.
-INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES
-  ('유형', '04', '보험'), ('유형', '05', '의료급여'), ('유형', '06', '일반'), ('유형', '07', '자보'), ('유형', '08', '산재'), ('유형', '09', '100%');
