@@ -331,7 +331,7 @@ Public Class frmDaegiP
         strSymd = Replace(dtpSymd.Text, "-", "")
         strEymd = Replace(dtpEymd.Text, "-", "")
 
-        strSQL = " SELECT * FROM jd "
+        strSQL = " SELECT * FROM jd LEFT JOIN wj ON wj_chart = jd_chart "
         strSQL = strSQL & " WHERE jd_ymd >= '" & strSymd & "'   "
         strSQL = strSQL & " AND jd_ymd <= '" & strEymd & "'   "
         If Me.OptYes.CheckState = 1 Then

@@ -290,4 +290,36 @@ Public Class PaymentTests
             w.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub WaitingListPrint_ListsTheDaysReceptions_AndTheWardModeFiltersBySex()
+        Using d As New Dialogs
+            Dim w = Open()
+            Dim charts As New List(Of String)
+            For Each jumin In {"8202022234567", "8202021234567"}
+                w.btnNewChart_Click(w.btnNewChart, EventArgs.Empty)
+                w.txtSuname.Text = "Print" & jumin.Substring(6, 1)
+                w.txtJumin.Text = jumin
+                Raise(w, "btnJupsu_Click", w, EventArgs.Empty)
+                charts.Add(My_SELECT(myCon, "SELECT MAX(jd_chart) FROM jd").Rows(0)(0).ToString)
+            Next
+            ' The host's 접수 list (clsEMRJupsu.DaegiP).
+            Call New clsEMRJupsu().DaegiP(myCon, WSREC, WKSREC, New userRecord With {.ID = "admin"}, BasePath)
+            Dim p = Application.OpenForms.OfType(Of frmDaegiP).Last()
+            Raise(p, "btnStart_Click", p, EventArgs.Empty)
+            Dim listed = Function(sheet As Integer, col As Integer) Enumerable.Range(0, p.sprJd.Sheets(sheet).RowCount).Select(Function(r) p.sprJd.Sheets(sheet).Cells(r, col).Text).ToList()
+            Assert.Contains(charts(0), listed(0, 3))
+            Assert.Contains(charts(1), listed(0, 3))
+            p.Close()
+            ' The 접수대기 list opened from the main window, women only.
+            Raise(w, "mnuDaegiJsd_Click", w, EventArgs.Empty)
+            p = Application.OpenForms.OfType(Of frmDaegiP).Last()
+            p.OptF.Checked = True
+            Raise(p, "btnStart_Click", p, EventArgs.Empty)
+            Assert.Contains(charts(0), listed(2, 4))
+            Assert.DoesNotContain(charts(1), listed(2, 4))
+            p.Close()
+            w.Close()
+        End Using
+    End Sub
 End Class

@@ -15,6 +15,9 @@ Public Module TestDb
     End Property
 
     Public Sub Connect()
+        ' The host runs the plug-in in ko-KR: the code relies on dates printing as yyyy-MM-dd.
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("ko-KR")
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
         If myCon IsNot Nothing AndAlso myCon.State = ConnectionState.Open Then Return
         myCon = New MySqlConnection(ConnectionString)
         myCon.Open()
