@@ -509,6 +509,8 @@ CREATE TABLE IF NOT EXISTS ilbanform (
   form_etc5 VARCHAR(100) NOT NULL DEFAULT '',
   PRIMARY KEY (form_gubun, form_code, form_dup)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+-- frmPIInformation.2.vb baseFormLoad spells it ilbanForm, and table names are case-sensitive here
+CREATE OR REPLACE VIEW ilbanForm AS SELECT * FROM ilbanform;
 
 -- identity-check list (본인확인). pcl_exception 4 flag chars
 CREATE TABLE IF NOT EXISTS patientchecklist (

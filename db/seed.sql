@@ -13,3 +13,15 @@ INSERT IGNORE INTO userauth (ua_id, ua_program, ua_run, ua_insert, ua_update, ua
 -- issue 7 (frmJupsu run): consulting rooms (진료실) for cmbJinchal, the per-room waiting sheets and JinchalSaupSeek.
 INSERT IGNORE INTO doctor (doctor_code, doctor_ymd, doctor_myung, doctor_saup, doctor_kwamok, doctor_jungji) VALUES
   ('01', '20200101', '김내과', '01', '01', ''), ('02', '20200101', '이소아', '01', '11', '');
+
+-- issue 12: the consent template (ilbanform gubun 100, code 0000000001, version 1) as the designer frmPIFormMake saves it:
+-- form_form the sheet in the Spread stand-in's file format, form_xml the CS* fields at their cells.
+INSERT IGNORE INTO ilbanform (form_gubun, form_code, form_myung, form_dup, form_symd, form_form, form_xml, form_inuser) VALUES ('100', '0000000001', '개인정보 동의', 1, '20200101',
+'<Spread active="0"><Sheet name="Sheet1" rows="11" cols="6" hdrRows="1" rhCols="1" colHdr="false" rowHdr="false" protect="false" mode="0" visible="true" rowH="26" colW="110" hgrid="0" vgrid="0" gridColor="-2894893" gray="-1">
+<Row i="1" h="40" visible="true" pageBreak="false"/><Row i="8" h="80" visible="true" pageBreak="false"/>
+<Cell a="d" r="1" c="1" vt="s" cs="4" font="Gulim|14|1"><V>개인정보 수집·이용 동의서</V></Cell>
+<Cell a="d" r="3" c="1" vt="s"><V>성명</V></Cell><Cell a="d" r="4" c="1" vt="s"><V>개인정보 수집·이용 동의</V></Cell>
+<Cell a="d" r="5" c="1" vt="s"><V>마케팅 활용 동의</V></Cell><Cell a="d" r="6" c="1" vt="s"><V>작성일 (년 월 일)</V></Cell>
+<Cell a="d" r="7" c="1" vt="s"><V>요양기관</V></Cell><Cell a="d" r="8" c="1" vt="s"><V>서명</V></Cell><Cell a="d" r="9" c="1" vt="s"><V>차트번호</V></Cell>
+</Sheet></Spread>',
+'<?xml version="1.0" encoding="ks_c_5601-1987"?><F0000000001><CSPIINFOTEXT1 Name="CSPIINFOTEXT1" Type="TEXT" InputType="TEXT" Value="" Row="3" Col="2" Size="20"/><CSPIINFOCHECK1 Name="CSPIINFOCHECK1" Type="CHECK" InputType="CHECK" Value="" Row="4" Col="2" Size="0"/><CSPIINFOCHECK2 Name="CSPIINFOCHECK2" Type="CHECK" InputType="CHECK" Value="" Row="5" Col="2" Size="0"/><CSCYY Name="CSCYY" Type="TEXT" InputType="TEXT" Value="" Row="6" Col="2" Size="4"/><CSCMM Name="CSCMM" Type="TEXT" InputType="TEXT" Value="" Row="6" Col="3" Size="2"/><CSCDD Name="CSCDD" Type="TEXT" InputType="TEXT" Value="" Row="6" Col="4" Size="2"/><CSHOSNAME Name="CSHOSNAME" Type="LABEL" InputType="LABEL" Value="" Row="7" Col="2" Size="0"/><CSSIGN1 Name="CSSIGN1" Type="IMAGE" InputType="IMAGE" Value="" Row="8" Col="2" Size="0"/><CSCHART Name="CSCHART" Type="TEXT" InputType="TEXT" Value="" Row="9" Col="2" Size="8"/></F0000000001>', 'admin');

@@ -574,6 +574,7 @@ Public Class frmJupsu
 #Region " 접수 "
     Private Sub btnJupsu_Click(sender As Object, e As EventArgs) Handles btnJupsu.Click
         If rJupsu(txtChartNum.Text, txtCSuname.Text, CodeOf(cmbJinchal), txtJumin.Text, "", txtSuname.Text, "") Then
+            PIConsent(False)
             Init(1)
             dtpNow.Text = Format(Date.Today, "yyyyMMdd")
             txtJo.Focus()
@@ -825,12 +826,22 @@ Public Class frmJupsu
     End Sub
 
     Private Sub mnuPIInformation_Click(sender As Object, e As EventArgs) Handles mnuPIInformation.Click
-        If Not PatientShown() Then Exit Sub
+        If PatientShown() Then PIConsent(True)
+    End Sub
+
+    ''' <summary>
+    ''' 개인정보 동의 of the patient shown: inShow opens the latest consent (or a blank form) as a dialog; otherwise
+    ''' (at reception) a blank form opens beside the window only when PIInfoSeek2 finds no consent given.
+    ''' </summary>
+    Sub PIConsent(inShow As Boolean)
         Dim ymd As String = ""
         JupYmd(ymd)
         Dim saup As String = modEMRJupsu.JinchalSaupSeek(CodeOf(cmbJinchal), ymd)
+        Dim kiho As String = WKSREC(Val(saup)).Yoyangno, jumin As String = Replace(txtJumin.Text, "-", "")
+        If Not inShow AndAlso modEMRJupsu.PIInfoSeek2(kiho, jumin) Then Exit Sub
         Dim f As New frmPIInformation(Me)
-        If f.PIInformationLoad(saup, WKSREC(Val(saup)).Yoyangno, Replace(txtJumin.Text, "-", ""), txtSuname.Text, ymd, True, False, txtChartNum.Text) Then f.ShowDialog()
+        If Not f.PIInformationLoad(saup, kiho, jumin, txtSuname.Text, ymd, inShow, False, txtChartNum.Text) Then Exit Sub
+        If inShow Then f.ShowDialog() Else f.Show(Me)
     End Sub
 
     Private Sub mnuPIFormList_Click(sender As Object, e As EventArgs) Handles mnuPIFormList.Click

@@ -179,7 +179,7 @@ Partial Class frmPIFormMake
         Me.btnComboBox.Image = CType(resources.GetObject("btnComboBox.Image"), System.Drawing.Image)
         Me.btnComboBox.Name = "btnComboBox"
         Me.btnComboBox.SymbolSize = 13.0!
-        Me.btnComboBox.Tag = "COMBOBOX"
+        Me.btnComboBox.Tag = "COMBO"
         '
         'btnAttibuteClear
         '

@@ -427,7 +427,7 @@ Partial Public Class frmPIFormMake
     End Function
 
 
-    Private Sub sprForm_Change(sender As Object, e As ChangeEventArgs)
+    Private Sub sprForm_Change(sender As Object, e As ChangeEventArgs) Handles sprForm.Change
         FormChange = True
     End Sub
 

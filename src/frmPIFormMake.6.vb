@@ -203,7 +203,7 @@ Partial Public Class frmPIFormMake
 
 
     End Sub
-    Private Sub btnTextBox_Click(sender As Object, e As EventArgs) Handles btnTextBox.Click, btnTextArea.Click, btnCheckBox.Click, btnImage.Click
+    Private Sub btnTextBox_Click(sender As Object, e As EventArgs) Handles btnTextBox.Click, btnTextArea.Click, btnCheckBox.Click, btnImage.Click, btnComboBox.Click
         ControlInsert(sender.tag)
     End Sub
     Private Sub btnAttibuteClear_Click(sender As Object, e As EventArgs) Handles btnAttibuteClear.Click

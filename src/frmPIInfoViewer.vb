@@ -37,8 +37,11 @@ Public Class frmPIInfoViewer
     '/// </summary>
     Public Function viewerLoad(ByVal sprObj As FarPoint.Win.Spread.FpSpread) As Boolean
 
-        ' sprConsent is WithEvents, so this reassignment moves any Handles wiring to sprObj.
-        sprConsent = sprObj
+        ' The clerk's sheet is copied through a file, so the patient sees the same form.
+        Dim f As String = IO.Path.GetTempFileName()
+        sprObj.Save(f, False)
+        sprConsent.Open(f)
+        IO.File.Delete(f)
 
         Return True
 

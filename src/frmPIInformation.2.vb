@@ -53,6 +53,7 @@ Partial Public Class frmPIInformation
 
     Private Sub frmPIInformation_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         chkUseWebSign.Checked = SettingsBool.접수실_개인정보동의_웹서명
+        If UCase(WSREC.Setup139) = "1" Or Mid(clientSetupRead("0002", "153"), 5, 1) = "1" Then viewerLoad()
     End Sub
 
     Private Sub chkUseWebSign_CheckedChanged(sender As Object, e As EventArgs) Handles chkUseWebSign.CheckedChanged
@@ -100,6 +101,7 @@ Partial Public Class frmPIInformation
 
     Private Sub frmPIInformation_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Me._remoteSign?.WithHold()
+        _frmPIInfoViewer.Close()
     End Sub
 
     Friend Property _frmPIInfoViewer As frmPIInfoViewer

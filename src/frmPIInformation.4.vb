@@ -25,7 +25,7 @@ Partial Public Class frmPIInformation
     End Sub
 
     Private Sub spreadToViewer(Row As Integer, Col As Integer, inText As String)
-
+        If _frmPIInfoViewer.Visible Then _frmPIInfoViewer.sprConsent.ActiveSheet.Cells(Row, Col).Value = inText
     End Sub
 
     Private Sub LoadXmlFile(opiR As PIInformationRecord, xmlFile As String, Optional isBlank As Boolean = False)

@@ -529,8 +529,10 @@ Namespace FarPoint.Win.Spread
             Changed()
         End Sub
 
-        ''' <summary>Designers call this first; the stand-in's sheet is already in its initial state.</summary>
+        ''' <summary>Designers call this first: a sheet of 500 rows and 500 columns, as Spread makes one.</summary>
         Public Sub Reset()
+            Resize(ColList, 500, Function() New Column(Me, ColList))
+            Resize(RowList, 500, Function() New Row(Me, RowList))
         End Sub
 
         Public Property SheetName As String = "Sheet1"
