@@ -25,3 +25,13 @@ INSERT IGNORE INTO ilbanform (form_gubun, form_code, form_myung, form_dup, form_
 <Cell a="d" r="7" c="1" vt="s"><V>요양기관</V></Cell><Cell a="d" r="8" c="1" vt="s"><V>서명</V></Cell><Cell a="d" r="9" c="1" vt="s"><V>차트번호</V></Cell>
 </Sheet></Spread>',
 '<?xml version="1.0" encoding="ks_c_5601-1987"?><F0000000001><CSPIINFOTEXT1 Name="CSPIINFOTEXT1" Type="TEXT" InputType="TEXT" Value="" Row="3" Col="2" Size="20"/><CSPIINFOCHECK1 Name="CSPIINFOCHECK1" Type="CHECK" InputType="CHECK" Value="" Row="4" Col="2" Size="0"/><CSPIINFOCHECK2 Name="CSPIINFOCHECK2" Type="CHECK" InputType="CHECK" Value="" Row="5" Col="2" Size="0"/><CSCYY Name="CSCYY" Type="TEXT" InputType="TEXT" Value="" Row="6" Col="2" Size="4"/><CSCMM Name="CSCMM" Type="TEXT" InputType="TEXT" Value="" Row="6" Col="3" Size="2"/><CSCDD Name="CSCDD" Type="TEXT" InputType="TEXT" Value="" Row="6" Col="4" Size="2"/><CSHOSNAME Name="CSHOSNAME" Type="LABEL" InputType="LABEL" Value="" Row="7" Col="2" Size="0"/><CSSIGN1 Name="CSSIGN1" Type="IMAGE" InputType="IMAGE" Value="" Row="8" Col="2" Size="0"/><CSCHART Name="CSCHART" Type="TEXT" InputType="TEXT" Value="" Row="9" Col="2" Size="8"/></F0000000001>', 'admin');
+
+-- the names of the insurance types (유형, CodeMyungSeek) that the waiting and payment lists show.
+INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES
+  ('유형', '04', '보험'), ('유형', '05', '의료급여'), ('유형', '06', '일반'), ('유형', '07', '자보'), ('유형', '08', '산재'), ('유형', '09', '100%');
+
+-- issue 13: the NHIS id and password frmGongDanPw checks (Setup62, Setup63 in su_no '080'), and the screening API key
+-- of site 01 that HsApi sends (the stand-in server in stubs/NhisExamApi accepts any).
+INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES ('00', '062', 'clinic01'), ('00', '080', 'Nhis1234');
+INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('검진실', '검진API인증키1', 'stand-in-key');
+
