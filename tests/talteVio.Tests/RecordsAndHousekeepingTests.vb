@@ -13,9 +13,6 @@ Public Class RecordsAndHousekeepingTests
 
     Public Sub New()
         TestDb.Connect()
-        ' As the host does: the regsvr32.exe stand-in that DllReg shells is found on the PATH.
-        Dim dir = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c)
-        If Not Environment.GetEnvironmentVariable("PATH").StartsWith(dir) Then Environment.SetEnvironmentVariable("PATH", dir & IO.Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
     End Sub
 
     Private Shared Function Open() As frmJupsu

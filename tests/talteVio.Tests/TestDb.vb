@@ -19,6 +19,8 @@ Public Module TestDb
         Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("ko-KR")
         Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
         If myCon IsNot Nothing AndAlso myCon.State = ConnectionState.Open Then Return
+        ' As the host does: the regsvr32.exe stand-in that DllReg shells is found on the PATH.
+        Environment.SetEnvironmentVariable("PATH", AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
         myCon = New MySqlConnection(ConnectionString)
         myCon.Open()
         SetupLoad()
