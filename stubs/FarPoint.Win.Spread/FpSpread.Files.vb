@@ -364,13 +364,18 @@ Namespace FarPoint.Win.Spread
                         page += 1
                         e.HasMorePages = page < starts.Count
                     End Sub
-                If pi.Preview Then
-                    Using dlg As New PrintPreviewDialog With {.Document = doc}
-                        dlg.ShowDialog(Me)
-                    End Using
-                Else
-                    doc.Print()
-                End If
+                Try
+                    If pi.Preview Then
+                        Using dlg As New PrintPreviewDialog With {.Document = doc}
+                            dlg.ShowDialog(Me)
+                        End Using
+                    Else
+                        doc.Print()
+                    End If
+                Catch ex As InvalidPrinterException
+                    ' Like Spread's own print message box: no printer is told, not thrown.
+                    MessageBox.Show(ex.Message, doc.DocumentName, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                End Try
             End Using
         End Sub
 

@@ -152,4 +152,118 @@ Public Class ConsentTests
             f.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Print_AsksFirst_AndWithoutAPrinterTellsWhy()
+        Using d As New Dialogs
+            Dim w = Open()
+            NewPatient(w, "Kang Print")
+            Dim f = Consent(w)
+            Raise(f, "btnPrint_Click", f, EventArgs.Empty)
+            Assert.Contains(d.Texts, Function(t) t.Contains("출력하시겠습니까"))
+            Assert.Equal(3, d.Texts.Count)
+            Assert.Equal(1, f.sprConsent.ActiveSheet.PrintInfo.SmartPrintPagesTall)
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub History_DoubleClickReopensThatDatesConsent()
+        Using d As New Dialogs
+            Dim w = Open()
+            Dim jumin = NewPatient(w, "Lim History")
+            Dim f = Consent(w)
+            f.sprConsent.ActiveSheet.Cells(5, 2).Value = False
+            Raise(f, "btnOk_Click", Nothing, EventArgs.Empty)
+            My_EXECUTE(myCon, "UPDATE piinformation SET pi_ymd = '20200115' WHERE pi_jumin = " & Encryptsql(jumin))
+            f = Consent(w)
+            f.sprConsent.ActiveSheet.Cells(5, 2).Value = True
+            Raise(f, "btnOk_Click", Nothing, EventArgs.Empty)
+            f = Consent(w)
+            Assert.True(CBool(f.sprConsent.ActiveSheet.Cells(5, 2).Value))
+            f.chkHistory.Checked = True
+            With f.sprHistory.Sheets(0)
+                Assert.Equal(2, .RowCount)
+                Assert.Equal("2020-01-15", .Cells(1, .Columns("동의일자").Index).Text)
+                Raise(f, "sprHistory_CellDoubleClick", f.sprHistory, New FarPoint.Win.Spread.CellClickEventArgs(Nothing, 1, 0, 0, 0, MouseButtons.Left, False, False))
+            End With
+            Assert.False(CBool(f.sprConsent.ActiveSheet.Cells(5, 2).Value))
+            Assert.False(f.sprHistory.Visible)
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WebSignOption_OpensTheSignersPage_SharesTheForm_AndIsKept()
+        Using d As New Dialogs
+            Dim w = Open()
+            NewPatient(w, "Oh WebSign")
+            BaseListR.EMR서식.Web연동동의서서명사용연동 = True
+            pelnodexModCommon.SettingsBool.접수실_개인정보동의_웹서명 = False
+            Try
+                Dim f = Consent(w)
+                Application.DoEvents()
+                Assert.False(f.chkUseWebSign.Checked)
+                Raise(f, "btnSetting_Click", f, EventArgs.Empty)
+                Application.DoEvents()
+                f.chkUseWebSign.Focus()
+                f.chkUseWebSign.Checked = True
+                Application.DoEvents()
+                Dim page = Application.OpenForms.OfType(Of SignPad.SignPadForm).Single()
+                Assert.NotNull(page.Controls.OfType(Of PictureBox).Single().Image)
+                Assert.True(pelnodexModCommon.SettingsBool.접수실_개인정보동의_웹서명)
+                Raise(f, "btnSetting_Click", f, EventArgs.Empty)
+                f.chkUseWebSign.Focus()
+                f.chkUseWebSign.Checked = False
+                Application.DoEvents()
+                Assert.Empty(Application.OpenForms.OfType(Of SignPad.SignPadForm))
+                Assert.False(pelnodexModCommon.SettingsBool.접수실_개인정보동의_웹서명)
+                f.Close()
+            Finally
+                BaseListR.EMR서식.Web연동동의서서명사용연동 = False
+            End Try
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StatusList_FiltersByConsent_SavesExcel_AndPrints()
+        Using d As New Dialogs
+            Dim w = Open()
+            Dim charts As New List(Of String)
+            For Each marketing In {True, False}
+                NewPatient(w, "Seo Filter")
+                Dim f = Consent(w)
+                f.sprConsent.ActiveSheet.Cells(5, 2).Value = marketing
+                Raise(f, "btnOk_Click", Nothing, EventArgs.Empty)
+                charts.Add(w.txtChartNum.Text)
+            Next
+            w.Close()
+            Dim l As New frmPIFormList
+            l.Show()
+            Dim listed = Function() Enumerable.Range(0, l.Sv.RowCount).Select(Function(r) l.Sv.Cells(r, l.Sv.Columns("차트번호").Index).Text).ToList()
+            Assert.Contains(charts(0), listed())
+            Assert.DoesNotContain(charts(1), listed())
+            l.chkInfo2.Checked = False
+            Raise(l, "BtnJohoi_Click", Nothing, EventArgs.Empty)
+            Assert.DoesNotContain(charts(0), listed())
+            Assert.Contains(charts(1), listed())
+            Dim file = Path.Combine(Path.GetTempPath(), "pilist" & Now.Ticks & ".xlsx")
+            ' Mono's save dialog: the file name typed into its name box, then 저장 (Save).
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each x In Application.OpenForms.Cast(Of Form).Where(Function(o) o.Text = "Save As").ToList()
+                                       x.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.StartsWith("Excel")).Text = file
+                                       x.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+                                   Next
+                               End Sub
+            t.Start()
+            Raise(l, "BtnExcel_Click", Nothing, EventArgs.Empty)
+            t.Dispose()
+            Assert.True(IO.File.Exists(file))
+            Raise(l, "BtnChul_Click", Nothing, EventArgs.Empty)
+            Assert.Contains(d.Texts, Function(x) x.Contains("출력하지 못했습니다"))
+            l.Close()
+        End Using
+    End Sub
 End Class
