@@ -345,7 +345,7 @@ Partial Public Class frmPIFormMake
 
         With sprAttribute.ActiveSheet
             For TmpIdx = 0 To .RowCount - 1
-                If Trim(.Cells(TmpIdx, .Columns("항목").Index).Value) <> "" Then
+                If Trim(.Cells(TmpIdx, .Columns("Name").Index).Value) <> "" Then
                     If RowLine = True Then
                         iRow = Val(.Cells(TmpIdx, .Columns("Row").Index).Value)
                         If Value <= iRow Then .Cells(TmpIdx, .Columns("Row").Index).Value = iRow + IIf(Plus, 1, -1)

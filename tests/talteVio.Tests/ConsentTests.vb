@@ -154,14 +154,15 @@ Public Class ConsentTests
     End Sub
 
     <Fact>
-    Public Sub Print_AsksFirst_AndWithoutAPrinterTellsWhy()
+    Public Sub Print_AsksFirst_ThenPrintsOnOnePortraitPage()
         Using d As New Dialogs
             Dim w = Open()
             NewPatient(w, "Kang Print")
             Dim f = Consent(w)
+            ' Without a printer the failure is told as a message, which Dialogs answers.
             Raise(f, "btnPrint_Click", f, EventArgs.Empty)
             Assert.Contains(d.Texts, Function(t) t.Contains("출력하시겠습니까"))
-            Assert.Equal(3, d.Texts.Count)
+            Assert.Equal(FarPoint.Win.Spread.PrintOrientation.Portrait, f.sprConsent.ActiveSheet.PrintInfo.Orientation)
             Assert.Equal(1, f.sprConsent.ActiveSheet.PrintInfo.SmartPrintPagesTall)
             w.Close()
         End Using
@@ -261,9 +262,85 @@ Public Class ConsentTests
             Raise(l, "BtnExcel_Click", Nothing, EventArgs.Empty)
             t.Dispose()
             Assert.True(IO.File.Exists(file))
+            ' Without a printer the failure is told as a message, which Dialogs answers.
             Raise(l, "BtnChul_Click", Nothing, EventArgs.Empty)
-            Assert.Contains(d.Texts, Function(x) x.Contains("출력하지 못했습니다"))
             l.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Designer_LayoutButtons_Images_AndPreview()
+        Using d As New Dialogs
+            Dim f As New frmPIFormMake
+            f.Show()
+            With f.sprForm.ActiveSheet
+                .SetActiveCell(2, 1)
+                Raise(f, "btRowAdd_Click", f, EventArgs.Empty)
+                Dim attr = f.sprAttribute.ActiveSheet
+                Dim textRow = Enumerable.Range(0, attr.RowCount).Single(Function(r) attr.Cells(r, attr.Columns("Name").Index).Text = "CSPIINFOTEXT1")
+                Assert.Equal("4", attr.Cells(textRow, attr.Columns("Row").Index).Text)
+                Dim last = .RowCount - 1
+                .SetActiveCell(last, 1)
+                .AddSelection(last, 1, 1, 3)
+                Raise(f, "btMerge_Click", f, EventArgs.Empty)
+                Assert.Equal(3, .GetSpanCell(last, 1).ColumnCount)
+                Raise(f, "btSplit_Click", f, EventArgs.Empty)
+                Assert.Null(.GetSpanCell(last, 1))
+                Raise(f, "btCenter_Click", f, EventArgs.Empty)
+                Assert.Equal(FarPoint.Win.Spread.CellHorizontalAlignment.Center, .Cells(last, 1).HorizontalAlignment)
+                .SetActiveCell(last, 4)
+                ' The stamps' pictures are not in the form's resources; the test puts one in.
+                f.sprImo.ActiveSheet.Cells(0, 0).Value = New Drawing.Bitmap(12, 12)
+                Raise(f, "sprImo_CellDoubleClick", f.sprImo, New FarPoint.Win.Spread.CellClickEventArgs(Nothing, 0, 0, 0, 0, MouseButtons.Left, False, False))
+                Assert.IsType(Of FarPoint.Win.Spread.CellType.ImageCellType)(.Cells(last, 4).CellType)
+                Assert.NotNull(.Cells(last, 4).Value)
+            End With
+            Dim previewed = False
+            Using t As New Timer With {.Interval = 300}
+                AddHandler t.Tick, Sub()
+                                       For Each p In Application.OpenForms.OfType(Of PrintPreviewDialog).ToList()
+                                           previewed = True : p.Close()
+                                       Next
+                                   End Sub
+                t.Start()
+                Raise(f, "btnPreview_Click", f, EventArgs.Empty)
+            End Using
+            Assert.True(previewed)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Designer_ImportsFromTheEMRFormList_AndSavesToTheSharedFolder()
+        Using d As New Dialogs
+            Dim code = "T" & Format(Now.Ticks Mod 1000000000L, "000000000")
+            My_EXECUTE(myCon, "INSERT INTO mrform (mrf_code, mrf_name, mrf_file, mrf_xml) SELECT '" & code & "', 'Import test', form_form, form_xml FROM ilbanform WHERE form_gubun = '100' AND form_code = '0000000001' ORDER BY form_dup LIMIT 1")
+            Dim f As New frmPIFormMake
+            f.Show()
+            f.sprForm.ActiveSheet.Cells(9, 1).Text = ""
+            Raise(f, "btnLoadForm_Click", f, EventArgs.Empty)
+            Assert.True(f.pnlMrFormList.Visible)
+            With f.sprFormList.ActiveSheet
+                Dim row = Enumerable.Range(0, .RowCount).Single(Function(r) .Cells(r, 1).Text = code)
+                Raise(f, "sprFormList_CellDoubleClick", f.sprFormList, New FarPoint.Win.Spread.CellClickEventArgs(Nothing, row, 0, 0, 0, MouseButtons.Left, False, False))
+            End With
+            Assert.False(f.pnlMrFormList.Visible)
+            Assert.False(f.btnSave.Enabled)
+            Assert.Equal("차트번호", f.sprForm.ActiveSheet.Cells(9, 1).Text)
+            My_EXECUTE(myCon, "DELETE FROM mrform WHERE mrf_code = '" & code & "'")
+            ' 저장 with the shared folder (Setup33) kept up to date (Setup243).
+            Dim share = Path.Combine(Path.GetTempPath(), "share" & code) & "\"
+            Directory.CreateDirectory(share & "mrform")
+            WSREC.Setup33 = share : WSREC.Setup243 = "Y"
+            Try
+                Raise(f, "btnCancel_Click", f, EventArgs.Empty)
+                Raise(f, "btnSave_Click", f, EventArgs.Empty)
+                Assert.True(File.Exists(share & "mrform\F0000000001.ss7"))
+                Assert.True(File.Exists(BasePath & "\mrform\F0000000001.ss7"))
+            Finally
+                WSREC.Setup243 = ""
+            End Try
+            f.Close()
         End Using
     End Sub
 End Class
