@@ -100,8 +100,9 @@ Partial Public Class frmPIInformation
             .Cells(mAttr.Row, mAttr.Col).CellType = currentCell
             Dim bitmap As Bitmap = Nothing
             ' The image is copied and the loaded Bitmap disposed, so the signature file is not
-            ' kept locked while the sheet holds the picture.
-            Using temp As New Bitmap(mDir)
+            ' kept locked while the sheet holds the picture. Read through File, so the name is mapped
+            ' as other file access is (MONO_IOMAP); GDI+ would take the backslashes literally.
+            Using temp As New Bitmap(New MemoryStream(File.ReadAllBytes(mDir)))
                 bitmap = New Bitmap(temp)
             End Using
             .Cells(mAttr.Row, mAttr.Col).Value = New Bitmap(bitmap)

@@ -70,11 +70,11 @@ Namespace DevExpress.Utils
         Public Property BeakLocation As BeakPanelBeakLocation
     End Class
 
-    ''' <summary>Hidden panel that ShowBeakForm shows as a popup under OwnerControl; a click outside closes it.</summary>
+    ''' <summary>Hidden panel that ShowBeakForm shows as a popup under OwnerControl; leaving the popup closes it.</summary>
     Public Class FlyoutPanel
         Inherits Panel
         Implements ISupportInitialize
-        Private popup As ToolStripDropDown
+        Private popup As Form
         Public Sub New()
             Visible = False
         End Sub
@@ -84,13 +84,18 @@ Namespace DevExpress.Utils
 
         Public Sub ShowBeakForm()
             Dim anchor = If(OwnerControl, Parent)
+            ' A borderless owned window rather than a ToolStripDropDown, whose hosted controls Mono leaves unpainted.
             If popup Is Nothing Then
-                Dim size = Me.Size
-                popup = New ToolStripDropDown() With {.Padding = Padding.Empty}
-                popup.Items.Add(New ToolStripControlHost(Me) With {.AutoSize = False, .Size = size, .Margin = Padding.Empty, .Padding = Padding.Empty})
+                popup = New Form With {.FormBorderStyle = FormBorderStyle.None, .ShowInTaskbar = False, .StartPosition = FormStartPosition.Manual, .ClientSize = Size}
+                Dock = DockStyle.Fill
+                popup.Controls.Add(Me)
+                AddHandler popup.Deactivate, Sub(s, e) popup.Hide()
+                AddHandler anchor.FindForm().FormClosed, Sub(s, e) popup.Close()
             End If
             Visible = True
-            popup.Show(anchor, New Point(0, anchor.Height))
+            popup.Location = anchor.PointToScreen(New Point(0, anchor.Height))
+            popup.Show(anchor.FindForm())
+            popup.Activate()
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

@@ -175,7 +175,9 @@ Public Class ConsentTests
             Dim jumin = NewPatient(w, "Lim History")
             Dim f = Consent(w)
             f.sprConsent.ActiveSheet.Cells(5, 2).Value = False
+            f.chkUseWebSign.Checked = True
             Raise(f, "btnOk_Click", Nothing, EventArgs.Empty)
+            Raise(f, "HandleSigned", New Drawing.Bitmap(60, 20))
             My_EXECUTE(myCon, "UPDATE piinformation SET pi_ymd = '20200115' WHERE pi_jumin = " & Encryptsql(jumin))
             f = Consent(w)
             f.sprConsent.ActiveSheet.Cells(5, 2).Value = True
@@ -189,6 +191,8 @@ Public Class ConsentTests
                 Raise(f, "sprHistory_CellDoubleClick", f.sprHistory, New FarPoint.Win.Spread.CellClickEventArgs(Nothing, 1, 0, 0, 0, MouseButtons.Left, False, False))
             End With
             Assert.False(CBool(f.sprConsent.ActiveSheet.Cells(5, 2).Value))
+            Assert.IsAssignableFrom(Of Drawing.Image)(f.sprConsent.ActiveSheet.Cells(8, 2).Value)
+            Assert.Equal(w.txtChartNum.Text, f.sprConsent.ActiveSheet.Cells(9, 2).Text)
             Assert.False(f.sprHistory.Visible)
             w.Close()
         End Using
