@@ -13,3 +13,8 @@ INSERT IGNORE INTO userauth (ua_id, ua_program, ua_run, ua_insert, ua_update, ua
 -- issue 7 (frmJupsu run): consulting rooms (진료실) for cmbJinchal, the per-room waiting sheets and JinchalSaupSeek.
 INSERT IGNORE INTO doctor (doctor_code, doctor_ymd, doctor_myung, doctor_saup, doctor_kwamok, doctor_jungji) VALUES
   ('01', '20200101', '김내과', '01', '01', ''), ('02', '20200101', '이소아', '01', '11', '');
+
+-- issue 8: the barcode label menu (B8) and the insurance types named in the lists and the 접수정보 grid (CodeMyungSeek '유형').
+INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES ('00', 'UsePatientBarcodePrint', 'Y');
+INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES
+  ('유형', '04', '보험'), ('유형', '05', '의급'), ('유형', '06', '일반'), ('유형', '07', '자보'), ('유형', '08', '산재'), ('유형', '09', '100%');

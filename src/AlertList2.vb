@@ -231,6 +231,8 @@ Partial Public Class AlertList2
     ''' </summary>
     Private Sub sprDD_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprDD.CellDoubleClick
         Dim chart As String = ""
+        ' The name search is modal: the 10 s refresh must not rebuild the rows read below meanwhile.
+        TimerAlert2.Stop()
         If WSREC.ARinterlockP = "2" Then
             With sprDD.Sheets(sprDD.ActiveSheetIndex)
 
@@ -304,6 +306,7 @@ Partial Public Class AlertList2
 
             End With
         End If
+        TimerAlert2.Start()
 
     End Sub
 

@@ -161,7 +161,8 @@ Public Class frmbhChugainfo
                     osaupkiho = oRow2.Item("bh_saupkiho")
                     okwange = oRow2.Item("bh_kwange")
                     opiboname = oRow2.Item("bh_piboname")
-                    opibojumin = oRow2.Item("bh_pibojumin")
+                    ' bh_pibojumin is stored encrypted (bytes); the row's 피보주민번호 is shown decrypted in column 10 of the grid.
+                    opibojumin = Trim(_frmSprJupsu.sprJubsu.Sheets(0).Cells(Row, 10).Text)
                     ojungno = oRow2.Item("bh_jungno")
                     ojongbl = oRow2.Item("bh_jongbl")
                 Next

@@ -348,7 +348,8 @@ Namespace pelnodexModCommon
         ''' <summary>Name of code in a code group (baselist group = group); withCode puts the code in front.</summary>
         Public Function CodeMyungSeek(group As String, code As String, Optional withCode As Boolean = False, Optional pad As String = "", Optional flag As Boolean = False) As String
             Dim name = One("SELECT bl_myung FROM baselist WHERE bl_gubun = @g AND bl_code = @c", "@g", group, "@c", Trim(code & ""))
-            Return If(withCode, Trim(code & "") & " " & name, name)
+            ' With a pad character the code loses its leading pads and joins the name with a dot ("07" -> "7.자보").
+            Return If(withCode, If(pad <> "", Trim(code & "").TrimStart(pad(0)) & ".", Trim(code & "") & " ") & name, name)
         End Function
 
         ''' <summary>kt_myung of a kt code (2-digit kind + code).</summary>
