@@ -990,12 +990,12 @@ CREATE TABLE IF NOT EXISTS jy202612 LIKE tpl_jy;
 
 USE exam;
 
--- health-check person (from NHIS API INJUK rows); written by missing GumjinManager
+-- health-check person (from NHIS API INJUK rows); written by frmJupsu.ExamInfoSave
 CREATE TABLE IF NOT EXISTS exam_injuk (
   ei_auto INT NOT NULL AUTO_INCREMENT,
   ei_yyyy VARCHAR(4) NOT NULL DEFAULT '',
   ei_name VARCHAR(50) NOT NULL DEFAULT '',
-  ei_jumin VARCHAR(255) NOT NULL DEFAULT '',
+  ei_jumin VARCHAR(255) NOT NULL DEFAULT '',  -- HEX of Encryptsql (DecryptValue reads it)
   ei_birth CHAR(8) NOT NULL DEFAULT '',
   ei_sex VARCHAR(1) NOT NULL DEFAULT '',
   ei_chart VARCHAR(8) NOT NULL DEFAULT '',
@@ -1049,11 +1049,15 @@ CREATE TABLE IF NOT EXISTS exam_gumjin (
   eg_hc_fr_dt CHAR(8) NOT NULL DEFAULT '',  -- [inferred]
   eg_hc_to_dt CHAR(8) NOT NULL DEFAULT '',  -- [inferred]
   eg_limit_yn VARCHAR(1) NOT NULL DEFAULT '',  -- [inferred]
+  eg_hsym_nm VARCHAR(100) NOT NULL DEFAULT '',  -- HSYM_NM and the target items A101..A109 that UserGumjinInfo shows
+  eg_a101 VARCHAR(100) NOT NULL DEFAULT '', eg_a102 VARCHAR(100) NOT NULL DEFAULT '', eg_a103 VARCHAR(100) NOT NULL DEFAULT '',
+  eg_a104 VARCHAR(100) NOT NULL DEFAULT '', eg_a105 VARCHAR(100) NOT NULL DEFAULT '', eg_a106 VARCHAR(100) NOT NULL DEFAULT '',
+  eg_a107 VARCHAR(100) NOT NULL DEFAULT '', eg_a108 VARCHAR(100) NOT NULL DEFAULT '', eg_a109 VARCHAR(100) NOT NULL DEFAULT '',
   PRIMARY KEY (eg_auto),
   KEY ix_eg (eg_eiauto)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- health-check history (SUGUM rows); only created via TableCreate, read by missing UserGumjinInfo.SugumListLoadFromDB
+-- health-check history (SUGUM rows), one per exam_gumjin row in the same order (empty when none): read by position
 CREATE TABLE IF NOT EXISTS exam_sugum (
   es_auto INT NOT NULL AUTO_INCREMENT,
   es_eiauto INT NOT NULL DEFAULT 0,
@@ -1087,12 +1091,12 @@ CREATE TABLE IF NOT EXISTS exam_yk (
 
 USE examlog;
 
--- log copies written by the missing MainForm.SaveExamLog(table, kind, auto, keycol); layout unknown -> parent layout assumed
-CREATE TABLE IF NOT EXISTS exam_injuklog LIKE exam.exam_injuk;
-CREATE TABLE IF NOT EXISTS exam_gumjinlog LIKE exam.exam_gumjin;
-CREATE TABLE IF NOT EXISTS exam_sugumlog LIKE exam.exam_sugum;
-CREATE TABLE IF NOT EXISTS exam_jupsulog LIKE exam.exam_jupsu;
-CREATE TABLE IF NOT EXISTS exam_gumjinorderlog LIKE exam.exam_gumjinorder;
+-- log copies written by MainForm.SaveExamLog(table, kind, auto, keycol): the row, then kind, user and time (no keys)
+CREATE TABLE IF NOT EXISTS exam_injuklog SELECT t.*, 0 AS logkind, CAST('' AS CHAR(20)) AS loguser, CAST('' AS CHAR(14)) AS logtime FROM exam.exam_injuk t LIMIT 0;
+CREATE TABLE IF NOT EXISTS exam_gumjinlog SELECT t.*, 0 AS logkind, CAST('' AS CHAR(20)) AS loguser, CAST('' AS CHAR(14)) AS logtime FROM exam.exam_gumjin t LIMIT 0;
+CREATE TABLE IF NOT EXISTS exam_sugumlog SELECT t.*, 0 AS logkind, CAST('' AS CHAR(20)) AS loguser, CAST('' AS CHAR(14)) AS logtime FROM exam.exam_sugum t LIMIT 0;
+CREATE TABLE IF NOT EXISTS exam_jupsulog SELECT t.*, 0 AS logkind, CAST('' AS CHAR(20)) AS loguser, CAST('' AS CHAR(14)) AS logtime FROM exam.exam_jupsu t LIMIT 0;
+CREATE TABLE IF NOT EXISTS exam_gumjinorderlog SELECT t.*, 0 AS logkind, CAST('' AS CHAR(20)) AS loguser, CAST('' AS CHAR(14)) AS logtime FROM exam.exam_gumjinorder t LIMIT 0;
 
 USE cpm;
 

@@ -35,3 +35,6 @@ INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES
 INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES ('00', '062', 'clinic01'), ('00', '080', 'Nhis1234');
 INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('검진실', '검진API인증키1', 'stand-in-key');
 
+
+-- issue 13: the screening room in use (검진사용): the 예약(건강검진) sheet, the screening waiting list, 검진접수 (ExamInfoSave).
+INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('검진실', '검진사용', 'Y');

@@ -58,16 +58,19 @@ Public Class UserGumjinInfo
         gj = New ExamGumjinRow With {
             .BzYear = dr("eg_bz_yyyy") & "", .HcTargetPatternCode = dr("eg_hc_tgt_pttn_cd") & "", .HcTargetPatternName = dr("eg_hc_tgt_pttn_nm") & "",
             .PyamPayPatternCode = dr("eg_pyam_pay_pttn_cd") & "", .SbaRatCode = dr("eg_sba_rat_cd") & "", .Sugumyn = dr("eg_sugumyn") & "",
-            .Symd = dr("eg_hc_fr_dt") & "", .Eymd = dr("eg_hc_to_dt") & "", .Limityn = dr("eg_limit_yn") & ""}
+            .Symd = dr("eg_hc_fr_dt") & "", .Eymd = dr("eg_hc_to_dt") & "", .Limityn = dr("eg_limit_yn") & "", .HealthSymbolName = dr("eg_hsym_nm") & ""}
+        For Each p In GetType(ExamGumjinRow).GetProperties().Where(Function(x) x.Name Like "A1##")
+            p.SetValue(gj, dr("eg_" & LCase(p.Name)) & "")
+        Next
         GumjinListLoad()
         chkGumjin.Checked = Query("SELECT 1 FROM exam.exam_gumjinorder WHERE go_ejauto = @a AND go_pttn_cd = @p AND go_dc <> '1'",
                                   "@a", ejAuto, "@p", gj.HcTargetPatternCode).Rows.Count > 0
     End Sub
 
-    ''' <summary>The index-th stored sugum row of the exam_injuk row eiAuto.</summary>
+    ''' <summary>The index-th stored sugum row of the exam_injuk row eiAuto (an empty one: none of that kind taken).</summary>
     Public Sub SugumListLoadFromDB(eiAuto As Integer, index As Integer)
         Dim dt = Query("SELECT * FROM exam.exam_sugum WHERE es_eiauto = @a ORDER BY es_auto LIMIT 1 OFFSET " & CInt(index), "@a", eiAuto)
-        If dt.Rows.Count = 0 Then Return
+        If dt.Rows.Count = 0 OrElse Trim(dt.Rows(0)("es_hc_dt") & "") = "" Then Return
         Dim r = dt.Rows(0)
         sg = New ExamSugumRow With {.WbHcDate = r("es_hc_dt") & "", .WbPlaceType = r("es_plc_type") & "", .WbHccNumber = r("es_hcc_no") & "",
                                     .WbHccName = r("es_hcc_nm") & "", .HcKindCode = r("es_hc_kind_cd") & ""}

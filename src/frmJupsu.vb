@@ -718,6 +718,7 @@ Public Class frmJupsu
 
         Exe("UPDATE wj SET wj_lymd = @p1, wj_fymd = IF(wj_fymd = '', @p1, wj_fymd), wj_jinchal = @p2 WHERE wj_chart = @p0", Chart, ymd, Jinchal)
         If ykAuto > 0 Then Exe("UPDATE yk SET yk_check = '1' WHERE yk_auto = @p0", ykAuto)
+        If examEjChart = Chart Then Exe("UPDATE jd SET jd_etc23 = @p0 WHERE jd_auto = @p1", examEjAuto, jdAuto) : examEjChart = ""
         If mine Then
             If lblykAuto.Text <> "" Then Exe("UPDATE yk SET yk_check = '1' WHERE yk_auto = @p0", Val(lblykAuto.Text)) : lblykAuto.Text = ""
             If _frmSprKicho IsNot Nothing Then _frmSprKicho.KcSave(Chart, nai)
@@ -792,7 +793,68 @@ Public Class frmJupsu
         _frmSprKicho.YeyakListLoad(2)
     End Sub
 
+    ' The screening reception ExamInfoSave stored last, for the visit of that chart JupsuOk writes next (jd_etc23).
+    Private examEjChart As String = "", examEjAuto As Long
+
+    ''' <summary>
+    ''' 검진접수 of a chart booked for a screening (yk gubun 5) on the reception date, before JupsuOk receives it: the NHIS
+    ''' screening lookup goes to the exam database (exam_injuk; its targets in exam_gumjin, each with the history row of its
+    ''' kind at the same position in exam_sugum; exam_jupsu; the ordered kinds in exam_gumjinorder), the booking to exam_yk.
+    ''' Ordered are the items picked in sprGumjin for the patient shown, otherwise the targets not yet taken.
+    ''' </summary>
     Sub ExamInfoSave(Chart As String, Suname As String, Jinchal As String, Jumin As String, Yuhyung As String, Juso As String, SebuJuso As String)
+        examEjChart = ""
+        Dim ymd As String = ""
+        JupYmd(ymd)
+        Dim ykAuto As Integer = modEMRJupsu.GetGumjinYkAuto(Chart, ymd)
+        Dim wj = Sel("SELECT wj_birthday, wj_sex, wj_tel, wj_hptel, wj_email, " & Decryptsql("wj_jumin", "wjjumin") & " FROM wj WHERE wj_chart = @p0", Chart)
+        If ykAuto = 0 OrElse wj.Rows.Count = 0 Then Exit Sub
+        Dim w = wj.Rows(0)
+        Jumin = Replace(Trim(Jumin), "-", "")
+        If Jumin.Length <> 13 Then Jumin = Trim(w("wjjumin") & "")
+        Dim r As CheckExamResult
+        Try
+            r = Task.Run(Function() HsApi.FetchCheckExam(New CheckExamArgs With {.Jinchal = Strings.Left(Trim(Jinchal), 2), .Jumin = Jumin, .Ymd = ymd, .Suname = Trim(Suname)})).Result
+        Catch ex As Exception
+            Msg("검진자격을 조회할 수 없습니다." & vbCrLf & ex.GetBaseException().Message, MessageBoxButtons.OK, 1, "")
+            Exit Sub
+        End Try
+        Dim ij = r.InjukDataList.InjukRows(0)
+        Dim eiAuto = Exe("INSERT INTO exam.exam_injuk (ei_yyyy, ei_name, ei_jumin, ei_birth, ei_sex, ei_chart, ei_jisa, ei_jungno, ei_gubun, ei_jindan_target, " &
+                         " ei_searchdate, ei_juso, ei_detailjuso, ei_email, ei_phone, ei_mobile) VALUES (@p0, @p1, HEX(" & Encryptsql(Jumin) & "), @p2, @p3, @p4, @p5, @p6, @p7, @p8, " &
+                         " DATE_FORMAT(NOW(), '%Y%m%d%H%i%s'), @p9, @p10, @p11, @p12, @p13)", ij.BusinessYear & "", Trim(Suname), w("wj_birthday") & "", w("wj_sex") & "",
+                         Chart, ij.BranchName & "", ij.HealthInsuranceNumber & "", ij.HealthCareClassificationName & "", ij.InsuranceSubscriberType & "",
+                         Trim(Juso & ""), Trim(SebuJuso & ""), w("wj_email") & "", w("wj_tel") & "", w("wj_hptel") & "")
+        SaveExamLog("exam_injuk", SaveLogKind.Insert, eiAuto, "ei_auto")
+        Dim kinds As New Dictionary(Of String, String) From {{"A0", "01 02"}, {"C1", "03"}, {"D1", "04 15"}, {"D2", "05 16"}, {"D3", "06"}, {"D4", "08"}, {"D5", "07"}, {"D6", "11"}, {"D7", "09"}}
+        Dim items = GetType(ExamGumjinRow).GetProperties().Where(Function(x) x.Name Like "A1##").ToList()
+        For Each g In r.GumjinDataList.GumjinRows
+            Exe("INSERT INTO exam.exam_gumjin (eg_eiauto, eg_bz_yyyy, eg_hc_tgt_pttn_cd, eg_hc_tgt_pttn_nm, eg_pyam_pay_pttn_cd, eg_sba_rat_cd, eg_sugumyn, eg_hc_fr_dt, " &
+                " eg_hc_to_dt, eg_limit_yn, eg_hsym_nm" & String.Concat(items.Select(Function(x) ", eg_" & LCase(x.Name))) & ") VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10" &
+                String.Concat(items.Select(Function(x, i) ", @p" & (11 + i))) & ")",
+                {CObj(eiAuto), g.BzYear, g.HcTargetPatternCode, g.HcTargetPatternName, g.PyamPayPatternCode, g.SbaRatCode, g.Sugumyn, g.Symd, g.Eymd, g.Limityn, g.HealthSymbolName}.
+                Concat(items.Select(Function(x) x.GetValue(g))).Select(Function(v) CObj(v & "")).ToArray())
+            ' frmExamCheck pairs the stored history rows with the targets by position; a target without one gets an empty row.
+            Dim k As String = If(kinds.ContainsKey(g.HcTargetPatternCode & ""), kinds(g.HcTargetPatternCode), "-")
+            Dim s = If(g.Sugumyn = "Y", r.SugumDataList.SugumRows.FirstOrDefault(Function(x) Split(k).Contains(x.HcKindCode & "")), Nothing)
+            If s Is Nothing Then s = New ExamSugumRow
+            Exe("INSERT INTO exam.exam_sugum (es_eiauto, es_hc_dt, es_plc_type, es_hcc_no, es_hcc_nm, es_hc_kind_cd) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)",
+                eiAuto, s.WbHcDate & "", s.WbPlaceType & "", s.WbHccNumber & "", s.WbHccName & "", s.HcKindCode & "")
+        Next
+        examEjAuto = Exe("INSERT INTO exam.exam_jupsu (ej_eiauto, ej_ymd, ej_state, ej_chart, ej_yuhyung, ej_jupsuyn, ej_inuser, ej_indate, ej_dc) " &
+                         " VALUES (@p0, @p1, '접수', @p2, @p3, 'Y', @p4, DATE_FORMAT(NOW(), '%Y%m%d%H%i%s'), '0')", eiAuto, ymd, Chart, Trim(Yuhyung), jUsrR.ID & "")
+        examEjChart = Chart
+        SaveExamLog("exam_jupsu", SaveLogKind.Insert, examEjAuto, "ej_auto")
+        Dim sv = sprGumjin.Sheets(0)
+        Dim picked = If(Chart = txtChartNum.Text, Enumerable.Range(0, sv.RowCount).Where(Function(i) sv.Cells(i, 0).Value = True).
+                        Select(Function(i) CType(sv.Cells(i, 0).Tag, ExamGumjinRow)).ToList(), New List(Of ExamGumjinRow))
+        If picked.Count = 0 Then picked = r.GumjinDataList.GumjinRows.Where(Function(x) x.Sugumyn <> "Y").ToList()
+        For Each g In picked
+            SaveExamLog("exam_gumjinorder", SaveLogKind.Insert, Exe("INSERT INTO exam.exam_gumjinorder (go_ejauto, go_pttn_cd, go_dc) VALUES (@p0, @p1, '0')",
+                                                                      examEjAuto, g.HcTargetPatternCode & ""), "go_auto")
+        Next
+        Exe("INSERT INTO exam.exam_yk (ey_ykauto) VALUES (@p0)", ykAuto)
+        _frmExamDaegi.SprExamDaegiListLoad()
     End Sub
 
     ''' <summary>Checkup target row into sprGumjin (the caller empties it first).</summary>
@@ -807,8 +869,10 @@ Public Class frmJupsu
         End With
     End Sub
 
+    ''' <summary>Copies the row of an exam table into its log table in examlog with the kind, user and time.</summary>
     Sub SaveExamLog(Table As String, Kind As SaveLogKind, Auto As Integer, KeyCol As String)
-        CsLog.Save("exam", Table, Kind, jUsrR.ID & "", "AND " & KeyCol & " = " & Auto)
+        Exe("INSERT INTO examlog." & Table & "log SELECT t.*, @p0, @p1, DATE_FORMAT(NOW(), '%Y%m%d%H%i%s') FROM exam." & Table & " t WHERE " & KeyCol & " = @p2",
+            CInt(Kind), jUsrR.ID & "", Auto)
     End Sub
 
     Sub IBVill(Chart As String, Yuhyung As String, Jinchal As String, Kwamok As String)

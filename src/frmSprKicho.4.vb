@@ -100,8 +100,8 @@ Partial Public Class frmSprKicho
 
                 End With
 
-            ElseIf sprKicho.ActiveSheetIndex = 3 Then
-                ' mnuYJup is only turned on here; otherwise it keeps whatever visibility the
+            ElseIf sprKicho.ActiveSheetIndex >= 3 Then
+                ' Sheet 4 (건강검진) gets the same menu. mnuYJup is only turned on here; otherwise it keeps whatever visibility the
                 ' previous click left.
                 If CellX(sprKicho.ActiveSheet, e.Row, "차트번호").Value = "" Then
                     Me.mnuYJup.Visible = True
