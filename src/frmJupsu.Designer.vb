@@ -1496,6 +1496,8 @@ Partial Class frmJupsu
         '
         Me.dBar1.Location = New System.Drawing.Point(1400, 934)
         Me.dBar1.Name = "dBar1"
+        ' frmSprGunsu.GunsuList adds 15 per job on top of the 0-100 that DayMonthCount leaves.
+        Me.dBar1.Maximum = 115
         Me.dBar1.Size = New System.Drawing.Size(230, 18)
         Me.dBar1.TabIndex = 138
         '

@@ -102,8 +102,9 @@ Public Class frmJupsu
         _frmSprJupsu.Init()
         _frmSprSd.Init()
         _frmSprSd.sdListLoad(dgchoices)
-        _frmSprIt.JsdQuery(_frmSprIt.sprIt, "1")
+        ' Te.Init zeroes the wait count that JsdQuery then sets.
         _frmSprTe.Init()
+        _frmSprIt.JsdQuery(_frmSprIt.sprIt, "1")
         _frmSprTe.TeMyungDan()
         _frmSprJiwon.Init()
         _frmSprJiwon.JiwonListLoad(0)
@@ -754,7 +755,57 @@ Public Class frmJupsu
         CsLog.Save("exam", Table, Kind, jUsrR.ID & "", "AND " & KeyCol & " = " & Auto)
     End Sub
 
+    ''' <summary>
+    ''' 입원진료비 of the discharge-wait row: the patient's latest stay (it), its insurance periods (ich), rooms (bsh) and the
+    ''' inpatient payments (sn, weibgu 1) from admission to discharge (today while still in), in a window that prints.
+    ''' </summary>
     Sub IBVill(Chart As String, Yuhyung As String, Jinchal As String, Kwamok As String)
+        Dim st = Sel("SELECT * FROM it WHERE it_chart = @p0 AND it_dc <> '1' ORDER BY it_ibymd DESC LIMIT 1", Chart)
+        If st.Rows.Count = 0 Then Msg("입원내역이 없습니다.", MessageBoxButtons.OK, 1, "") : Exit Sub
+        Dim it As DataRow = st.Rows(0), ib As String = it("it_ibymd") & "", te As String = it("it_teymd") & ""
+        Dim lines As New List(Of Object()) From {
+            New Object() {"입원", Dtrim(ib) & " ~ " & Dtrim(te), "진료실 " & Jinchal, "과목 " & Kwamok, "유형 " & Yuhyung}}
+        For Each r As DataRow In Sel("SELECT ch_yuhyung, ch_startymd, ch_endymd FROM ich WHERE ch_chart = @p0 AND ch_ibymd = @p1 ORDER BY ch_startymd", Chart, ib).Rows
+            lines.Add({"보험", Dtrim(r("ch_startymd")) & " ~ " & Dtrim(r("ch_endymd")), "유형 " & r("ch_yuhyung")})
+        Next
+        For Each r As DataRow In Sel("SELECT bsh_ymd, bsh_bscode FROM bsh WHERE bsh_chart = @p0 AND bsh_ibymd = @p1 ORDER BY bsh_ymd", Chart, ib).Rows
+            lines.Add({"병실", Dtrim(r("bsh_ymd")), Format(Val(r("bsh_bscode") & ""), "000/0000/00")})
+        Next
+        ' Split payments of one visit repeat its totals (MAX) and split the money paid (SUM), as the payment list reads them.
+        Dim tot(7) As Long, last As String = If(te <> "", te, Format(Now, "yyyyMMdd"))
+        For y = Val(Strings.Left(ib, 4)) To Val(Strings.Left(last, 4))
+            If Not TableExist(myCon, "", WSREC.DBDir, "sn" & y) Then Continue For
+            For Each r As DataRow In Sel("SELECT sn_ymd, MAX(sn_chongkumak), MAX(sn_chungkumak), MAX(sn_boninkumak), MAX(sn_bigupkumak), SUM(sn_dckumak), SUM(sn_cash), SUM(sn_card), SUM(sn_misukumak) FROM sn" & y &
+                                         " WHERE sn_chart = @p0 AND sn_weibgu = '1' AND sn_ymd BETWEEN @p1 AND @p2 GROUP BY sn_ymd, sn_sunapgu ORDER BY sn_ymd", Chart, ib, last).Rows
+                Dim l As New List(Of Object) From {"수납", Dtrim(r(0))}
+                For k = 0 To 7
+                    tot(k) += Val(r(k + 1) & "") : l.Add(Format(Val(r(k + 1) & ""), "#,0"))
+                Next
+                lines.Add(l.ToArray)
+            Next
+        Next
+        lines.Add(New Object() {"합계", ""}.Concat(tot.Select(Function(v) CObj(Format(v, "#,0")))).ToArray)
+
+        Dim spd As New FarPoint.Win.Spread.FpSpread With {.Dock = DockStyle.Fill}
+        Dim sh As New FarPoint.Win.Spread.SheetView With {.SheetName = "입원진료비", .RowCount = lines.Count, .ColumnCount = 10}
+        spd.Sheets.Add(sh)
+        Dim heads = {"구분", "일자", "총진료비", "청구액", "본인부담", "비급여", "할인", "현금", "카드", "미수"}
+        For c = 0 To 9
+            sh.ColumnHeader.Cells(0, c).Text = heads(c)
+            sh.Columns(c).Width = If(c = 1, 170, 80)
+        Next
+        For i = 0 To lines.Count - 1
+            For c = 0 To lines(i).Length - 1
+                sh.Cells(i, c).Text = lines(i)(c) & ""
+            Next
+        Next
+        Dim title As String = "입원진료비  " & it("it_suname") & " (" & Chart & ")"
+        sh.PrintInfo.Header = "/c/fz""14""/fb1" & title & "/n"
+        Dim btn As New Button With {.Text = "출력", .Dock = DockStyle.Bottom}
+        AddHandler btn.Click, Sub() spd.SafePrint(spd, 0)
+        Dim f As New Form With {.Text = title, .Size = New Size(1000, 400), .Tag = spd}
+        f.Controls.Add(spd) : f.Controls.Add(btn)
+        f.Show(Me)
     End Sub
 
     Function restKumakSeek(Chart As String) As String

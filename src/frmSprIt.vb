@@ -25,6 +25,7 @@ Public Class frmSprIt
         ' InitializeComponent() 호출 뒤에 초기화 코드를 추가하세요.
         SprHeader_Ctrl(sprIt, 0, txtIbSearch1, 0, -1) '입원 대기 : 차트번호
         SprHeader_Ctrl(sprIt, 2, txtIbSearch2, 0, -1) '재원현황 : 환자성명
+        txtIbSearch1.Tag = 1 ' txtIbSearchKeyDown: Tag 1 searches by chart number
     End Sub
 
     Private Sub sprIt_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprIt.CellClick
