@@ -5,7 +5,7 @@ Imports pelnodexVarSetup.clsVarSetup
 ''' <summary>
 ''' Stand-in for the host EMR: opens the database of suclient.ini, loads the setup, reads the user given on the
 ''' command line and opens the reception window (clsEMRJupsu.JupsuStart) until it closes.
-''' Usage: Host.exe userId [chart]
+''' Usage: Host.exe userId [chart]; Host.exe userId daegi opens the waiting-list printout (clsEMRJupsu.DaegiP) instead.
 ''' </summary>
 Module HostMain
     <STAThread>
@@ -24,6 +24,11 @@ Module HostMain
         Dim usr As New userRecord With {.ID = If(args.Length > 0, args(0), "")}
         usr.Name = userNameSeek(usr.ID)
         Dim emr As New talteVio.clsEMRJupsu
+        If args.Length > 1 AndAlso args(1) = "daegi" Then
+            emr.DaegiP(myCon, WSREC, WKSREC, usr, BasePath)
+            Application.Run(Application.OpenForms.OfType(Of talteVio.frmDaegiP)().First())
+            Return
+        End If
         emr.JupsuStart(myCon, WSREC, WKSREC, usr, BasePath, If(args.Length > 1, args(1), ""))
 
         ' JupsuStart only shows the window (none when the permission check refused it).
