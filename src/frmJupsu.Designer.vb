@@ -194,7 +194,10 @@ Partial Class frmJupsu
         Me.mnuDaegiSd = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuDaegiJsd = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuGongDanPw = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuJagyok = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuExamCheck = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuJupCapSet = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuCertificate = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuBohumAdd = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuBohumDel = New DevComponents.DotNetBar.ButtonItem()
         Me.MenuBar = New DevComponents.DotNetBar.ContextMenuBar()
@@ -1654,7 +1657,7 @@ Partial Class frmJupsu
         'Bar1
         '
         Me.Bar1.Dock = System.Windows.Forms.DockStyle.Top
-        Me.Bar1.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.mnuFamily, Me.mnuJupHis, Me.mnuYuhyung, Me.mnuAlertList3, Me.mnuVaccineYeyak, Me.mnuPIInformation, Me.mnuPIFormList, Me.mnuWjLogList, Me.mnuPatientCheckList, Me.mnuQRScan, Me.mnuDaegiSd, Me.mnuDaegiJsd, Me.mnuGongDanPw, Me.mnuJupCapSet})
+        Me.Bar1.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.mnuFamily, Me.mnuJupHis, Me.mnuYuhyung, Me.mnuAlertList3, Me.mnuVaccineYeyak, Me.mnuPIInformation, Me.mnuPIFormList, Me.mnuWjLogList, Me.mnuPatientCheckList, Me.mnuQRScan, Me.mnuDaegiSd, Me.mnuDaegiJsd, Me.mnuGongDanPw, Me.mnuJagyok, Me.mnuExamCheck, Me.mnuJupCapSet})
         Me.Bar1.Location = New System.Drawing.Point(0, 0)
         Me.Bar1.Name = "Bar1"
         Me.Bar1.Size = New System.Drawing.Size(1900, 26)
@@ -1727,10 +1730,26 @@ Partial Class frmJupsu
         Me.mnuGongDanPw.Name = "mnuGongDanPw"
         Me.mnuGongDanPw.Text = "공단비밀번호"
         '
+        'mnuJagyok
+        '
+        Me.mnuJagyok.Name = "mnuJagyok"
+        Me.mnuJagyok.Text = "자격조회"
+        '
+        'mnuExamCheck
+        '
+        Me.mnuExamCheck.Name = "mnuExamCheck"
+        Me.mnuExamCheck.Text = "검진조회"
+        '
         'mnuJupCapSet
         '
         Me.mnuJupCapSet.Name = "mnuJupCapSet"
         Me.mnuJupCapSet.Text = "캡쳐설정"
+        '
+        'mnuCertificate
+        '
+        Me.mnuCertificate.Name = "mnuCertificate"
+        Me.mnuCertificate.Text = "제증명"
+        Me.Bar1.Items.Add(Me.mnuCertificate)
         '
         'mnuBohumAdd
         '
@@ -2002,7 +2021,10 @@ Partial Class frmJupsu
     Public WithEvents mnuDaegiSd As DevComponents.DotNetBar.ButtonItem
     Public WithEvents mnuDaegiJsd As DevComponents.DotNetBar.ButtonItem
     Public WithEvents mnuGongDanPw As DevComponents.DotNetBar.ButtonItem
+    Public WithEvents mnuJagyok As DevComponents.DotNetBar.ButtonItem
+    Public WithEvents mnuExamCheck As DevComponents.DotNetBar.ButtonItem
     Public WithEvents mnuJupCapSet As DevComponents.DotNetBar.ButtonItem
+    Public WithEvents mnuCertificate As DevComponents.DotNetBar.ButtonItem
     Public WithEvents mnuBohumAdd As DevComponents.DotNetBar.ButtonItem
     Public WithEvents mnuBohumDel As DevComponents.DotNetBar.ButtonItem
     Public WithEvents MenuBar As DevComponents.DotNetBar.ContextMenuBar
