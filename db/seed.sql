@@ -35,3 +35,8 @@ INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES
 INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES ('00', '062', 'clinic01'), ('00', '080', 'Nhis1234');
 INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('검진실', '검진API인증키1', 'stand-in-key');
 
+
+-- issue 9: bookings can be changed (예약변경 on the booking sheets' right-click menu).
+INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('접수실', '예약구분', '2');
+-- booking reasons (kt group 13) for the reason picker of the booking sheet (right-click on 예약사유).
+INSERT IGNORE INTO kt (kt_code, kt_myung) VALUES ('1301', '정기검진'), ('1302', '예방접종');

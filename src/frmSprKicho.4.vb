@@ -269,6 +269,9 @@ Partial Public Class frmSprKicho
         End Using
 
         Dim sv As FarPoint.Win.Spread.SheetView = sprKicho.Sheets(2 + kind)
+        ' The list reloads on the window's timer: the picked booking stays picked.
+        Dim keep As New clsSpread.Remember(sv, sv.Columns("auto").Index, False)
+        keep.FixRows(True)
         sv.RowCount = 0
         sv.RowCount = dt.Rows.Count
         For i As Integer = 0 To dt.Rows.Count - 1
@@ -299,6 +302,7 @@ Partial Public Class frmSprKicho
                 CellX(sv, i, "차트번호").BackColor = Color.FromArgb(231, 193, 76)
             End If
         Next
+        keep.FixRows(False)
         dt.Dispose()
     End Sub
 

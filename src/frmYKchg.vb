@@ -257,7 +257,7 @@ Public Class frmYKchg
     End Sub
 
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
-        Dispose()
+        Close()
     End Sub
 
 

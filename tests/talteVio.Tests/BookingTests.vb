@@ -140,6 +140,57 @@ Public Class BookingTests
     End Sub
 
     <Fact>
+    Public Sub ChangingABooking_MovesItToTheNewTimeAndRoom()
+        Using d As New Dialogs
+            Dim w = Open()
+            Dim chart = NewPatient(w, "Yk Change", "8405051234567")
+            Dim auto = Book(chart, "Yk Change", "2", "2359", "chg")
+            Dim k = w._frmSprKicho
+            k.YeyakListLoad(2)
+            k.sprKicho.ActiveSheetIndex = 2
+            k.sprKicho.Sheets(2).SetActiveCell(RowOf(k.sprKicho.Sheets(2), auto), 0)
+            ' The change dialog is modal: the user picks the new time and room and saves.
+            Dim shown As String() = Nothing
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each f In Application.OpenForms.OfType(Of frmYKchg).ToList()
+                                       shown = {f.txtChart.Text, f.txtSayu.Text, f.cmbJinchal.Text, f.dtiHm.Text, f.yk.yktime}
+                                       f.dtiHm.Text = "23:57"
+                                       f.cmbJinchal.SelectedIndex = f.cmbJinchal.FindString("02")
+                                       f.btnSave.PerformClick()
+                                   Next
+                               End Sub
+            t.Start()
+            Try
+                Raise(k, "mnuYeyakChg_Click", EventArgs.Empty)
+            Finally
+                t.Dispose()
+            End Try
+            Assert.Equal({chart, "chg", "01 김내과", "23:59"}, shown.Take(4).ToArray)
+            Assert.Equal("2357 02", Value("SELECT CONCAT(yk_yktime, ' ', yk_jinchal) FROM yk WHERE yk_auto = @p0", auto))
+            Dim s = k.sprKicho.Sheets(2)
+            Assert.Equal("23:57", s.Cells(RowOf(s, auto), s.Columns("예약시간").Index).Text)
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TimedReload_KeepsThePickedBooking()
+        Using d As New Dialogs
+            Dim w = Open()
+            Dim chart = NewPatient(w, "Yk Keep", "8405051234568")
+            Dim auto = Book(chart, "Yk Keep", "2", "2359")
+            Dim k = w._frmSprKicho, s = k.sprKicho.Sheets(2)
+            k.YeyakListLoad(2)
+            s.SetActiveCell(RowOf(s, auto), 0)
+            Book(chart, "Yk Keep", "2", "2300")
+            k.YeyakListLoad(2)
+            Assert.Equal(auto.ToString, s.Cells(s.ActiveRowIndex, s.Columns("auto").Index).Text)
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub BookingFromTheReceptionWindow_WritesAnOpenBooking()
         Using d As New Dialogs
             Dim w = Open()
