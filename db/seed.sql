@@ -39,3 +39,7 @@ INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('검진실', '
 
 -- issue 13: the screening room in use (검진사용): the 예약(건강검진) sheet, the screening waiting list, 검진접수 (ExamInfoSave).
 INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('검진실', '검진사용', 'Y');
+-- issue 9: bookings can be changed (예약변경 on the booking sheets' right-click menu).
+INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('접수실', '예약구분', '2');
+-- booking reasons (kt group 13) for the reason picker of the booking sheet (right-click on 예약사유).
+INSERT IGNORE INTO kt (kt_code, kt_myung) VALUES ('1301', '정기검진'), ('1302', '예방접종');
