@@ -82,6 +82,11 @@ Public Class frmJupsu
         DateLabels()
         ComboSet()
         InjukClear()
+        ' Start-up housekeeping: this year's tables, the camera settings, the opening time, idle tracking (SuClient.ini 0002).
+        modEMRJupsu.KichoTableCreate()
+        modEMRJupsu.CapSetRead()
+        modEMRJupsu.openTimeSeek()
+        modEMRJupsu.autoLoginCheck_sub("0002")
 
         ' The panels read MainForm from their first event on, so it is set before they are shown.
         _frmSprDaegi = New frmSprDaegi(Me) With {.MainForm = Me} : Embed(_frmSprDaegi, pnlDaegi)
@@ -94,6 +99,7 @@ Public Class frmJupsu
         _frmSprJiwon = New frmSprJiwon(Me) With {.MainForm = Me} : Embed(_frmSprJiwon, pnlJiwon)
         _frmExamDaegi = New frmExamDaegi(Me) With {.MainForm = Me} : Embed(_frmExamDaegi, pnlExamDaegi)
 
+        If New My.MySettings().DgChoiceJin?.Count > 0 Then dgchoices = "1"
         _frmSprDaegi.SprDaegiSetup(0, dgchoices)
         _frmSprKicho.Init()
         _frmSprKicho.KcLoad()
@@ -102,8 +108,9 @@ Public Class frmJupsu
         _frmSprJupsu.Init()
         _frmSprSd.Init()
         _frmSprSd.sdListLoad(dgchoices)
-        _frmSprIt.JsdQuery(_frmSprIt.sprIt, "1")
+        ' Te.Init zeroes the wait count that JsdQuery then sets.
         _frmSprTe.Init()
+        _frmSprIt.JsdQuery(_frmSprIt.sprIt, "1")
         _frmSprTe.TeMyungDan()
         _frmSprJiwon.Init()
         _frmSprJiwon.JiwonListLoad(0)
@@ -114,6 +121,7 @@ Public Class frmJupsu
         Timer1.Interval = 10000
         Timer1.Start()
         If sChart <> "" Then LinkChartSelect(sChart)
+        modEMRJupsu.DllReg()
     End Sub
 
     Private Sub Embed(f As Control, pnl As Control)
@@ -362,6 +370,7 @@ Public Class frmJupsu
         txtEmail.Text = Trim(dR("wj_email") & "")
         lblDdocdocid.Text = Trim(dR("wj_etc16") & "")
         txtNewon.Text = Sayu
+        modEMRJupsu.lalRecordSetting(jUsrR.plogAuto, PGNAME, "1", "수진자조회", txtChartNum.Text, txtSuname.Text, Trim(dR("wj_sex") & ""), Trim(dR("wj_birthday") & ""))
         Dim jin As String = Trim(dR("wj_jinchal") & "")
         For i = 0 To cmbJinchal.Items.Count - 1
             If cmbJinchal.Items(i).Value = jin Then cmbJinchal.SelectedIndex = i
@@ -518,7 +527,7 @@ Public Class frmJupsu
         If jumin.Length <> 13 OrElse Not IsNumeric(jumin) Then Msg("주민번호를 확인하세요.", MessageBoxButtons.OK, 1, "") : txtJumin.Focus() : Return False
 
         ' Fields not on screen keep their stored values.
-        Dim o As Object = New wjRecord
+        Dim o As ValueType = New wjRecord ' ValueType: an Object variable would be copied at each SetValue call
         If curRow IsNot Nothing Then
             For Each f In GetType(wjRecord).GetFields()
                 Dim col As String = If(WjAlias.ContainsKey(f.Name), WjAlias(f.Name), "wj_" & f.Name.ToLower)
@@ -554,6 +563,10 @@ Public Class frmJupsu
         Else
             Model.WjRepository.WjUpdate(wjR, lblDdocdocid.Text, False)
         End If
+        ' 인적사항 변경이력 (frmWjLogList): the saved row, its time and PC, into wjlog.
+        Dim cols As String = String.Join(", ", Sel("SELECT column_name FROM information_schema.columns WHERE table_schema = DATABASE() AND table_name = 'wjlog' AND column_name IN " &
+            "(SELECT column_name FROM information_schema.columns WHERE table_schema = DATABASE() AND table_name = 'wj')").AsEnumerable.Select(Function(r) r(0).ToString))
+        Exe("INSERT INTO wjlog (" & cols & ", wj_logtime, wj_comname) SELECT " & cols & ", DATE_FORMAT(NOW(), '%Y%m%d%H%i%s'), @p1 FROM wj WHERE wj_auto = @p0", wjAuto, COMNAME & "")
         curRow = WjSelect("wj_auto = @p0", wjAuto).AsEnumerable.FirstOrDefault
         chkChartChng.Checked = False
         txtCSuname.Text = wjR.cSuname
@@ -574,6 +587,7 @@ Public Class frmJupsu
 #Region " 접수 "
     Private Sub btnJupsu_Click(sender As Object, e As EventArgs) Handles btnJupsu.Click
         If rJupsu(txtChartNum.Text, txtCSuname.Text, CodeOf(cmbJinchal), txtJumin.Text, "", txtSuname.Text, "") Then
+            PIConsent(False)
             Init(1)
             dtpNow.Text = Format(Date.Today, "yyyyMMdd")
             txtJo.Focus()
@@ -684,6 +698,18 @@ Public Class frmJupsu
             If chkDdocdoc.Checked Then ddid = lblDdocdocJupsuid.Text : ddnonftf = lblddNonftf.Text
         End If
 
+        ' 의료급여 needs today's eligibility reply (asked when none); insured patients are held to their latest reply.
+        If IsNumeric(saup) AndAlso (Yuhyung = "05" OrElse Yuhyung = "04") Then
+            Dim cs As String = CSuname, eg As String = "", em As String = ""
+            If Not If(Yuhyung = "05", modEMRJupsu.Message2Read(ymd, Jumin, saup, Jinchal, Yuhyung, cs, eg, em),
+                      modEMRJupsu.Message2ReadRestrict(ymd, Jumin, saup, Jinchal, Yuhyung, CSuname, gongsang, eg, em)) Then
+                If eg <> "Y" Then Msg(em, MessageBoxButtons.OK, 1, "") : Return False
+                If Interactive AndAlso Msg(em & If(em.Contains("접수하시겠습니까"), "", vbCrLf & "그래도 접수하시겠습니까?"), MessageBoxButtons.YesNo, 2, "") <> DialogResult.Yes Then Return False
+            ElseIf em <> "" AndAlso Interactive Then
+                Msg(em, MessageBoxButtons.OK, 1, "")
+            End If
+        End If
+
         Dim jdAuto = Exe("INSERT INTO jd (jd_ymd, jd_time, jd_chart, jd_jinchal, jd_saup, jd_check, jd_suname, jd_jumin, jd_sex, jd_nai, jd_boryu, jd_yuhyung, " &
                          " jd_chymd, jd_sayu, jd_username, jd_er, jd_chojae, jd_gongsang, jd_yewe, jd_etc1, jd_etc2, jd_etc3, jd_etc4, jd_etc8, jd_etc14, jd_etc15, " &
                          " jd_ddnonftf, jd_indate) VALUES (@p0, @p1, @p2, @p3, @p4, '0', @p5, " & Encryptsql(Jumin) & ", @p6, @p7, '0', @p8, @p9, @p10, @p11, @p12, " &
@@ -693,6 +719,7 @@ Public Class frmJupsu
 
         Exe("UPDATE wj SET wj_lymd = @p1, wj_fymd = IF(wj_fymd = '', @p1, wj_fymd), wj_jinchal = @p2 WHERE wj_chart = @p0", Chart, ymd, Jinchal)
         If ykAuto > 0 Then Exe("UPDATE yk SET yk_check = '1' WHERE yk_auto = @p0", ykAuto)
+        If examEjChart = Chart Then Exe("UPDATE jd SET jd_etc23 = @p0 WHERE jd_auto = @p1", examEjAuto, jdAuto) : examEjChart = ""
         If mine Then
             If lblykAuto.Text <> "" Then Exe("UPDATE yk SET yk_check = '1' WHERE yk_auto = @p0", Val(lblykAuto.Text)) : lblykAuto.Text = ""
             If _frmSprKicho IsNot Nothing Then _frmSprKicho.KcSave(Chart, nai)
@@ -722,10 +749,42 @@ Public Class frmJupsu
         If _frmSprKicho IsNot Nothing Then _frmSprKicho.nMsgdisplay()
     End Function
 
-    ''' <summary>NHIS eligibility query; needs no window state (careSupply). No NHIS link here yet: not qualified.</summary>
+    ''' <summary>
+    ''' NHIS eligibility query to the service named in suclient.ini [NHIS] QualifyUrl; needs no window state (careSupply).
+    ''' The reply goes to nmessage2 (Message2Read) and nmsgdis (자격확인내역). True when the person is insured and has not
+    ''' lost coverage. A newborn (Baby) without a resident number is looked up under the mother's. Flag: no messages.
+    ''' </summary>
     Function qualifySeek(Jumin As String, Suname As String, Saup As String, yoyangKiho As String, Ymd As String, Jinchal As String, Baby As String,
                          motherJumin As String, motherName As String, Flag As Boolean, s1 As String, s2 As String, s3 As String) As Boolean
-        Return False
+        Dim url As String = IniFile_Read(BasePath & "\suclient.ini", "NHIS", "QualifyUrl")
+        Jumin = Replace(Trim(Jumin), "-", "") & ""
+        If Trim(Baby) <> "" AndAlso Jumin.Length <> 13 Then Jumin = Replace(Trim(motherJumin), "-", "") : Suname = Trim(motherName)
+        Dim p As XElement
+        Try
+            Using c As New Net.WebClient
+                p = XElement.Parse(System.Text.Encoding.UTF8.GetString(c.UploadValues(url, New Specialized.NameValueCollection From {
+                    {"jumin", Jumin}, {"name", Trim(Suname)}, {"ymd", Ymd}, {"yoyangkiho", yoyangKiho}})))
+            End Using
+        Catch ex As Exception
+            If Not Flag Then Msg("자격조회를 할 수 없습니다." & vbCrLf & ex.Message, MessageBoxButtons.OK, 1, "")
+            Return False
+        End Try
+        If p.@found <> "Y" Then
+            If Not Flag Then Msg(Suname & "님은 자격조회 대상자가 아닙니다.", MessageBoxButtons.OK, 1, "")
+            Return False
+        End If
+        Exe("DELETE FROM nmessage2 WHERE msg2_ymd = @p0 AND msg2_jumin = " & Encryptsql(Jumin) & " AND msg2_saup = @p1", Ymd, Saup)
+        Exe("INSERT INTO nmessage2 (msg2_ymd, msg2_jumin, msg2_saup, msg2_yuhyung, msg2_suname, msg2_jinchal, msg2_dprtyn, msg2_resymd, msg2_specialcode, " &
+            " msg2_ykiho1, msg2_ykiho2, msg2_requestyn, msg2_etc3, msg2_etc5, msg2_etc11, msg2_etc17, msg2_etc40) VALUES (@p0, " & Encryptsql(Jumin) &
+            ", @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @p14, @p15)", Ymd, Saup, p.@yuhyung & "", Trim(Suname), Jinchal,
+            p.@dprtyn & "", p.@resymd & "", p.@specialcode & "", p.@ykiho1 & "", p.@ykiho2 & "", p.@requestyn & "", p.@etc3 & "", p.@etc5 & "", p.@etc11 & "", p.@etc17 & "", p.@etc40 & "")
+        For Each d In p.Elements("DIS")
+            Exe("REPLACE INTO nmsgdis (ndis_jumin, ndis_index, ndis_symd, ndis_eymd, ndis_specialkiho, ndis_gongsang, ndis_jongbl, ndis_number, ndis_skcode1, ndis_skcode2) " &
+                " VALUES (" & Encryptsql(Jumin) & ", @p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8)", d.@index & "", d.@symd & "", d.@eymd & "", d.@specialkiho & "",
+                d.@gongsang & "", d.@jongbl & "", d.@number & "", d.@skcode1 & "", d.@skcode2 & "")
+        Next
+        qualifySeek = Not {"01", "03", "04", "05"}.Contains(p.@etc17 & "") AndAlso (p.@resymd & "" = "" OrElse p.@resymd > Ymd)
+        If Not Flag Then Msg(Suname & "님은 " & If(qualifySeek, "자격이 확인되었습니다.", "자격을 상실하였습니다."), MessageBoxButtons.OK, 1, "")
     End Function
 
     ''' <summary>Outpatient booking from a payment row (frmSprSd).</summary>
@@ -735,7 +794,68 @@ Public Class frmJupsu
         _frmSprKicho.YeyakListLoad(2)
     End Sub
 
+    ' The screening reception ExamInfoSave stored last, for the visit of that chart JupsuOk writes next (jd_etc23).
+    Private examEjChart As String = "", examEjAuto As Long
+
+    ''' <summary>
+    ''' 검진접수 of a chart booked for a screening (yk gubun 5) on the reception date, before JupsuOk receives it: the NHIS
+    ''' screening lookup goes to the exam database (exam_injuk; its targets in exam_gumjin, each with the history row of its
+    ''' kind at the same position in exam_sugum; exam_jupsu; the ordered kinds in exam_gumjinorder), the booking to exam_yk.
+    ''' Ordered are the items picked in sprGumjin for the patient shown, otherwise the targets not yet taken.
+    ''' </summary>
     Sub ExamInfoSave(Chart As String, Suname As String, Jinchal As String, Jumin As String, Yuhyung As String, Juso As String, SebuJuso As String)
+        examEjChart = ""
+        Dim ymd As String = ""
+        JupYmd(ymd)
+        Dim ykAuto As Integer = modEMRJupsu.GetGumjinYkAuto(Chart, ymd)
+        Dim wj = Sel("SELECT wj_birthday, wj_sex, wj_tel, wj_hptel, wj_email, " & Decryptsql("wj_jumin", "wjjumin") & " FROM wj WHERE wj_chart = @p0", Chart)
+        If ykAuto = 0 OrElse wj.Rows.Count = 0 Then Exit Sub
+        Dim w = wj.Rows(0)
+        Jumin = Replace(Trim(Jumin), "-", "")
+        If Jumin.Length <> 13 Then Jumin = Trim(w("wjjumin") & "")
+        Dim r As CheckExamResult
+        Try
+            r = Task.Run(Function() HsApi.FetchCheckExam(New CheckExamArgs With {.Jinchal = Strings.Left(Trim(Jinchal), 2), .Jumin = Jumin, .Ymd = ymd, .Suname = Trim(Suname)})).Result
+        Catch ex As Exception
+            Msg("검진자격을 조회할 수 없습니다." & vbCrLf & ex.GetBaseException().Message, MessageBoxButtons.OK, 1, "")
+            Exit Sub
+        End Try
+        Dim ij = r.InjukDataList.InjukRows(0)
+        Dim eiAuto = Exe("INSERT INTO exam.exam_injuk (ei_yyyy, ei_name, ei_jumin, ei_birth, ei_sex, ei_chart, ei_jisa, ei_jungno, ei_gubun, ei_jindan_target, " &
+                         " ei_searchdate, ei_juso, ei_detailjuso, ei_email, ei_phone, ei_mobile) VALUES (@p0, @p1, HEX(" & Encryptsql(Jumin) & "), @p2, @p3, @p4, @p5, @p6, @p7, @p8, " &
+                         " DATE_FORMAT(NOW(), '%Y%m%d%H%i%s'), @p9, @p10, @p11, @p12, @p13)", ij.BusinessYear & "", Trim(Suname), w("wj_birthday") & "", w("wj_sex") & "",
+                         Chart, ij.BranchName & "", ij.HealthInsuranceNumber & "", ij.HealthCareClassificationName & "", ij.InsuranceSubscriberType & "",
+                         Trim(Juso & ""), Trim(SebuJuso & ""), w("wj_email") & "", w("wj_tel") & "", w("wj_hptel") & "")
+        SaveExamLog("exam_injuk", SaveLogKind.Insert, eiAuto, "ei_auto")
+        Dim kinds As New Dictionary(Of String, String) From {{"A0", "01 02"}, {"C1", "03"}, {"D1", "04 15"}, {"D2", "05 16"}, {"D3", "06"}, {"D4", "08"}, {"D5", "07"}, {"D6", "11"}, {"D7", "09"}}
+        Dim items = GetType(ExamGumjinRow).GetProperties().Where(Function(x) x.Name Like "A1##").ToList()
+        For Each g In r.GumjinDataList.GumjinRows
+            Exe("INSERT INTO exam.exam_gumjin (eg_eiauto, eg_bz_yyyy, eg_hc_tgt_pttn_cd, eg_hc_tgt_pttn_nm, eg_pyam_pay_pttn_cd, eg_sba_rat_cd, eg_sugumyn, eg_hc_fr_dt, " &
+                " eg_hc_to_dt, eg_limit_yn, eg_hsym_nm" & String.Concat(items.Select(Function(x) ", eg_" & LCase(x.Name))) & ") VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10" &
+                String.Concat(items.Select(Function(x, i) ", @p" & (11 + i))) & ")",
+                {CObj(eiAuto), g.BzYear, g.HcTargetPatternCode, g.HcTargetPatternName, g.PyamPayPatternCode, g.SbaRatCode, g.Sugumyn, g.Symd, g.Eymd, g.Limityn, g.HealthSymbolName}.
+                Concat(items.Select(Function(x) x.GetValue(g))).Select(Function(v) CObj(v & "")).ToArray())
+            ' frmExamCheck pairs the stored history rows with the targets by position; a target without one gets an empty row.
+            Dim k As String = If(kinds.ContainsKey(g.HcTargetPatternCode & ""), kinds(g.HcTargetPatternCode), "-")
+            Dim s = If(g.Sugumyn = "Y", r.SugumDataList.SugumRows.FirstOrDefault(Function(x) Split(k).Contains(x.HcKindCode & "")), Nothing)
+            If s Is Nothing Then s = New ExamSugumRow
+            Exe("INSERT INTO exam.exam_sugum (es_eiauto, es_hc_dt, es_plc_type, es_hcc_no, es_hcc_nm, es_hc_kind_cd) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)",
+                eiAuto, s.WbHcDate & "", s.WbPlaceType & "", s.WbHccNumber & "", s.WbHccName & "", s.HcKindCode & "")
+        Next
+        examEjAuto = Exe("INSERT INTO exam.exam_jupsu (ej_eiauto, ej_ymd, ej_state, ej_chart, ej_yuhyung, ej_jupsuyn, ej_inuser, ej_indate, ej_dc) " &
+                         " VALUES (@p0, @p1, '접수', @p2, @p3, 'Y', @p4, DATE_FORMAT(NOW(), '%Y%m%d%H%i%s'), '0')", eiAuto, ymd, Chart, Trim(Yuhyung), jUsrR.ID & "")
+        examEjChart = Chart
+        SaveExamLog("exam_jupsu", SaveLogKind.Insert, examEjAuto, "ej_auto")
+        Dim sv = sprGumjin.Sheets(0)
+        Dim picked = If(Chart = txtChartNum.Text, Enumerable.Range(0, sv.RowCount).Where(Function(i) sv.Cells(i, 0).Value = True).
+                        Select(Function(i) CType(sv.Cells(i, 0).Tag, ExamGumjinRow)).ToList(), New List(Of ExamGumjinRow))
+        If picked.Count = 0 Then picked = r.GumjinDataList.GumjinRows.Where(Function(x) x.Sugumyn <> "Y").ToList()
+        For Each g In picked
+            SaveExamLog("exam_gumjinorder", SaveLogKind.Insert, Exe("INSERT INTO exam.exam_gumjinorder (go_ejauto, go_pttn_cd, go_dc) VALUES (@p0, @p1, '0')",
+                                                                      examEjAuto, g.HcTargetPatternCode & ""), "go_auto")
+        Next
+        Exe("INSERT INTO exam.exam_yk (ey_ykauto) VALUES (@p0)", ykAuto)
+        _frmExamDaegi.SprExamDaegiListLoad()
     End Sub
 
     ''' <summary>Checkup target row into sprGumjin (the caller empties it first).</summary>
@@ -750,15 +870,68 @@ Public Class frmJupsu
         End With
     End Sub
 
+    ''' <summary>Copies the row of an exam table into its log table in examlog with the kind, user and time.</summary>
     Sub SaveExamLog(Table As String, Kind As SaveLogKind, Auto As Integer, KeyCol As String)
-        CsLog.Save("exam", Table, Kind, jUsrR.ID & "", "AND " & KeyCol & " = " & Auto)
+        Exe("INSERT INTO examlog." & Table & "log SELECT t.*, @p0, @p1, DATE_FORMAT(NOW(), '%Y%m%d%H%i%s') FROM exam." & Table & " t WHERE " & KeyCol & " = @p2",
+            CInt(Kind), jUsrR.ID & "", Auto)
     End Sub
 
+    ''' <summary>
+    ''' 입원진료비 of the discharge-wait row: the patient's latest stay (it), its insurance periods (ich), rooms (bsh) and the
+    ''' inpatient payments (sn, weibgu 1) from admission to discharge (today while still in), in a window that prints.
+    ''' </summary>
     Sub IBVill(Chart As String, Yuhyung As String, Jinchal As String, Kwamok As String)
+        Dim st = Sel("SELECT * FROM it WHERE it_chart = @p0 AND it_dc <> '1' ORDER BY it_ibymd DESC LIMIT 1", Chart)
+        If st.Rows.Count = 0 Then Msg("입원내역이 없습니다.", MessageBoxButtons.OK, 1, "") : Exit Sub
+        Dim it As DataRow = st.Rows(0), ib As String = it("it_ibymd") & "", te As String = it("it_teymd") & ""
+        Dim lines As New List(Of Object()) From {
+            New Object() {"입원", Dtrim(ib) & " ~ " & Dtrim(te), "진료실 " & Jinchal, "과목 " & Kwamok, "유형 " & Yuhyung}}
+        For Each r As DataRow In Sel("SELECT ch_yuhyung, ch_startymd, ch_endymd FROM ich WHERE ch_chart = @p0 AND ch_ibymd = @p1 ORDER BY ch_startymd", Chart, ib).Rows
+            lines.Add({"보험", Dtrim(r("ch_startymd")) & " ~ " & Dtrim(r("ch_endymd")), "유형 " & r("ch_yuhyung")})
+        Next
+        For Each r As DataRow In Sel("SELECT bsh_ymd, bsh_bscode FROM bsh WHERE bsh_chart = @p0 AND bsh_ibymd = @p1 ORDER BY bsh_ymd", Chart, ib).Rows
+            lines.Add({"병실", Dtrim(r("bsh_ymd")), Format(Val(r("bsh_bscode") & ""), "000/0000/00")})
+        Next
+        ' Split payments of one visit repeat its totals (MAX) and split the money paid (SUM), as the payment list reads them.
+        Dim tot(7) As Long, last As String = If(te <> "", te, Format(Now, "yyyyMMdd"))
+        For y = Val(Strings.Left(ib, 4)) To Val(Strings.Left(last, 4))
+            If Not TableExist(myCon, "", WSREC.DBDir, "sn" & y) Then Continue For
+            For Each r As DataRow In Sel("SELECT sn_ymd, MAX(sn_chongkumak), MAX(sn_chungkumak), MAX(sn_boninkumak), MAX(sn_bigupkumak), SUM(sn_dckumak), SUM(sn_cash), SUM(sn_card), SUM(sn_misukumak) FROM sn" & y &
+                                         " WHERE sn_chart = @p0 AND sn_weibgu = '1' AND sn_ymd BETWEEN @p1 AND @p2 GROUP BY sn_ymd, sn_sunapgu ORDER BY sn_ymd", Chart, ib, last).Rows
+                Dim l As New List(Of Object) From {"수납", Dtrim(r(0))}
+                For k = 0 To 7
+                    tot(k) += Val(r(k + 1) & "") : l.Add(Format(Val(r(k + 1) & ""), "#,0"))
+                Next
+                lines.Add(l.ToArray)
+            Next
+        Next
+        lines.Add(New Object() {"합계", ""}.Concat(tot.Select(Function(v) CObj(Format(v, "#,0")))).ToArray)
+
+        Dim spd As New FarPoint.Win.Spread.FpSpread With {.Dock = DockStyle.Fill}
+        Dim sh As New FarPoint.Win.Spread.SheetView With {.SheetName = "입원진료비", .RowCount = lines.Count, .ColumnCount = 10}
+        spd.Sheets.Add(sh)
+        Dim heads = {"구분", "일자", "총진료비", "청구액", "본인부담", "비급여", "할인", "현금", "카드", "미수"}
+        For c = 0 To 9
+            sh.ColumnHeader.Cells(0, c).Text = heads(c)
+            sh.Columns(c).Width = If(c = 1, 170, 80)
+        Next
+        For i = 0 To lines.Count - 1
+            For c = 0 To lines(i).Length - 1
+                sh.Cells(i, c).Text = lines(i)(c) & ""
+            Next
+        Next
+        Dim title As String = "입원진료비  " & it("it_suname") & " (" & Chart & ")"
+        sh.PrintInfo.Header = "/c/fz""14""/fb1" & title & "/n"
+        Dim btn As New Button With {.Text = "출력", .Dock = DockStyle.Bottom}
+        AddHandler btn.Click, Sub() spd.SafePrint(spd, 0)
+        Dim f As New Form With {.Text = title, .Size = New Size(1000, 400), .Tag = spd}
+        f.Controls.Add(spd) : f.Controls.Add(btn)
+        f.Show(Me)
     End Sub
 
     Function restKumakSeek(Chart As String) As String
-        Return ""
+        ' What the chart's inpatient bills still waiting in sd (weibgu 1, not paid) come to.
+        Return Sel("SELECT IFNULL(SUM(sd_sunapkumak), 0) FROM sd WHERE sd_chart = @p0 AND sd_weibgu = '1' AND sd_sunapchk <> '1'", Chart).Rows(0)(0) & ""
     End Function
 
     ''' <summary>An unknown 사업장기호 can be registered in jh with the type on screen.</summary>
@@ -825,12 +998,22 @@ Public Class frmJupsu
     End Sub
 
     Private Sub mnuPIInformation_Click(sender As Object, e As EventArgs) Handles mnuPIInformation.Click
-        If Not PatientShown() Then Exit Sub
+        If PatientShown() Then PIConsent(True)
+    End Sub
+
+    ''' <summary>
+    ''' 개인정보 동의 of the patient shown: inShow opens the latest consent (or a blank form) as a dialog; otherwise
+    ''' (at reception) a blank form opens beside the window only when PIInfoSeek2 finds no consent given.
+    ''' </summary>
+    Sub PIConsent(inShow As Boolean)
         Dim ymd As String = ""
         JupYmd(ymd)
         Dim saup As String = modEMRJupsu.JinchalSaupSeek(CodeOf(cmbJinchal), ymd)
+        Dim kiho As String = WKSREC(Val(saup)).Yoyangno, jumin As String = Replace(txtJumin.Text, "-", "")
+        If Not inShow AndAlso modEMRJupsu.PIInfoSeek2(kiho, jumin) Then Exit Sub
         Dim f As New frmPIInformation(Me)
-        If f.PIInformationLoad(saup, WKSREC(Val(saup)).Yoyangno, Replace(txtJumin.Text, "-", ""), txtSuname.Text, ymd, True, False, txtChartNum.Text) Then f.ShowDialog()
+        If Not f.PIInformationLoad(saup, kiho, jumin, txtSuname.Text, ymd, inShow, False, txtChartNum.Text) Then Exit Sub
+        If inShow Then f.ShowDialog() Else f.Show(Me)
     End Sub
 
     Private Sub mnuPIFormList_Click(sender As Object, e As EventArgs) Handles mnuPIFormList.Click
@@ -852,6 +1035,7 @@ Public Class frmJupsu
     Private Sub mnuQRScan_Click(sender As Object, e As EventArgs) Handles mnuQRScan.Click
         Dim code As String = patientCheckListProcedure.QRScanShow()
         If code = "" Then Exit Sub
+        If Not patientCheckListProcedure.isQRCode(code) Then Msg("모바일 건강보험증 QR코드가 아닙니다.", MessageBoxButtons.OK, 1, "") : Exit Sub
         Dim chart As String = patientCheckListProcedure.chartSeekFromJumin(code)
         If chart <> "" AndAlso chart <> "NEW" Then LinkChartSelect(chart)
     End Sub
@@ -875,9 +1059,48 @@ Public Class frmJupsu
         f.ShowDialog()
     End Sub
 
+    Private Sub mnuJagyok_Click(sender As Object, e As EventArgs) Handles mnuJagyok.Click
+        If PatientShown() Then JagyokSeek()
+    End Sub
+
+    ''' <summary>검진대상자 조회 of the patient shown; the items picked in frmExamCheck2 go to sprGumjin.</summary>
+    Private Async Sub mnuExamCheck_Click(sender As Object, e As EventArgs) Handles mnuExamCheck.Click
+        If Not PatientShown() Then Exit Sub
+        Dim ymd As String = ""
+        JupYmd(ymd)
+        Dim args As New CheckExamArgs With {.Jinchal = CodeOf(cmbJinchal), .Jumin = Replace(txtJumin.Text, "-", ""), .Ymd = ymd, .Suname = Trim(txtSuname.Text)}
+        Dim r As CheckExamResult
+        Try
+            r = Await HsApi.FetchCheckExam(args)
+        Catch ex As Exception
+            Msg(ex.Message, MessageBoxButtons.OK, 1, "")
+            Exit Sub
+        End Try
+        Dim f As New frmExamCheck2(r.ServiceType, r.InjukDataList, r.GumjinDataList, r.SugumDataList, Me, "접수실", 0, args)
+        f.ShowDialog()
+    End Sub
+
     Private Sub mnuJupCapSet_Click(sender As Object, e As EventArgs) Handles mnuJupCapSet.Click
         Dim f As New frmJupCapSet With {.MainForm = Me}
         f.ShowDialog()
+    End Sub
+
+    ' 환자 사진: double-clicking the camera box saves its frame as BasePath\Photo\<chart>.jpg.
+    Private Sub capCapture_DoubleClick(sender As Object, e As EventArgs) Handles capCapture.DoubleClick
+        If Not PatientShown() OrElse Not modCapture.Connect(capCapture) Then Exit Sub
+        IO.Directory.CreateDirectory(BasePath & "\Photo")
+        capCapture.CaptureFrameTo(VidGrab.TFrameCaptureDest.fc_JpegFile, BasePath & "\Photo\" & txtChartNum.Text & ".jpg")
+        modCapture.DisConnect(capCapture)
+    End Sub
+
+    ' 제증명 drop-down: the certificates issued to the patient shown on the reception date.
+    Private ReadOnly cerManager As New CertificateControlManager
+    Private Sub mnuCertificate_Click(sender As Object, e As EventArgs) Handles mnuCertificate.Click
+        If Not PatientShown() Then Exit Sub
+        Dim ymd As String = ""
+        JupYmd(ymd)
+        cerManager.StopTickAndHide()
+        cerManager.LoadCertificateList(Me, New jrRecord With {.Chart = txtChartNum.Text, .Jinchal = CodeOf(cmbJinchal), .Yuhyung = CodeOf(cmbYuhyung), .Ymd = ymd}, jUsrR, Nothing)
     End Sub
 #End Region
 
