@@ -159,6 +159,8 @@ Public Class frmSprJupsu
 
         Select Case e.KeyCode
             Case Windows.Forms.Keys.Enter
+                ' The cases below place the cursor themselves; the grid's own Enter (next row) must not follow.
+                e.Handled = True
                 If sprJubsu.ActiveSheetIndex >= 0 Then
                     With sprJubsu.Sheets(0)
                         i = .ActiveRowIndex
