@@ -433,8 +433,6 @@ Partial Public Class frmSprKicho
                     ' A five-digit time is taken to have lost its leading zero, so it is compared
                     ' as HHmmss with tTime.
                     If Len(rTime) = 5 Then rTime = "0" & rTime
-                    ' A time booked as HHmm is compared as HHmm00.
-                    If Len(rTime) = 4 Then rTime &= "00"
                     If Trim(rYMD) = Trim(tYmd) And Val(rTime) <= Val(tTime) Then
                         ' Each row's Tag must hold a YeyakRecord.
                         wYR = .Rows(i).Tag

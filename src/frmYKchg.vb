@@ -227,8 +227,7 @@ Public Class frmYKchg
         End If
 
         Dim ymd As String = Format(dtiYmd.Value, "yyyyMMdd")
-        ' The time keeps the stored length: HHmm, or HHmmss when the booking had seconds.
-        Dim hm As String = Format(dtiHm.Value, If(Len(Replace(yk.yktime & "", ":", "")) > 4, "HHmmss", "HHmm"))
+        Dim hm As String = Format(dtiHm.Value, "HHmmss")
         Dim jinchal As String = Strings.Left(Trim(cmbJinchal.Text), 2)
         Dim sayucode As String = yk.sayucode & ""
         If cmbSayuCode.SelectedValue IsNot Nothing Then sayucode = Split(cmbSayuCode.SelectedValue.ToString(), ",")(0)

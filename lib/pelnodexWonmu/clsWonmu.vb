@@ -25,7 +25,7 @@ Namespace pelnodexWonmu
             Dim tel As DataTable = Sel(con, db, "SELECT wj_hptel, wj_juso FROM wj WHERE wj_chart = @p0", chart)
             Exec(con, db, "INSERT INTO yk (yk_gubun, yk_chart, yk_suname, yk_jumin, yk_ykymd, yk_yktime, yk_yuhyung, yk_jinchal, yk_sayu, yk_dymd, yk_dtime, yk_ykname, yk_username, yk_hptel, yk_juso, yk_etc1, yk_dc, yk_check) " &
                           "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @p14, @p15, '0', '0')",
-                 gubun & "", chart, suname & "", jumin & "", v(0), v(1), Strings.Left(yuhyung & "", 2), Strings.Left(jinchal & "", 2), v(2),
+                 gubun & "", chart, suname & "", jumin & "", v(0), v(1) & "00", Strings.Left(yuhyung & "", 2), Strings.Left(jinchal & "", 2), v(2),
                  Format(Now, "yyyyMMdd"), Format(Now, "HHmmss"), usr.Name & "", usr.ID & "",
                  If(tel.Rows.Count > 0, tel.Rows(0)("wj_hptel") & "", ""), If(tel.Rows.Count > 0, tel.Rows(0)("wj_juso") & "", ""), memo & "")
             Return True

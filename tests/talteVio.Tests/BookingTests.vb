@@ -74,15 +74,15 @@ Public Class BookingTests
         Using d As New Dialogs
             Dim w = Open()
             Dim chart = NewPatient(w, "Yk List" & Now.Ticks, "8001011234567")
-            Dim clinic = Book(chart, "Yk List", "2", "2359"), surgery = Book(chart, "Yk List", "4", "2359"),
-                checkup = Book(chart, "Yk List", "5", "2359"), first = Book("", "Yk First", "2", "2359")
+            Dim clinic = Book(chart, "Yk List", "2", "235900"), surgery = Book(chart, "Yk List", "4", "235900"),
+                checkup = Book(chart, "Yk List", "5", "235900"), first = Book("", "Yk First", "2", "235900")
             Dim k = w._frmSprKicho
             k.YeyakListLoad(2) : k.YeyakListLoad(3) : k.YeyakListLoad(4)
             Dim s = k.sprKicho.Sheets
             Assert.True(RowOf(s(2), clinic) >= 0 AndAlso RowOf(s(3), surgery) >= 0 AndAlso RowOf(s(4), checkup) >= 0)
             Assert.Equal(-1, RowOf(s(2), surgery))
             Assert.Equal("O", s(2).Cells(RowOf(s(2), first), s(2).Columns("초진").Index).Text)
-            Assert.Equal("23:59", s(2).Cells(RowOf(s(2), clinic), s(2).Columns("예약시간").Index).Text)
+            Assert.Equal("23:59:00", s(2).Cells(RowOf(s(2), clinic), s(2).Columns("예약시간").Index).Text)
             w.Close()
         End Using
     End Sub
@@ -92,7 +92,7 @@ Public Class BookingTests
         Using d As New Dialogs
             Dim w = Open()
             Dim chart = NewPatient(w, "Yk Receive", "8102021234567")
-            Dim auto = Book(chart, "Yk Receive", "2", "2359")
+            Dim auto = Book(chart, "Yk Receive", "2", "235900")
             Dim k = w._frmSprKicho
             k.YeyakListLoad(2)
             k.sprKicho.ActiveSheetIndex = 2
@@ -111,7 +111,7 @@ Public Class BookingTests
         Using d As New Dialogs
             Dim w = Open()
             Dim chart = NewPatient(w, "Yk Due", "8203031234567"), later = NewPatient(w, "Yk Later", "8203031234568")
-            Dim due = Book(chart, "Yk Due", "2", "0000"), notDue = Book(later, "Yk Later", "2", "2359")
+            Dim due = Book(chart, "Yk Due", "2", "000000"), notDue = Book(later, "Yk Later", "2", "235900")
             w._frmSprKicho.YeyakListLoad(2)
             Assert.Equal("1", Value("SELECT yk_check FROM yk WHERE yk_auto = @p0", due))
             Assert.Equal("1", Value("SELECT COUNT(*) FROM jd WHERE jd_chart = @p0 AND jd_ymd = @p1", chart, Today))
@@ -125,7 +125,7 @@ Public Class BookingTests
         Using d As New Dialogs
             Dim w = Open()
             Dim chart = NewPatient(w, "Yk Cancel", "8304041234567")
-            Dim auto = Book(chart, "Yk Cancel", "4", "2359")
+            Dim auto = Book(chart, "Yk Cancel", "4", "235900")
             Dim k = w._frmSprKicho
             k.YeyakListLoad(3)
             k.sprKicho.ActiveSheetIndex = 3
@@ -144,7 +144,7 @@ Public Class BookingTests
         Using d As New Dialogs
             Dim w = Open()
             Dim chart = NewPatient(w, "Yk Change", "8405051234567")
-            Dim auto = Book(chart, "Yk Change", "2", "2359", "chg")
+            Dim auto = Book(chart, "Yk Change", "2", "235900", "chg")
             Dim k = w._frmSprKicho
             k.YeyakListLoad(2)
             k.sprKicho.ActiveSheetIndex = 2
@@ -167,9 +167,9 @@ Public Class BookingTests
                 t.Dispose()
             End Try
             Assert.Equal({chart, "chg", "01 김내과", "23:59"}, shown.Take(4).ToArray)
-            Assert.Equal("2357 02", Value("SELECT CONCAT(yk_yktime, ' ', yk_jinchal) FROM yk WHERE yk_auto = @p0", auto))
+            Assert.Equal("235700 02", Value("SELECT CONCAT(yk_yktime, ' ', yk_jinchal) FROM yk WHERE yk_auto = @p0", auto))
             Dim s = k.sprKicho.Sheets(2)
-            Assert.Equal("23:57", s.Cells(RowOf(s, auto), s.Columns("예약시간").Index).Text)
+            Assert.Equal("23:57:00", s.Cells(RowOf(s, auto), s.Columns("예약시간").Index).Text)
             w.Close()
         End Using
     End Sub
@@ -179,11 +179,11 @@ Public Class BookingTests
         Using d As New Dialogs
             Dim w = Open()
             Dim chart = NewPatient(w, "Yk Keep", "8405051234568")
-            Dim auto = Book(chart, "Yk Keep", "2", "2359")
+            Dim auto = Book(chart, "Yk Keep", "2", "235900")
             Dim k = w._frmSprKicho, s = k.sprKicho.Sheets(2)
             k.YeyakListLoad(2)
             s.SetActiveCell(RowOf(s, auto), 0)
-            Book(chart, "Yk Keep", "2", "2300")
+            Book(chart, "Yk Keep", "2", "230000")
             k.YeyakListLoad(2)
             Assert.Equal(auto.ToString, s.Cells(s.ActiveRowIndex, s.Columns("auto").Index).Text)
             w.Close()
@@ -210,7 +210,7 @@ Public Class BookingTests
                 t.Dispose()
             End Try
             Dim yk = My_SELECT(myCon, "SELECT yk_auto, yk_jinchal, yk_yktime, yk_dc, yk_check FROM yk WHERE yk_chart = '" & chart & "'").Rows(0)
-            Assert.Equal({"02", "2358", "0", "0"}, {yk("yk_jinchal"), yk("yk_yktime"), yk("yk_dc"), yk("yk_check")})
+            Assert.Equal({"02", "235800", "0", "0"}, {yk("yk_jinchal"), yk("yk_yktime"), yk("yk_dc"), yk("yk_check")})
             Assert.True(RowOf(w._frmSprKicho.sprKicho.Sheets(2), yk("yk_auto")) >= 0)
             w.Close()
         End Using
@@ -221,7 +221,7 @@ Public Class BookingTests
         Using d As New Dialogs
             Dim w = Open()
             Dim chart = NewPatient(w, "Yk Click", "8607071234567")
-            Dim auto = Book(chart, "Yk Click", "2", "2359", "checkup"), first = Book("", "Yk Firstvisit", "2", "2359")
+            Dim auto = Book(chart, "Yk Click", "2", "235900", "checkup"), first = Book("", "Yk Firstvisit", "2", "235900")
             w.btnNewChart_Click(w.btnNewChart, EventArgs.Empty)
             Dim k = w._frmSprKicho
             k.YeyakListLoad(2)

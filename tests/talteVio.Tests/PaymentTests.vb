@@ -264,7 +264,7 @@ Public Class PaymentTests
                 Raise(sd, "mnuYk_Click", sd.mnuYk, EventArgs.Empty)
             End Using
             Dim yk = My_SELECT(myCon, $"SELECT yk_ykymd, yk_yktime, yk_jinchal, yk_yuhyung, yk_sayu FROM yk WHERE yk_chart = '{chart}'")
-            Assert.Equal($"{next7} 1030 01 04 follow-up", String.Join(" ", yk.Rows(0).ItemArray))
+            Assert.Equal($"{next7} 103000 01 04 follow-up", String.Join(" ", yk.Rows(0).ItemArray))
             w.Close()
         End Using
     End Sub
