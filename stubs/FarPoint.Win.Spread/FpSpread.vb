@@ -830,6 +830,12 @@ Namespace FarPoint.Win.Spread
                 Return
             End If
             If TypeOf sender Is TextBox AndAlso DirectCast(sender, TextBox).Multiline AndAlso (e.KeyCode = Keys.Up OrElse e.KeyCode = Keys.Down) Then Return
+            ' A key that leaves the cell puts the edit into the cell, then reaches the grid's own KeyDown handlers.
+            If Array.IndexOf({Keys.Enter, Keys.Tab, Keys.Up, Keys.Down}, e.KeyCode) >= 0 Then
+                StopEdit(True)
+                MyBase.OnKeyDown(e)
+                If e.Handled Then e.SuppressKeyPress = True : Return
+            End If
             If HandleKey(e.KeyData, True) Then e.Handled = True : e.SuppressKeyPress = True
         End Sub
 
