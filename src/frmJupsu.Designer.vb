@@ -40,13 +40,13 @@ Partial Class frmJupsu
         Me.LabelX5 = New DevComponents.DotNetBar.LabelX()
         Me.txtJumin = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.LabelX6 = New DevComponents.DotNetBar.LabelX()
-        Me.mtxtBirth = New System.Windows.Forms.MaskedTextBox()
+        Me.mtxtBirth = New MaskBox()
         Me.LabelX7 = New DevComponents.DotNetBar.LabelX()
         Me.txtTel = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.LabelX8 = New DevComponents.DotNetBar.LabelX()
         Me.txtHp = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.LabelX9 = New DevComponents.DotNetBar.LabelX()
-        Me.mtxtPost = New System.Windows.Forms.MaskedTextBox()
+        Me.mtxtPost = New MaskBox()
         Me.LabelX10 = New DevComponents.DotNetBar.LabelX()
         Me.txtEmail = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.LabelX11 = New DevComponents.DotNetBar.LabelX()
@@ -84,9 +84,9 @@ Partial Class frmJupsu
         Me.LabelX23 = New DevComponents.DotNetBar.LabelX()
         Me.txtSungKiho = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.LabelX24 = New DevComponents.DotNetBar.LabelX()
-        Me.mtxtSDate = New System.Windows.Forms.MaskedTextBox()
+        Me.mtxtSDate = New MaskBox()
         Me.LabelX25 = New DevComponents.DotNetBar.LabelX()
-        Me.mtxtADate = New System.Windows.Forms.MaskedTextBox()
+        Me.mtxtADate = New MaskBox()
         Me.chkSanjeHuyu = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me.LabelX26 = New DevComponents.DotNetBar.LabelX()
         Me.txtAcceptNO = New DevComponents.DotNetBar.Controls.TextBoxX()
@@ -97,9 +97,9 @@ Partial Class frmJupsu
         Me.LabelX29 = New DevComponents.DotNetBar.LabelX()
         Me.txtGahaeMyung = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.LabelX30 = New DevComponents.DotNetBar.LabelX()
-        Me.mtxtJDate = New System.Windows.Forms.MaskedTextBox()
+        Me.mtxtJDate = New MaskBox()
         Me.LabelX31 = New DevComponents.DotNetBar.LabelX()
-        Me.mtxtJTime = New System.Windows.Forms.MaskedTextBox()
+        Me.mtxtJTime = New MaskBox()
         Me.gpJupsu = New DevComponents.DotNetBar.Controls.GroupPanel()
         Me.LabelX32 = New DevComponents.DotNetBar.LabelX()
         Me.cmbJinchal = New DevComponents.DotNetBar.Controls.ComboBoxEx()
@@ -129,7 +129,7 @@ Partial Class frmJupsu
         Me.LabelX41 = New DevComponents.DotNetBar.LabelX()
         Me.lblSnymd = New DevComponents.DotNetBar.LabelX()
         Me.LabelX42 = New DevComponents.DotNetBar.LabelX()
-        Me.dtpNow = New System.Windows.Forms.MaskedTextBox()
+        Me.dtpNow = New MaskBox()
         Me.chkNight = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me.optJupsu = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me.OptSunap = New DevComponents.DotNetBar.Controls.CheckBoxX()
@@ -1867,13 +1867,13 @@ Partial Class frmJupsu
     Public WithEvents LabelX5 As DevComponents.DotNetBar.LabelX
     Public WithEvents txtJumin As DevComponents.DotNetBar.Controls.TextBoxX
     Public WithEvents LabelX6 As DevComponents.DotNetBar.LabelX
-    Public WithEvents mtxtBirth As System.Windows.Forms.MaskedTextBox
+    Public WithEvents mtxtBirth As MaskBox
     Public WithEvents LabelX7 As DevComponents.DotNetBar.LabelX
     Public WithEvents txtTel As DevComponents.DotNetBar.Controls.TextBoxX
     Public WithEvents LabelX8 As DevComponents.DotNetBar.LabelX
     Public WithEvents txtHp As DevComponents.DotNetBar.Controls.TextBoxX
     Public WithEvents LabelX9 As DevComponents.DotNetBar.LabelX
-    Public WithEvents mtxtPost As System.Windows.Forms.MaskedTextBox
+    Public WithEvents mtxtPost As MaskBox
     Public WithEvents LabelX10 As DevComponents.DotNetBar.LabelX
     Public WithEvents txtEmail As DevComponents.DotNetBar.Controls.TextBoxX
     Public WithEvents LabelX11 As DevComponents.DotNetBar.LabelX
@@ -1911,9 +1911,9 @@ Partial Class frmJupsu
     Public WithEvents LabelX23 As DevComponents.DotNetBar.LabelX
     Public WithEvents txtSungKiho As DevComponents.DotNetBar.Controls.TextBoxX
     Public WithEvents LabelX24 As DevComponents.DotNetBar.LabelX
-    Public WithEvents mtxtSDate As System.Windows.Forms.MaskedTextBox
+    Public WithEvents mtxtSDate As MaskBox
     Public WithEvents LabelX25 As DevComponents.DotNetBar.LabelX
-    Public WithEvents mtxtADate As System.Windows.Forms.MaskedTextBox
+    Public WithEvents mtxtADate As MaskBox
     Public WithEvents chkSanjeHuyu As DevComponents.DotNetBar.Controls.CheckBoxX
     Public WithEvents LabelX26 As DevComponents.DotNetBar.LabelX
     Public WithEvents txtAcceptNO As DevComponents.DotNetBar.Controls.TextBoxX
@@ -1924,9 +1924,9 @@ Partial Class frmJupsu
     Public WithEvents LabelX29 As DevComponents.DotNetBar.LabelX
     Public WithEvents txtGahaeMyung As DevComponents.DotNetBar.Controls.TextBoxX
     Public WithEvents LabelX30 As DevComponents.DotNetBar.LabelX
-    Public WithEvents mtxtJDate As System.Windows.Forms.MaskedTextBox
+    Public WithEvents mtxtJDate As MaskBox
     Public WithEvents LabelX31 As DevComponents.DotNetBar.LabelX
-    Public WithEvents mtxtJTime As System.Windows.Forms.MaskedTextBox
+    Public WithEvents mtxtJTime As MaskBox
     Public WithEvents gpJupsu As DevComponents.DotNetBar.Controls.GroupPanel
     Public WithEvents LabelX32 As DevComponents.DotNetBar.LabelX
     Public WithEvents cmbJinchal As DevComponents.DotNetBar.Controls.ComboBoxEx
@@ -1956,7 +1956,7 @@ Partial Class frmJupsu
     Public WithEvents LabelX41 As DevComponents.DotNetBar.LabelX
     Public WithEvents lblSnymd As DevComponents.DotNetBar.LabelX
     Public WithEvents LabelX42 As DevComponents.DotNetBar.LabelX
-    Public WithEvents dtpNow As System.Windows.Forms.MaskedTextBox
+    Public WithEvents dtpNow As MaskBox
     Public WithEvents chkNight As DevComponents.DotNetBar.Controls.CheckBoxX
     Public WithEvents optJupsu As DevComponents.DotNetBar.Controls.CheckBoxX
     Public WithEvents OptSunap As DevComponents.DotNetBar.Controls.CheckBoxX

@@ -1105,3 +1105,16 @@ Public Class frmJupsu
 #End Region
 
 End Class
+
+''' <summary>The main window's masked fields: Text takes Nothing as empty, as on .NET (Mono's MaskedTextBox throws on it).</summary>
+Public Class MaskBox
+    Inherits MaskedTextBox
+    Public Overrides Property Text As String
+        Get
+            Return MyBase.Text
+        End Get
+        Set(value As String)
+            MyBase.Text = If(value, "")
+        End Set
+    End Property
+End Class
