@@ -217,6 +217,9 @@ Public Class ReceptionPanelTests
             Assert.Equal("Works", .Cells(0, 5).Text)
             Assert.Equal("4.보험", .Cells(0, 4).Text)
             Assert.Equal(6, .ActiveColumnIndex)
+            ' A double-click copies the row (its accident fields empty) into the main window's insurance fields.
+            Raise(w._frmSprJupsu, "sprJubsu_CellDoubleClick", spr, New FarPoint.Win.Spread.CellClickEventArgs(Nothing, 0, 3, 0, 0, MouseButtons.Left, False, False))
+            Assert.Equal({code, "Works"}, {w.txtSaupkiho.Text, w.txtSaupMyung.Text})
             Using ans As New Answers
                 Raise(w._frmSprJupsu, "sprJubsu_KeyDown", spr, enter)
                 Assert.Contains(ans.Texts, Function(t) t.Contains("접수하시겠습니까?"))
