@@ -2,10 +2,11 @@
 SET NAMES utf8mb4;
 USE cs2002;
 
--- modCommon.SetupLoad (issue 5): the resident-number key and encryption type, the jinryo schema prefix, site 01,
+-- modCommon.SetupLoad (issue 5): the resident-number key and encryption type, the jinryo schema prefix, inpatient care
+-- (IbwonYn: frmSprIt lists admission waits), site 01,
 -- and a user allowed to open 접수실 (authReadFromID).
 INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES
-  ('00', 'EncKey', 'talteVio-dev-key'), ('00', '237', '1'), ('00', 'JinryoDir', 'jinryo'),
+  ('00', 'EncKey', 'talteVio-dev-key'), ('00', '237', '1'), ('00', 'JinryoDir', 'jinryo'), ('00', 'IbwonYn', 'Y'),
   ('01', 'SangHo', '예시의원'), ('01', 'Yoyangno', '12345678');
 INSERT IGNORE INTO member (user_id, user_name, user_part) VALUES ('admin', '관리자', '');
 INSERT IGNORE INTO userauth (ua_id, ua_program, ua_run, ua_insert, ua_update, ua_delete, ua_print) VALUES ('admin', '접수실', '1', '1', '1', '1', '1');
@@ -35,3 +36,12 @@ INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES
 INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES ('00', '062', 'clinic01'), ('00', '080', 'Nhis1234');
 INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('검진실', '검진API인증키1', 'stand-in-key');
 
+
+-- issue 13: the screening room in use (검진사용): the 예약(건강검진) sheet, the screening waiting list, 검진접수 (ExamInfoSave).
+INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('검진실', '검진사용', 'Y');
+-- issue 9: bookings can be changed (예약변경 on the booking sheets' right-click menu).
+INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('접수실', '예약구분', '2');
+-- booking reasons (kt group 13) for the reason picker of the booking sheet (right-click on 예약사유).
+INSERT IGNORE INTO kt (kt_code, kt_myung) VALUES ('1301', '정기검진'), ('1302', '예방접종');
+-- issue 8: the patient barcode label on the waiting list's right-click menu (환자바코드출력).
+INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES ('00', 'UsePatientBarcodePrint', 'Y');

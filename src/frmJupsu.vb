@@ -108,8 +108,9 @@ Public Class frmJupsu
         _frmSprJupsu.Init()
         _frmSprSd.Init()
         _frmSprSd.sdListLoad(dgchoices)
-        _frmSprIt.JsdQuery(_frmSprIt.sprIt, "1")
+        ' Te.Init zeroes the wait count that JsdQuery then sets.
         _frmSprTe.Init()
+        _frmSprIt.JsdQuery(_frmSprIt.sprIt, "1")
         _frmSprTe.TeMyungDan()
         _frmSprJiwon.Init()
         _frmSprJiwon.JiwonListLoad(0)
@@ -718,6 +719,7 @@ Public Class frmJupsu
 
         Exe("UPDATE wj SET wj_lymd = @p1, wj_fymd = IF(wj_fymd = '', @p1, wj_fymd), wj_jinchal = @p2 WHERE wj_chart = @p0", Chart, ymd, Jinchal)
         If ykAuto > 0 Then Exe("UPDATE yk SET yk_check = '1' WHERE yk_auto = @p0", ykAuto)
+        If examEjChart = Chart Then Exe("UPDATE jd SET jd_etc23 = @p0 WHERE jd_auto = @p1", examEjAuto, jdAuto) : examEjChart = ""
         If mine Then
             If lblykAuto.Text <> "" Then Exe("UPDATE yk SET yk_check = '1' WHERE yk_auto = @p0", Val(lblykAuto.Text)) : lblykAuto.Text = ""
             If _frmSprKicho IsNot Nothing Then _frmSprKicho.KcSave(Chart, nai)
@@ -792,7 +794,68 @@ Public Class frmJupsu
         _frmSprKicho.YeyakListLoad(2)
     End Sub
 
+    ' The screening reception ExamInfoSave stored last, for the visit of that chart JupsuOk writes next (jd_etc23).
+    Private examEjChart As String = "", examEjAuto As Long
+
+    ''' <summary>
+    ''' 검진접수 of a chart booked for a screening (yk gubun 5) on the reception date, before JupsuOk receives it: the NHIS
+    ''' screening lookup goes to the exam database (exam_injuk; its targets in exam_gumjin, each with the history row of its
+    ''' kind at the same position in exam_sugum; exam_jupsu; the ordered kinds in exam_gumjinorder), the booking to exam_yk.
+    ''' Ordered are the items picked in sprGumjin for the patient shown, otherwise the targets not yet taken.
+    ''' </summary>
     Sub ExamInfoSave(Chart As String, Suname As String, Jinchal As String, Jumin As String, Yuhyung As String, Juso As String, SebuJuso As String)
+        examEjChart = ""
+        Dim ymd As String = ""
+        JupYmd(ymd)
+        Dim ykAuto As Integer = modEMRJupsu.GetGumjinYkAuto(Chart, ymd)
+        Dim wj = Sel("SELECT wj_birthday, wj_sex, wj_tel, wj_hptel, wj_email, " & Decryptsql("wj_jumin", "wjjumin") & " FROM wj WHERE wj_chart = @p0", Chart)
+        If ykAuto = 0 OrElse wj.Rows.Count = 0 Then Exit Sub
+        Dim w = wj.Rows(0)
+        Jumin = Replace(Trim(Jumin), "-", "")
+        If Jumin.Length <> 13 Then Jumin = Trim(w("wjjumin") & "")
+        Dim r As CheckExamResult
+        Try
+            r = Task.Run(Function() HsApi.FetchCheckExam(New CheckExamArgs With {.Jinchal = Strings.Left(Trim(Jinchal), 2), .Jumin = Jumin, .Ymd = ymd, .Suname = Trim(Suname)})).Result
+        Catch ex As Exception
+            Msg("검진자격을 조회할 수 없습니다." & vbCrLf & ex.GetBaseException().Message, MessageBoxButtons.OK, 1, "")
+            Exit Sub
+        End Try
+        Dim ij = r.InjukDataList.InjukRows(0)
+        Dim eiAuto = Exe("INSERT INTO exam.exam_injuk (ei_yyyy, ei_name, ei_jumin, ei_birth, ei_sex, ei_chart, ei_jisa, ei_jungno, ei_gubun, ei_jindan_target, " &
+                         " ei_searchdate, ei_juso, ei_detailjuso, ei_email, ei_phone, ei_mobile) VALUES (@p0, @p1, HEX(" & Encryptsql(Jumin) & "), @p2, @p3, @p4, @p5, @p6, @p7, @p8, " &
+                         " DATE_FORMAT(NOW(), '%Y%m%d%H%i%s'), @p9, @p10, @p11, @p12, @p13)", ij.BusinessYear & "", Trim(Suname), w("wj_birthday") & "", w("wj_sex") & "",
+                         Chart, ij.BranchName & "", ij.HealthInsuranceNumber & "", ij.HealthCareClassificationName & "", ij.InsuranceSubscriberType & "",
+                         Trim(Juso & ""), Trim(SebuJuso & ""), w("wj_email") & "", w("wj_tel") & "", w("wj_hptel") & "")
+        SaveExamLog("exam_injuk", SaveLogKind.Insert, eiAuto, "ei_auto")
+        Dim kinds As New Dictionary(Of String, String) From {{"A0", "01 02"}, {"C1", "03"}, {"D1", "04 15"}, {"D2", "05 16"}, {"D3", "06"}, {"D4", "08"}, {"D5", "07"}, {"D6", "11"}, {"D7", "09"}}
+        Dim items = GetType(ExamGumjinRow).GetProperties().Where(Function(x) x.Name Like "A1##").ToList()
+        For Each g In r.GumjinDataList.GumjinRows
+            Exe("INSERT INTO exam.exam_gumjin (eg_eiauto, eg_bz_yyyy, eg_hc_tgt_pttn_cd, eg_hc_tgt_pttn_nm, eg_pyam_pay_pttn_cd, eg_sba_rat_cd, eg_sugumyn, eg_hc_fr_dt, " &
+                " eg_hc_to_dt, eg_limit_yn, eg_hsym_nm" & String.Concat(items.Select(Function(x) ", eg_" & LCase(x.Name))) & ") VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10" &
+                String.Concat(items.Select(Function(x, i) ", @p" & (11 + i))) & ")",
+                {CObj(eiAuto), g.BzYear, g.HcTargetPatternCode, g.HcTargetPatternName, g.PyamPayPatternCode, g.SbaRatCode, g.Sugumyn, g.Symd, g.Eymd, g.Limityn, g.HealthSymbolName}.
+                Concat(items.Select(Function(x) x.GetValue(g))).Select(Function(v) CObj(v & "")).ToArray())
+            ' frmExamCheck pairs the stored history rows with the targets by position; a target without one gets an empty row.
+            Dim k As String = If(kinds.ContainsKey(g.HcTargetPatternCode & ""), kinds(g.HcTargetPatternCode), "-")
+            Dim s = If(g.Sugumyn = "Y", r.SugumDataList.SugumRows.FirstOrDefault(Function(x) Split(k).Contains(x.HcKindCode & "")), Nothing)
+            If s Is Nothing Then s = New ExamSugumRow
+            Exe("INSERT INTO exam.exam_sugum (es_eiauto, es_hc_dt, es_plc_type, es_hcc_no, es_hcc_nm, es_hc_kind_cd) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)",
+                eiAuto, s.WbHcDate & "", s.WbPlaceType & "", s.WbHccNumber & "", s.WbHccName & "", s.HcKindCode & "")
+        Next
+        examEjAuto = Exe("INSERT INTO exam.exam_jupsu (ej_eiauto, ej_ymd, ej_state, ej_chart, ej_yuhyung, ej_jupsuyn, ej_inuser, ej_indate, ej_dc) " &
+                         " VALUES (@p0, @p1, '접수', @p2, @p3, 'Y', @p4, DATE_FORMAT(NOW(), '%Y%m%d%H%i%s'), '0')", eiAuto, ymd, Chart, Trim(Yuhyung), jUsrR.ID & "")
+        examEjChart = Chart
+        SaveExamLog("exam_jupsu", SaveLogKind.Insert, examEjAuto, "ej_auto")
+        Dim sv = sprGumjin.Sheets(0)
+        Dim picked = If(Chart = txtChartNum.Text, Enumerable.Range(0, sv.RowCount).Where(Function(i) sv.Cells(i, 0).Value = True).
+                        Select(Function(i) CType(sv.Cells(i, 0).Tag, ExamGumjinRow)).ToList(), New List(Of ExamGumjinRow))
+        If picked.Count = 0 Then picked = r.GumjinDataList.GumjinRows.Where(Function(x) x.Sugumyn <> "Y").ToList()
+        For Each g In picked
+            SaveExamLog("exam_gumjinorder", SaveLogKind.Insert, Exe("INSERT INTO exam.exam_gumjinorder (go_ejauto, go_pttn_cd, go_dc) VALUES (@p0, @p1, '0')",
+                                                                      examEjAuto, g.HcTargetPatternCode & ""), "go_auto")
+        Next
+        Exe("INSERT INTO exam.exam_yk (ey_ykauto) VALUES (@p0)", ykAuto)
+        _frmExamDaegi.SprExamDaegiListLoad()
     End Sub
 
     ''' <summary>Checkup target row into sprGumjin (the caller empties it first).</summary>
@@ -807,11 +870,63 @@ Public Class frmJupsu
         End With
     End Sub
 
+    ''' <summary>Copies the row of an exam table into its log table in examlog with the kind, user and time.</summary>
     Sub SaveExamLog(Table As String, Kind As SaveLogKind, Auto As Integer, KeyCol As String)
-        CsLog.Save("exam", Table, Kind, jUsrR.ID & "", "AND " & KeyCol & " = " & Auto)
+        Exe("INSERT INTO examlog." & Table & "log SELECT t.*, @p0, @p1, DATE_FORMAT(NOW(), '%Y%m%d%H%i%s') FROM exam." & Table & " t WHERE " & KeyCol & " = @p2",
+            CInt(Kind), jUsrR.ID & "", Auto)
     End Sub
 
+    ''' <summary>
+    ''' 입원진료비 of the discharge-wait row: the patient's latest stay (it), its insurance periods (ich), rooms (bsh) and the
+    ''' inpatient payments (sn, weibgu 1) from admission to discharge (today while still in), in a window that prints.
+    ''' </summary>
     Sub IBVill(Chart As String, Yuhyung As String, Jinchal As String, Kwamok As String)
+        Dim st = Sel("SELECT * FROM it WHERE it_chart = @p0 AND it_dc <> '1' ORDER BY it_ibymd DESC LIMIT 1", Chart)
+        If st.Rows.Count = 0 Then Msg("입원내역이 없습니다.", MessageBoxButtons.OK, 1, "") : Exit Sub
+        Dim it As DataRow = st.Rows(0), ib As String = it("it_ibymd") & "", te As String = it("it_teymd") & ""
+        Dim lines As New List(Of Object()) From {
+            New Object() {"입원", Dtrim(ib) & " ~ " & Dtrim(te), "진료실 " & Jinchal, "과목 " & Kwamok, "유형 " & Yuhyung}}
+        For Each r As DataRow In Sel("SELECT ch_yuhyung, ch_startymd, ch_endymd FROM ich WHERE ch_chart = @p0 AND ch_ibymd = @p1 ORDER BY ch_startymd", Chart, ib).Rows
+            lines.Add({"보험", Dtrim(r("ch_startymd")) & " ~ " & Dtrim(r("ch_endymd")), "유형 " & r("ch_yuhyung")})
+        Next
+        For Each r As DataRow In Sel("SELECT bsh_ymd, bsh_bscode FROM bsh WHERE bsh_chart = @p0 AND bsh_ibymd = @p1 ORDER BY bsh_ymd", Chart, ib).Rows
+            lines.Add({"병실", Dtrim(r("bsh_ymd")), Format(Val(r("bsh_bscode") & ""), "000/0000/00")})
+        Next
+        ' Split payments of one visit repeat its totals (MAX) and split the money paid (SUM), as the payment list reads them.
+        Dim tot(7) As Long, last As String = If(te <> "", te, Format(Now, "yyyyMMdd"))
+        For y = Val(Strings.Left(ib, 4)) To Val(Strings.Left(last, 4))
+            If Not TableExist(myCon, "", WSREC.DBDir, "sn" & y) Then Continue For
+            For Each r As DataRow In Sel("SELECT sn_ymd, MAX(sn_chongkumak), MAX(sn_chungkumak), MAX(sn_boninkumak), MAX(sn_bigupkumak), SUM(sn_dckumak), SUM(sn_cash), SUM(sn_card), SUM(sn_misukumak) FROM sn" & y &
+                                         " WHERE sn_chart = @p0 AND sn_weibgu = '1' AND sn_ymd BETWEEN @p1 AND @p2 GROUP BY sn_ymd, sn_sunapgu ORDER BY sn_ymd", Chart, ib, last).Rows
+                Dim l As New List(Of Object) From {"수납", Dtrim(r(0))}
+                For k = 0 To 7
+                    tot(k) += Val(r(k + 1) & "") : l.Add(Format(Val(r(k + 1) & ""), "#,0"))
+                Next
+                lines.Add(l.ToArray)
+            Next
+        Next
+        lines.Add(New Object() {"합계", ""}.Concat(tot.Select(Function(v) CObj(Format(v, "#,0")))).ToArray)
+
+        Dim spd As New FarPoint.Win.Spread.FpSpread With {.Dock = DockStyle.Fill}
+        Dim sh As New FarPoint.Win.Spread.SheetView With {.SheetName = "입원진료비", .RowCount = lines.Count, .ColumnCount = 10}
+        spd.Sheets.Add(sh)
+        Dim heads = {"구분", "일자", "총진료비", "청구액", "본인부담", "비급여", "할인", "현금", "카드", "미수"}
+        For c = 0 To 9
+            sh.ColumnHeader.Cells(0, c).Text = heads(c)
+            sh.Columns(c).Width = If(c = 1, 170, 80)
+        Next
+        For i = 0 To lines.Count - 1
+            For c = 0 To lines(i).Length - 1
+                sh.Cells(i, c).Text = lines(i)(c) & ""
+            Next
+        Next
+        Dim title As String = "입원진료비  " & it("it_suname") & " (" & Chart & ")"
+        sh.PrintInfo.Header = "/c/fz""14""/fb1" & title & "/n"
+        Dim btn As New Button With {.Text = "출력", .Dock = DockStyle.Bottom}
+        AddHandler btn.Click, Sub() spd.SafePrint(spd, 0)
+        Dim f As New Form With {.Text = title, .Size = New Size(1000, 400), .Tag = spd}
+        f.Controls.Add(spd) : f.Controls.Add(btn)
+        f.Show(Me)
     End Sub
 
     Function restKumakSeek(Chart As String) As String
@@ -989,4 +1104,17 @@ Public Class frmJupsu
     End Sub
 #End Region
 
+End Class
+
+''' <summary>The main window's masked fields: Text takes Nothing as empty, as on .NET (Mono's MaskedTextBox throws on it).</summary>
+Public Class MaskBox
+    Inherits MaskedTextBox
+    Public Overrides Property Text As String
+        Get
+            Return MyBase.Text
+        End Get
+        Set(value As String)
+            MyBase.Text = If(value, "")
+        End Set
+    End Property
 End Class

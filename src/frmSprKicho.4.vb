@@ -100,8 +100,8 @@ Partial Public Class frmSprKicho
 
                 End With
 
-            ElseIf sprKicho.ActiveSheetIndex = 3 Then
-                ' mnuYJup is only turned on here; otherwise it keeps whatever visibility the
+            ElseIf sprKicho.ActiveSheetIndex >= 3 Then
+                ' Sheet 4 (건강검진) gets the same menu. mnuYJup is only turned on here; otherwise it keeps whatever visibility the
                 ' previous click left.
                 If CellX(sprKicho.ActiveSheet, e.Row, "차트번호").Value = "" Then
                     Me.mnuYJup.Visible = True
@@ -269,6 +269,9 @@ Partial Public Class frmSprKicho
         End Using
 
         Dim sv As FarPoint.Win.Spread.SheetView = sprKicho.Sheets(2 + kind)
+        ' The list reloads on the window's timer: the picked booking stays picked.
+        Dim keep As New clsSpread.Remember(sv, sv.Columns("auto").Index, False)
+        keep.FixRows(True)
         sv.RowCount = 0
         sv.RowCount = dt.Rows.Count
         For i As Integer = 0 To dt.Rows.Count - 1
@@ -299,6 +302,7 @@ Partial Public Class frmSprKicho
                 CellX(sv, i, "차트번호").BackColor = Color.FromArgb(231, 193, 76)
             End If
         Next
+        keep.FixRows(False)
         dt.Dispose()
     End Sub
 
@@ -429,8 +433,6 @@ Partial Public Class frmSprKicho
                     ' A five-digit time is taken to have lost its leading zero, so it is compared
                     ' as HHmmss with tTime.
                     If Len(rTime) = 5 Then rTime = "0" & rTime
-                    ' A time booked as HHmm is compared as HHmm00.
-                    If Len(rTime) = 4 Then rTime &= "00"
                     If Trim(rYMD) = Trim(tYmd) And Val(rTime) <= Val(tTime) Then
                         ' Each row's Tag must hold a YeyakRecord.
                         wYR = .Rows(i).Tag
