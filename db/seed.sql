@@ -35,3 +35,10 @@ INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES
 INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES ('00', '062', 'clinic01'), ('00', '080', 'Nhis1234');
 INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('검진실', '검진API인증키1', 'stand-in-key');
 
+
+-- issue 14: the MediHome link (baselist 실손보험청구: the stand-in server of stubs/MediHome on this machine; CIcorpName
+-- turns the notices on) and the SMS relay login (Setup222 id,password; Setup219 branch; Setup220 the SMS centre's
+-- SQL Server, none here).
+INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES
+  ('실손보험청구', 'IP', '127.0.0.1'), ('실손보험청구', 'Port', '8093'), ('실손보험청구', 'CIcorpName', 'MediHome');
+INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES ('00', '219', 'BR01,sms,0001'), ('00', '222', 'smsid,smspw');

@@ -24,7 +24,10 @@ Module HostMain
         Dim usr As New userRecord With {.ID = If(args.Length > 0, args(0), "")}
         usr.Name = userNameSeek(usr.ID)
         Dim emr As New talteVio.clsEMRJupsu
-        emr.JupsuStart(myCon, WSREC, WKSREC, usr, BasePath, If(args.Length > 1, args(1), ""))
+        ' The partner apps' objects, when the clinic uses them (suclient.ini [Partner] Goodoc / Ddocdoc = Y).
+        Dim uses = Function(k As String) IniFile_Read(dir & "\suclient.ini", "Partner", k).ToUpper = "Y"
+        emr.JupsuStart(myCon, WSREC, WKSREC, usr, BasePath, If(args.Length > 1, args(1), ""), "",
+                       If(uses("Goodoc"), New PartnerApps.clsGoodoc, Nothing), If(uses("Ddocdoc"), New PartnerApps.clsDdocdoc, Nothing))
 
         ' JupsuStart only shows the window (none when the permission check refused it).
         Dim f = Application.OpenForms.OfType(Of talteVio.frmJupsu)().FirstOrDefault()

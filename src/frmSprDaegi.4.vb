@@ -206,8 +206,15 @@ Partial Public Class frmSprDaegi
                     CellX(daegiSheet, ComNum, "본인확인").Value = "미확인"
                     CellX(daegiSheet, ComNum, "본인확인").BackColor = Color.Yellow
                 End If
+                ' A Goodoc reception (jd_etc6): the colour CellClick reads to offer 굿닥환자 내원확인.
+                If Trim(JD("jd_etc6") & "") = "1" Then CellX(daegiSheet, ComNum, "차트번호").BackColor = Color.FromArgb(231, 193, 76)
                 ComNum += 1
                 JdRowCount += 1
+                ' 대기순번 알림: the app-linked patients hear of their place in line (MediHome, Ddocdoc).
+                If Gubun = 0 AndAlso Trim(JD("jd_etc20") & "") = "1" Then MediJDsequenceChg(jdItem.chart, jdItem.jinchal)
+                Dim daegiNum As Integer = 0, jupsuId As String = "", status As String = ""
+                If Gubun = 0 AndAlso MainForm.clsDdocdoc IsNot Nothing AndAlso Trim(JD("jd_etc14") & "") = "1" AndAlso
+                    jdSequenceChg(jdItem.chart, jdItem.jinchal, daegiNum, jupsuId, status) Then MainForm.clsDdocdoc.JupsuSangtaeChg(status, daegiNum, False, jupsuId)
             Next
             ' The cell and scroll position are restored after all rows are written. The viewport
             ' is set after ResumeLayout.

@@ -48,7 +48,9 @@ Partial Public Class frmSprDaegi
         ' An empty or blank ID sends no request.
         If clickDeskId <> "" Then
             ' 매개변수를 이용한 URL 생성
-            Dim baseUrl = "https://hs.vendor.example/api/users/"
+            ' suclient.ini [ClickDesk] BaseUrl overrides the vendor's address.
+            Dim baseUrl = IniFile_Read(BasePath & "\suclient.ini", "ClickDesk", "BaseUrl")
+            If baseUrl = "" Then baseUrl = "https://hs.vendor.example/api/users/"
             Dim clickDeskPath = "/add-svcs"
             ' With ID "abc" the path ends in "/users/abc/add-svcs".
             Dim url = baseUrl & clickDeskId & clickDeskPath

@@ -292,6 +292,13 @@ Partial Public Class frmSprKicho
             CellX(sv, i, "유형").Tag = r.Yuhyung
             CellX(sv, i, "예약자").Value = r.ykName
             CellX(sv, i, "UserName").Value = r.UserName
+            ' 예약 알림 (as MediSDalarm's sd_etc5): a pending notice ('1') goes out once and is marked '2'.
+            If Split(modCommon.BaseListR.실손보험청구.CIcorpName, "/")(0) <> "" AndAlso Trim(dR("yk_etc5") & "") = "1" AndAlso MediYKalarm(dR) Then
+                Using c As New MySql.Data.MySqlClient.MySqlCommand("UPDATE yk SET yk_etc5 = '2' WHERE yk_auto = @a", myCon)
+                    c.Parameters.AddWithValue("@a", dR("yk_auto"))
+                    c.ExecuteNonQuery()
+                End Using
+            End If
             CellX(sv, i, "사유구분").Value = r.SayuGubun
             CellX(sv, i, "auto").Value = r.Auto
             ' Booking-service rows (as YeDelete tells them apart); sprKicho_CellClick matches this exact colour.

@@ -1,4 +1,4 @@
-Option Strict Off
+﻿Option Strict Off
 Option Explicit On
 Imports pelnodexModCommon.modCommon
 Imports pelnodexRefInterface.modRefInterface
@@ -1893,10 +1893,15 @@ dbError:
         Dim mBuffer As String
         Dim SrvName As String
         Dim MyDsn As String
-        Dim mPort As String = "3108"
-        Dim mUID As String = "root"
-        Dim mPWD As String = "<DB_PASSWORD>"
-        Dim mHost As String = "203.0.113.10"
+        ' The relay's address and login come from suclient.ini [SMSRelay]; each default is the relay's own.
+        Dim Ini = Function(k As String, d As String)
+                      Dim v As String = IniFile_Read(BasePath & "\suclient.ini", "SMSRelay", k)
+                      Return If(v = "", d, v)
+                  End Function
+        Dim mPort As String = Ini("Port", "3108")
+        Dim mUID As String = Ini("Uid", "root")
+        Dim mPWD As String = Ini("Pwd", "<DB_PASSWORD>")
+        Dim mHost As String = Ini("Host", "203.0.113.10")
 
 
         Try
