@@ -14,38 +14,6 @@ Public Class BookingTests
         TestDb.Connect()
     End Sub
 
-    Private Shared Function Open() As frmJupsu
-        For Each f In Application.OpenForms.OfType(Of frmJupsu).ToList()
-            f.Close()
-        Next
-        Call New clsEMRJupsu().JupsuStart(myCon, WSREC, WKSREC, New userRecord With {.ID = "admin"}, BasePath)
-        Application.DoEvents()
-        Return Application.OpenForms.OfType(Of frmJupsu).First()
-    End Function
-
-    Private Shared Sub Raise(target As Object, handler As String, e As EventArgs)
-        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {target, e})
-    End Sub
-
-    Private Shared Function Exec(sql As String, ParamArray args() As Object) As Long
-        Using cmd As New MySqlCommand(sql, myCon)
-            For i = 0 To args.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, args(i))
-            Next
-            cmd.ExecuteNonQuery()
-            Return cmd.LastInsertedId
-        End Using
-    End Function
-
-    Private Shared Function Value(sql As String, ParamArray args() As Object) As String
-        Using cmd As New MySqlCommand(sql, myCon)
-            For i = 0 To args.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, args(i))
-            Next
-            Return cmd.ExecuteScalar() & ""
-        End Using
-    End Function
-
     ' A saved patient with an insurance row (type 04), as the reception window makes one.
     Private Shared Function NewPatient(w As frmJupsu, name As String, jumin As String, Optional tel As String = "") As String
         w.btnNewChart_Click(w.btnNewChart, EventArgs.Empty)

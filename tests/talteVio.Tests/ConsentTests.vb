@@ -11,15 +11,6 @@ Public Class ConsentTests
         TestDb.Connect()
     End Sub
 
-    Private Shared Function Open() As frmJupsu
-        For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) TypeOf x Is frmJupsu OrElse TypeOf x Is frmPIInformation).ToList()
-            f.Close()
-        Next
-        Call New clsEMRJupsu().JupsuStart(myCon, WSREC, WKSREC, New userRecord With {.ID = "admin"}, BasePath)
-        Application.DoEvents()
-        Return Application.OpenForms.OfType(Of frmJupsu).FirstOrDefault()
-    End Function
-
     ' A handler or private method of the form, called as its event would.
     Private Shared Function Raise(f As Object, name As String, ParamArray args() As Object) As Object
         Return f.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, args)

@@ -45,27 +45,6 @@ Public Class EligibilityTests
         t.Stop()
     End Function
 
-    Private Shared Function Open() As frmJupsu
-        For Each f In Application.OpenForms.OfType(Of frmJupsu).ToList()
-            f.Close()
-        Next
-        Call New clsEMRJupsu().JupsuStart(myCon, WSREC, WKSREC, New userRecord With {.ID = "admin"}, BasePath)
-        Application.DoEvents()
-        Return Application.OpenForms.OfType(Of frmJupsu).FirstOrDefault()
-    End Function
-
-    Private Shared Sub Raise(target As Object, handler As String, e As EventArgs)
-        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {target, e})
-    End Sub
-
-    Private Shared Function NewPatient(f As frmJupsu, name As String, jumin As String) As String
-        f.btnNewChart_Click(f.btnNewChart, EventArgs.Empty)
-        f.txtSuname.Text = name
-        f.txtJumin.Text = jumin
-        Raise(f, "btnSave_Click", EventArgs.Empty)
-        Return f.txtChartNum.Text
-    End Function
-
     Private Shared Function Today() As String
         Return Format(Date.Today, "yyyyMMdd")
     End Function

@@ -35,29 +35,6 @@ Public Class PartnerLinkTests
         Return Application.OpenForms.OfType(Of frmJupsu).First()
     End Function
 
-    Private Shared Sub Raise(o As Object, handler As String, e As EventArgs)
-        o.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, {o, e})
-    End Sub
-
-    Private Shared Function Exec(sql As String, ParamArray args() As Object) As Long
-        Using c As New MySqlCommand(sql, myCon)
-            For i = 0 To args.Length - 1
-                c.Parameters.AddWithValue("@p" & i, args(i))
-            Next
-            c.ExecuteNonQuery()
-            Return c.LastInsertedId
-        End Using
-    End Function
-
-    Private Shared Function Value(sql As String, ParamArray args() As Object) As String
-        Using c As New MySqlCommand(sql, myCon)
-            For i = 0 To args.Length - 1
-                c.Parameters.AddWithValue("@p" & i, args(i))
-            Next
-            Return c.ExecuteScalar() & ""
-        End Using
-    End Function
-
     Private Shared Function NewPatient(w As frmJupsu, Optional hp As String = "") As String
         w.btnNewChart_Click(w.btnNewChart, EventArgs.Empty)
         w.txtSuname.Text = "Link" & Now.Ticks Mod 100000

@@ -48,19 +48,6 @@ Public Class PaymentTests
         End Sub
     End Class
 
-    Private Shared Function Open() As frmJupsu
-        For Each f In Application.OpenForms.OfType(Of frmJupsu).ToList()
-            f.Close()
-        Next
-        Call New clsEMRJupsu().JupsuStart(myCon, WSREC, WKSREC, New userRecord With {.ID = "admin"}, BasePath)
-        Application.DoEvents()
-        Return Application.OpenForms.OfType(Of frmJupsu).First()
-    End Function
-
-    Private Shared Sub Raise(target As Object, handler As String, sender As Object, e As EventArgs)
-        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {sender, e})
-    End Sub
-
     ' A new patient through the window, with an unpaid visit today (room 01, type 04; outpatient unless weibgu says).
     Private Function Patient(w As frmJupsu, name As String, Optional weibgu As String = "2", Optional amount As Integer = 4500) As String
         w.btnNewChart_Click(w.btnNewChart, EventArgs.Empty)

@@ -12,20 +12,6 @@ Public Class ReceptionPanelTests
         TestDb.Connect()
     End Sub
 
-    Private Shared Function Open() As frmJupsu
-        For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) TypeOf x Is frmJupsu OrElse TypeOf x Is AlertList2 OrElse TypeOf x Is frmJupHis).ToList()
-            f.Close()
-        Next
-        Call New clsEMRJupsu().JupsuStart(myCon, WSREC, WKSREC, New userRecord With {.ID = "admin"}, BasePath)
-        Application.DoEvents()
-        Return Application.OpenForms.OfType(Of frmJupsu).First()
-    End Function
-
-    ' A Handles-joined handler called as the control would.
-    Private Shared Sub Raise(target As Object, handler As String, sender As Object, e As EventArgs)
-        Invoke(target, handler, sender, e)
-    End Sub
-
     Private Shared Sub Invoke(target As Object, method As String, ParamArray args As Object())
         target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(target, args)
     End Sub
@@ -33,14 +19,6 @@ Public Class ReceptionPanelTests
     Private Shared Function Click(spr As FpSpread, row As Integer, col As Integer) As CellClickEventArgs
         spr.ActiveSheet.SetActiveCell(row, col)
         Return New CellClickEventArgs(spr, row, col, 0, 0, MouseButtons.Left, False, False)
-    End Function
-
-    Private Shared Function NewPatient(w As frmJupsu, name As String, jumin As String) As String
-        w.btnNewChart_Click(w.btnNewChart, EventArgs.Empty)
-        w.txtSuname.Text = name
-        w.txtJumin.Text = jumin
-        Raise(w, "btnSave_Click", w, EventArgs.Empty)
-        Return w.txtChartNum.Text
     End Function
 
     Private Shared Function One(sql As String) As String

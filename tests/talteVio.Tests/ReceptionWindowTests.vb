@@ -11,28 +11,6 @@ Public Class ReceptionWindowTests
         TestDb.Connect()
     End Sub
 
-    Private Shared Function Open(id As String) As frmJupsu
-        For Each f In Application.OpenForms.OfType(Of frmJupsu).ToList()
-            f.Close()
-        Next
-        Call New clsEMRJupsu().JupsuStart(myCon, WSREC, WKSREC, New userRecord With {.ID = id}, BasePath)
-        Application.DoEvents()
-        Return Application.OpenForms.OfType(Of frmJupsu).FirstOrDefault()
-    End Function
-
-    ' The handlers the window joins to its controls (Handles), called as a key press or click would.
-    Private Shared Sub Raise(f As frmJupsu, handler As String, e As EventArgs)
-        f.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f, e})
-    End Sub
-
-    Private Shared Function NewPatient(f As frmJupsu, name As String, jumin As String) As String
-        f.btnNewChart_Click(f.btnNewChart, EventArgs.Empty)
-        f.txtSuname.Text = name
-        f.txtJumin.Text = jumin
-        Raise(f, "btnSave_Click", EventArgs.Empty)
-        Return f.txtChartNum.Text
-    End Function
-
     <Fact>
     Public Sub Opening_NeedsTheReceptionPermission()
         My_EXECUTE(myCon, "REPLACE INTO member (user_id, user_name, user_part) VALUES ('nurse1', '간호사', '')")

@@ -15,28 +15,6 @@ Public Class RecordsAndHousekeepingTests
         TestDb.Connect()
     End Sub
 
-    Private Shared Function Open() As frmJupsu
-        For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Visible).ToList()
-            f.Close()
-        Next
-        Call New clsEMRJupsu().JupsuStart(myCon, WSREC, WKSREC, New userRecord With {.ID = "admin"}, BasePath)
-        Application.DoEvents()
-        Return Application.OpenForms.OfType(Of frmJupsu).First()
-    End Function
-
-    ' A Handles-joined (private) handler, called as the click or key would.
-    Private Shared Sub Raise(target As Object, handler As String, sender As Object, e As EventArgs)
-        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {sender, e})
-    End Sub
-
-    Private Shared Function NewPatient(w As frmJupsu, name As String, jumin As String) As String
-        w.btnNewChart_Click(w.btnNewChart, EventArgs.Empty)
-        w.txtSuname.Text = name
-        w.txtJumin.Text = jumin
-        Raise(w, "btnSave_Click", w.btnSave, EventArgs.Empty)
-        Return w.txtChartNum.Text
-    End Function
-
     Private Shared Function Unique13(front As String) As String
         Return front & Right(Now.Ticks.ToString, 13 - front.Length)
     End Function

@@ -33,10 +33,6 @@ Public Class ScreeningTests
         server.Close()
     End Sub
 
-    Private Shared Sub Raise(target As Object, handler As String, e As EventArgs)
-        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {target, e})
-    End Sub
-
     Private Shared Function Rows(sql As String) As DataTable
         Return My_SELECT(myCon, sql, WSREC.DBDir)
     End Function

@@ -15,29 +15,6 @@ Public Class WaitingListTests
 
     Private Shared ReadOnly Today As String = Format(Date.Today, "yyyyMMdd")
 
-    Private Shared Function Open(id As String) As frmJupsu
-        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) TypeOf x Is frmJupsu OrElse TypeOf x Is AlertList).ToList()
-            f.Close()
-        Next
-        Call New clsEMRJupsu().JupsuStart(myCon, WSREC, WKSREC, New userRecord With {.ID = id}, BasePath)
-        Application.DoEvents()
-        Return Application.OpenForms.OfType(Of frmJupsu).FirstOrDefault()
-    End Function
-
-    ' A Handles-joined handler, called as the event would.
-    Private Shared Sub Raise(o As Object, handler As String, e As EventArgs)
-        o.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, {o, e})
-    End Sub
-
-    Private Shared Sub Exec(sql As String, ParamArray args() As Object)
-        Using c As New MySqlCommand(sql, myCon)
-            For i = 0 To args.Length - 1
-                c.Parameters.AddWithValue("@p" & i, args(i))
-            Next
-            c.ExecuteNonQuery()
-        End Using
-    End Sub
-
     Private Shared Function Jd(chart As String) As DataRow
         Return My_SELECT(myCon, "SELECT * FROM jd WHERE jd_ymd = '" & Today & "' AND jd_chart = '" & chart & "' ORDER BY jd_auto DESC").Rows(0)
     End Function

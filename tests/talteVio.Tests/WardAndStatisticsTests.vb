@@ -14,20 +14,6 @@ Public Class WardAndStatisticsTests
         TestDb.Connect()
     End Sub
 
-    Private Shared Function Open() As frmJupsu
-        For Each f In Application.OpenForms.OfType(Of frmJupsu).ToList()
-            f.Close()
-        Next
-        Call New clsEMRJupsu().JupsuStart(myCon, WSREC, WKSREC, New userRecord With {.ID = "admin"}, BasePath)
-        Application.DoEvents()
-        Return Application.OpenForms.OfType(Of frmJupsu).FirstOrDefault()
-    End Function
-
-    ' A Handles-joined handler of a panel, called as the click or key would.
-    Private Shared Sub Raise(target As Object, handler As String, sender As Object, e As EventArgs)
-        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {sender, e})
-    End Sub
-
     Private Shared Function NewChart() As String
         Return "9" & Format(Now.Ticks \ 10000 Mod 10000000, "0000000")
     End Function
