@@ -1,6 +1,9 @@
 Imports MySql.Data.MySqlClient
 Imports pelnodexModCommon.modCommon
 
+' All the tests drive WinForms under Mono and share one connection: they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Points the code at the test database that .ci/run builds from db/ (TALTE_DB overrides the connection string):
 ''' opens the shared connection and loads the setup, as the host program does (BasePath = the test folder, where the
