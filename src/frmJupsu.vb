@@ -17,6 +17,8 @@ Public Class frmJupsu
     Public PGNAME As String = "접수실"
     ''' <summary>"0" = every room; otherwise the panels filter by My.Settings.DgChoiceJin.</summary>
     Public dgchoices As String = "0"
+    ' The saved rooms as the payment tab passes them: DgChoiceJin(0) split on spaces.
+    Private sdRooms As String()
 
     Friend _frmSprDaegi As frmSprDaegi
     Friend _frmSprKicho As frmSprKicho
@@ -99,7 +101,7 @@ Public Class frmJupsu
         _frmSprJiwon = New frmSprJiwon(Me) With {.MainForm = Me} : Embed(_frmSprJiwon, pnlJiwon)
         _frmExamDaegi = New frmExamDaegi(Me) With {.MainForm = Me} : Embed(_frmExamDaegi, pnlExamDaegi)
 
-        If New My.MySettings().DgChoiceJin?.Count > 0 Then dgchoices = "1"
+        If New My.MySettings().DgChoiceJin?.Count > 0 Then dgchoices = "1" : sdRooms = Split(New My.MySettings().DgChoiceJin(0), " ")
         _frmSprDaegi.SprDaegiSetup(0, dgchoices)
         _frmSprKicho.Init()
         _frmSprKicho.KcLoad()
@@ -107,7 +109,7 @@ Public Class frmJupsu
         _frmSprKicho.Ykcount()
         _frmSprJupsu.Init()
         _frmSprSd.Init()
-        _frmSprSd.sdListLoad(dgchoices)
+        _frmSprSd.sdListLoad(dgchoices, sdRooms)
         ' Te.Init zeroes the wait count that JsdQuery then sets.
         _frmSprTe.Init()
         _frmSprIt.JsdQuery(_frmSprIt.sprIt, "1")
@@ -224,7 +226,7 @@ Public Class frmJupsu
         DaegiRefresh()
         _frmSprKicho.YeyakListLoad(2)
         _frmSprKicho.Ykcount()
-        _frmSprSd.sdListLoad(dgchoices)
+        _frmSprSd.sdListLoad(dgchoices, sdRooms)
         _frmSprJiwon.JiwonListLoad(0)
         _frmExamDaegi.SprExamDaegiListLoad()
     End Sub

@@ -111,6 +111,34 @@ Public Class PaymentTests
     End Sub
 
     <Fact>
+    Public Sub WaitingList_KeepsToTheSavedRooms_AtLoadAndOnRefresh()
+        Dim st As New talteVio.My.MySettings With {.DgChoiceJin = New Specialized.StringCollection From {"01"}}
+        st.Save()
+        Try
+            Using d As New Dialogs
+                Dim w = Open()
+                Dim mine = Patient(w, "Sd 내과" & Now.Ticks), other = Patient(w, "Sd 외과" & Now.Ticks)
+                My_EXECUTE(myCon, $"UPDATE sd SET sd_jinchal = '02' WHERE sd_chart = '{other}'")
+                Dim listed = Function()
+                                 With w._frmSprSd.sprSd.Sheets(0)
+                                     Return Enumerable.Range(0, .RowCount).Select(Function(r) .Cells(r, .Columns("차트번호").Index).Text).ToList()
+                                 End With
+                             End Function
+                Raise(w, "Timer1_Tick", EventArgs.Empty)
+                Assert.Contains(mine, listed())
+                Assert.DoesNotContain(other, listed())
+                w = Open()
+                Assert.Contains(mine, listed())
+                Assert.DoesNotContain(other, listed())
+                w.Close()
+            End Using
+        Finally
+            st.DgChoiceJin = Nothing
+            st.Save()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CompletedList_AddsTheEntriesOfAReceipt()
         Using d As New Dialogs
             Dim w = Open()
