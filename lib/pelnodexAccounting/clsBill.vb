@@ -56,6 +56,7 @@ Namespace pelnodexAccounting
             End If
             Dim r As DataRow = dt.Rows(0)
             Dim site As Integer = CInt(Val(r("sn_saup") & ""))
+            ' Each entry of a split payment carries the whole share: the shares are taken once, what was paid is added up.
             Dim sum = Function(col As String) Won(dt.AsEnumerable().Sum(Function(x) Val(x(col) & "")))
             Dim lines As New List(Of String)
             If site >= 0 AndAlso site < wks.Length Then
@@ -64,8 +65,8 @@ Namespace pelnodexAccounting
             End If
             lines.AddRange({$"환자 {chart} {r("sn_suname")}{vbTab}영수증번호 {snum}",
                             $"진료일{vbTab}{Strings.Left(ymd, 4)}-{Mid(ymd, 5, 2)}-{Mid(ymd, 7, 2)}", "",
-                            $"진료비 총액{vbTab}{sum("sn_chongkumak")}", $"공단부담금{vbTab}{sum("sn_chungkumak")}",
-                            $"본인부담금{vbTab}{sum("sn_boninkumak")}", $"비급여{vbTab}{sum("sn_bigupkumak")}",
+                            $"진료비 총액{vbTab}{Won(r("sn_chongkumak"))}", $"공단부담금{vbTab}{Won(r("sn_chungkumak"))}",
+                            $"본인부담금{vbTab}{Won(r("sn_boninkumak"))}", $"비급여{vbTab}{Won(r("sn_bigupkumak"))}",
                             $"할인{vbTab}{sum("sn_dckumak")}", $"미수{vbTab}{sum("sn_misukumak")}", "",
                             $"현금{vbTab}{sum("sn_cash")}", $"카드{vbTab}{sum("sn_card")}", $"현금영수증{vbTab}{sum("sn_cashyongkumak")}", "",
                             $"수납자 {r("sn_username")}{vbTab}재발행 {Format(Now, "yyyy-MM-dd HH:mm")} {usr.Name}"})

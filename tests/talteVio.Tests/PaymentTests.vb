@@ -82,6 +82,21 @@ Public Class PaymentTests
         End With
     End Function
 
+    ' The laid-out text of the PDF page (README's CUPS-PDF printer, ~/PDF) that holds key; waits for it up to 20 s.
+    Private Shared Function PdfText(key As String) As String
+        Dim until = Now.AddSeconds(20)
+        Do
+            For Each f In New DirectoryInfo(Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime > Now.AddMinutes(-1))
+                Using p = Process.Start(New ProcessStartInfo("pdftotext", $"-layout ""{f.FullName}"" -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    Dim text = p.StandardOutput.ReadToEnd()
+                    If text.Contains(key) Then Return text
+                End Using
+            Next
+            Application.DoEvents() : Threading.Thread.Sleep(200)
+        Loop While Now < until
+        Return ""
+    End Function
+
     <Fact>
     Public Sub WaitingList_ShowsTheUnpaidVisit_MarkedWhenItHasAPrescription()
         Using d As New Dialogs
@@ -210,11 +225,19 @@ Public Class PaymentTests
             Dim w = Open()
             Dim name = "Sn Receipt" & Now.Ticks
             Dim chart = Patient(w, name)
-            Paid(chart, name, 1, 4500, 0, 4500)
+            ' A split payment: each entry carries the whole 4,500 share.
+            Paid(chart, name, 1, 2000, 0, 4500)
+            Paid(chart, name, 2, 0, 2500, 4500)
             Dim sd = w._frmSprSd
             Pick(sd, 1, chart)
             Raise(sd, "RePirnt", sd.mnuSYongPrint, EventArgs.Empty)
             Assert.DoesNotContain(d.Texts, Function(t) t.Contains("영수증 자료가 없습니다") OrElse t.Contains("권한이 없습니다"))
+            ' With README's PDF printer the page shows the share once and what each entry paid.
+            If Not d.Texts.Any(Function(t) t.Contains("출력하지 못했습니다")) Then
+                ' The amounts at the right edge, top down: total, insurer, patient share, non-covered, discount, unpaid, cash, card, cash receipt.
+                Dim amounts = Text.RegularExpressions.Regex.Matches(PdfText(name), "\s{10,}([\d,]+)$", Text.RegularExpressions.RegexOptions.Multiline).Cast(Of Text.RegularExpressions.Match)().Select(Function(m) m.Groups(1).Value)
+                Assert.EndsWith("0 0 4,500 0 0 0 2,000 2,500 0", String.Join(" ", amounts))
+            End If
             jUsrR.aPrint = "0"
             Try
                 Raise(sd, "RePirnt", sd.mnuSYongPrint, EventArgs.Empty)
