@@ -418,7 +418,7 @@ Public Class frmDaegiP
                     If IsDBNull(dr.Item("jd_chart")) = False Then .Cells(nRow, 4).Text = dr.Item("jd_chart") '차트번호
                     If IsDBNull(dr.Item("jd_yuhyung")) = False Then .Cells(nRow, 5).Text = Trim(dr.Item("jd_yuhyung")) '유형
                     If IsDBNull(dr.Item("jd_suname")) = False Then .Cells(nRow, 6).Text = dr.Item("jd_suname") '수진자
-                    If IsDBNull(dr.Item("jd_time")) = False Then .Cells(nRow, 7).Text = Format(dr.Item("jd_time"), "HH:mm") '시간
+                    If IsDBNull(dr.Item("jd_time")) = False Then .Cells(nRow, 7).Text = Format(Val(Trim(dr.Item("jd_time")).Substring(0, 4)), "00:00") '시간
                     If IsDBNull(dr.Item("jd_nai")) = False Then
                         strAge = Strings.Left(Trim(dr.Item("jd_nai")), 3)           '나이
                         strAge = RSet(Val(strAge), 3)

@@ -355,6 +355,8 @@ Public Class PaymentTests
             p.OptF.Checked = True
             Raise(p, "btnStart_Click", p, EventArgs.Empty)
             Assert.Contains(charts(0), listed(2, 4))
+            Dim jdTime = Value("SELECT jd_time FROM jd WHERE jd_chart = @p0", charts(0))
+            Assert.Contains($"{jdTime.Substring(0, 2)}:{jdTime.Substring(2, 2)}", listed(2, 7))
             Assert.DoesNotContain(charts(1), listed(2, 4))
             p.Close()
             w.Close()
