@@ -17,7 +17,7 @@ Public Class clsMediHomeReceive
     Public MHMidSunapURL As String
 
     ''' <summary>
-    ''' True if any brsmslist row was sent in the last five minutes of the current day.
+    ''' True if a brsmslist row for this chart was sent in the last five minutes of the current day.
     ''' </summary>
     Public Shared Function ChkExistSendSMS(Chart As String, URL As String) As Boolean
         Dim mRS As DataTable
@@ -32,7 +32,7 @@ Public Class clsMediHomeReceive
         sql = String.Format(" SELECT * FROM brsmslist WHERE sms_sendymd >= '{0}' and sms_sendymd like '{1}%' ", strYmdHms, Left(strYmdHms, 8))
 
         mRS = My_SELECT(myCon, sql, WSREC.DBDir)
-        If mRS.Rows.Count <> 0 Then
+        If mRS.AsEnumerable().Any(Function(r) r("sms_chart") & "" = Chart) Then
             ChkExistSendSMS = True
         Else
             ChkExistSendSMS = False
@@ -40,7 +40,7 @@ Public Class clsMediHomeReceive
     End Function
 
     ''' <summary>
-    ''' Skips the send when any SMS went out within the window.
+    ''' Skips the send when an SMS went to this chart within the window.
     ''' </summary>
     Public Shared Sub RMSendSMS(Chart As String, URL As String)
         If (ChkExistSendSMS(Chart, URL) = False) Then

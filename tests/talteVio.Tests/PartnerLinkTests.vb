@@ -127,6 +127,10 @@ Public Class PartnerLinkTests
                              Assert.Equal("T", rows.Rows(0)("sms_click"))
                              clsMediHomeReceive.MHClientSendSMS("SendSMS", WKSREC(1).Yoyangno, chart, "01", "")
                              Assert.Equal("1", Value("SELECT COUNT(*) FROM brsmslist WHERE sms_chart = @p0", chart))
+                             ' Another patient's link within the same five minutes is queued too.
+                             Dim other = NewPatient(w, "010-5556-" & Format(Now.Ticks Mod 10000, "0000"))
+                             clsMediHomeReceive.MHClientSendSMS("SendSMS", WKSREC(1).Yoyangno, other, "01", "")
+                             Assert.Equal("1", Value("SELECT COUNT(*) FROM brsmslist WHERE sms_chart = @p0", other))
                              w.Close()
                          End Using
                      End Sub)
