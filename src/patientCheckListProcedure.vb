@@ -333,7 +333,7 @@ Public Class patientCheckListProcedure
                 .Suname = Suname
                 .Eymd = Format(DateAdd("m", 6, (Format(Val(Ymd), "0000-00-00"))), "yyyyMMdd")
                 .exCheck = "0"
-                .Exception = "0000"
+                .Exception = rexCeption
                 .Etc1 = "1"
                 ' Index 0 updates an in-range ordinary record's exCheck and exception without
                 ' writing Etc1. Etc1 "1" is stored only on insert.

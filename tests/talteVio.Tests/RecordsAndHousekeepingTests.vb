@@ -48,7 +48,7 @@ Public Class RecordsAndHousekeepingTests
             Dim w = Open()
             Dim name = "Pcl" & Now.Ticks
             patientCheckListProcedure.patientCheckListInsert(Today, Unique13("80"), name & "A")
-            patientCheckListProcedure.patinetCheckExceptionInsert(Today, Unique13("81"), name & "B", "Y")
+            patientCheckListProcedure.patinetCheckExceptionInsert(Today, Unique13("81"), name & "B", "Y", "0100")
             w.mnuPatientCheckList.RaiseClick()
             Dim f = Application.OpenForms.OfType(Of frmPatientCheckList).Single()
             f.txtName.Text = name
@@ -56,6 +56,7 @@ Public Class RecordsAndHousekeepingTests
             Dim sh = f.sprList.Sheets(0)
             Assert.Equal(2, sh.RowCount)
             Assert.Equal({False, True}, {0, 1}.Select(Function(r) CBool(sh.Cells(r, sh.Columns("본인확인예외대상").Index).Value)))
+            Assert.Equal({False, True}, {0, 1}.Select(Function(r) CBool(sh.Cells(r, sh.Columns("진료의뢰및회송").Index).Value)))
             Assert.Matches("^\d{6}-\d\*{6}$", sh.Cells(0, sh.Columns("주민등록번호").Index).Text)
             Raise(f, "sprList_CellClick", f.sprList, Click(sh, 0, 0, True))
             Assert.True(CBool(sh.Cells(1, 0).Value))
