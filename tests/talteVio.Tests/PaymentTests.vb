@@ -232,12 +232,10 @@ Public Class PaymentTests
             Pick(sd, 1, chart)
             Raise(sd, "RePirnt", sd.mnuSYongPrint, EventArgs.Empty)
             Assert.DoesNotContain(d.Texts, Function(t) t.Contains("영수증 자료가 없습니다") OrElse t.Contains("권한이 없습니다"))
-            ' With README's PDF printer the page shows the share once and what each entry paid.
-            If Not d.Texts.Any(Function(t) t.Contains("출력하지 못했습니다")) Then
-                ' The amounts at the right edge, top down: total, insurer, patient share, non-covered, discount, unpaid, cash, card, cash receipt.
-                Dim amounts = Text.RegularExpressions.Regex.Matches(PdfText(name), "\s{10,}([\d,]+)$", Text.RegularExpressions.RegexOptions.Multiline).Cast(Of Text.RegularExpressions.Match)().Select(Function(m) m.Groups(1).Value)
-                Assert.EndsWith("0 0 4,500 0 0 0 2,000 2,500 0", String.Join(" ", amounts))
-            End If
+            ' On README's PDF printer (.ci/run sets it up) the page shows the share once and what each entry paid;
+            ' the amounts at the right edge, top down: total, insurer, patient share, non-covered, discount, unpaid, cash, card, cash receipt.
+            Dim amounts = Text.RegularExpressions.Regex.Matches(PdfText(name), "\s{10,}([\d,]+)$", Text.RegularExpressions.RegexOptions.Multiline).Cast(Of Text.RegularExpressions.Match)().Select(Function(m) m.Groups(1).Value)
+            Assert.EndsWith("0 0 4,500 0 0 0 2,000 2,500 0", String.Join(" ", amounts))
             jUsrR.aPrint = "0"
             Try
                 Raise(sd, "RePirnt", sd.mnuSYongPrint, EventArgs.Empty)
