@@ -364,9 +364,8 @@ Partial Public Class frmPIInformation
     End Function
 
     Private Function GetXmlStringFromFile(xmlFile As String) As String
-        ' The text box is used to read the file as plain text, so it is cleared first.
-        rtxtForm.Text = ""
-        rtxtForm.LoadFile(xmlFile, RichTextBoxStreamType.PlainText)
+        ' The file is read in the Korean code page xmlSave wrote it in (PlainText loading takes the system's own).
+        rtxtForm.Text = File.ReadAllText(xmlFile, System.Text.Encoding.GetEncoding("ks_c_5601-1987"))
         Return rtxtForm.Text
     End Function
 

@@ -33,7 +33,7 @@ Public Class ConsentTests
     End Function
 
     Private Shared Function Row(jumin As String) As DataRow
-        Dim dt = My_SELECT(myCon, "SELECT pi_chk1, pi_chk2, pi_etc3, pi_etc4, pi_etc7, pi_xml, pi_sign IS NOT NULL AS signed FROM piinformation WHERE pi_jumin = " & Encryptsql(jumin))
+        Dim dt = My_SELECT(myCon, "SELECT pi_chk1, pi_chk2, pi_etc3, pi_etc4, pi_etc7, pi_suname, pi_xml, pi_sign IS NOT NULL AS signed FROM piinformation WHERE pi_jumin = " & Encryptsql(jumin))
         Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0))
     End Function
 
@@ -41,10 +41,10 @@ Public Class ConsentTests
     Public Sub Consent_SignedOnTheSignersPage_IsSavedWithTheSignature()
         Using d As New Dialogs
             Dim w = Open()
-            Dim jumin = NewPatient(w, "Choi Consent")
+            Dim jumin = NewPatient(w, "최동의")
             Dim f = Consent(w)
             With f.sprConsent.ActiveSheet
-                Assert.Equal("Choi Consent", .Cells(3, 2).Text)
+                Assert.Equal("최동의", .Cells(3, 2).Text)
                 Assert.Equal(w.txtChartNum.Text, .Cells(9, 2).Text)
                 Assert.Equal(Format(Date.Today, "yyyy"), .Cells(6, 2).Text)
                 .Cells(5, 2).Value = False
@@ -58,6 +58,7 @@ Public Class ConsentTests
             Assert.Equal("F", r("pi_chk2"))
             Assert.Equal("0000000001", r("pi_etc3"))
             Assert.Equal(w.txtChartNum.Text, r("pi_etc7"))
+            Assert.Contains("""최동의""", r("pi_xml").ToString)
             Assert.Equal(1L, CLng(r("signed")))
             Assert.True(modEMRJupsu.PIInfoSeek2(WKSREC(1).Yoyangno, jumin))
             w.Close()
@@ -68,11 +69,12 @@ Public Class ConsentTests
     Public Sub Withdrawing_KeepsTheConsentWithBothBoxesOff_AndTheHistoryListsIt()
         Using d As New Dialogs
             Dim w = Open()
-            Dim jumin = NewPatient(w, "Jung Withdraw")
+            Dim jumin = NewPatient(w, "정철회")
             Raise(Consent(w), "btnOk_Click", Nothing, EventArgs.Empty)
             Assert.Equal("T", Row(jumin)("pi_chk1"))
             Dim f = Consent(w)
             Assert.True(CBool(f.sprConsent.ActiveSheet.Cells(4, 2).Value))
+            Assert.Equal("정철회", f.sprConsent.ActiveSheet.Cells(3, 2).Text)
             f.chkHistory.Checked = True
             Assert.True(f.sprHistory.Visible)
             With f.sprHistory.Sheets(0)
@@ -83,6 +85,7 @@ Public Class ConsentTests
             Raise(f, "btnCancel_Click", Nothing, EventArgs.Empty)
             Assert.Equal("F", Row(jumin)("pi_chk1"))
             Assert.Equal("F", Row(jumin)("pi_chk2"))
+            Assert.Equal("정철회", Row(jumin)("pi_suname"))
             Assert.False(modEMRJupsu.PIInfoSeek2(WKSREC(1).Yoyangno, jumin))
             w.Close()
         End Using
