@@ -291,8 +291,16 @@ Namespace pelnodexModCommon
             WriteLog(If(isError, "err", "trace"), message)
         End Sub
 
+        ''' <summary>The INI file as named, or the one in its folder whose name differs only in case, as Windows finds it.</summary>
+        Private Function IniPath(file As String) As String
+            Dim dir = Path.GetDirectoryName(file)
+            If IO.File.Exists(file) OrElse Not Directory.Exists(dir) Then Return file
+            Return If(Directory.GetFiles(dir).FirstOrDefault(Function(f) String.Equals(Path.GetFileName(f), Path.GetFileName(file), StringComparison.OrdinalIgnoreCase)), file)
+        End Function
+
         Public Function IniFile_Read(file As String, section As String, key As String) As String
             Dim inSection = False
+            file = IniPath(file)
             If Not IO.File.Exists(file) Then Return ""
             For Each raw In IO.File.ReadAllLines(file, Encoding.Default)
                 Dim line = raw.Trim
@@ -307,6 +315,7 @@ Namespace pelnodexModCommon
         End Function
 
         Public Sub IniFile_Write(file As String, section As String, key As String, value As String)
+            file = IniPath(file)
             Dim lines = If(IO.File.Exists(file), IO.File.ReadAllLines(file, Encoding.Default).ToList, New List(Of String))
             Dim sec = lines.FindIndex(Function(l) String.Equals(l.Trim, "[" & section & "]", StringComparison.OrdinalIgnoreCase))
             If sec < 0 Then

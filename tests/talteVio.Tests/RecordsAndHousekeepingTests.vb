@@ -276,7 +276,7 @@ Public Class RecordsAndHousekeepingTests
 
     <Fact>
     Public Sub IdleCheck_ComparesTheLastActivityWithThePeriod()
-        Dim ini = BasePath & "\SuClient.ini"
+        Dim ini = BasePath & "\suclient.ini"
         IniFile_Write(ini, "0002", "자동로그인", "1")
         IniFile_Write(ini, "0002", "체크주기(분)", "30")
         IniFile_Write(ini, "0002", "최종시간", Format(Now.AddMinutes(-31), "yyyy-MM-dd HH:mm:ss"))
