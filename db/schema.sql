@@ -1,8 +1,9 @@
 -- talteVio (clinic reception plug-in): MariaDB schema, drawn from the SQL in src/ and lib/.
 -- Load as root: mysql < db/schema.sql && mysql < db/seed.sql
 -- Databases: cs2002 = WSREC.DBDir (main; frmVaccineYeyak names it), exam, examlog, jinryo01 (WSREC.JinryoDir & saup),
--- cpm (the SMS relay). Date-partitioned tables (sn<yyyy>, jr/jy<yyyyMM>, ...) are made at run time by TableCreate
--- from the tpl_* templates below.
+-- cpm (the SMS relay). Date-partitioned tables (sn<yyyy>, jr/jy<yyyyMM>, ...) and the tables start-up makes when missing
+-- (exam tables and logs, snbatch, patientchecklist, birthinfolist) are made at run time by TableCreate from the tpl_*
+-- templates below.
 -- The code inserts '' into auto-increment columns and groups without listing every column:
 SET GLOBAL sql_mode = 'NO_ENGINE_SUBSTITUTION';
 CREATE USER IF NOT EXISTS 'talte'@'localhost' IDENTIFIED BY 'talte';
@@ -947,6 +948,11 @@ CREATE TABLE IF NOT EXISTS snbatch (
   PRIMARY KEY (snb_auto)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
+-- templates TableCreate makes these from when start-up (KichoTableCreate) finds them missing
+CREATE TABLE IF NOT EXISTS tpl_snbatch LIKE snbatch;
+CREATE TABLE IF NOT EXISTS tpl_patientchecklist LIKE patientchecklist;
+CREATE TABLE IF NOT EXISTS tpl_birthinfolist LIKE birthinfolist;
+
 USE jinryo01;
 
 -- TEMPLATE for <JinryoDir><Saup>.kb<YYYYMM> (prescriptions, read by modEMRJupsu.PrescriptionExist and frmSprSd.2 GyobuQuery)
@@ -1089,6 +1095,13 @@ CREATE TABLE IF NOT EXISTS exam_yk (
   KEY ix_ey (ey_ykauto)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
+-- templates for TableCreate at start-up (KichoTableCreate, when 검진사용)
+CREATE TABLE IF NOT EXISTS tpl_exam_injuk LIKE exam_injuk;
+CREATE TABLE IF NOT EXISTS tpl_exam_gumjin LIKE exam_gumjin;
+CREATE TABLE IF NOT EXISTS tpl_exam_sugum LIKE exam_sugum;
+CREATE TABLE IF NOT EXISTS tpl_exam_jupsu LIKE exam_jupsu;
+CREATE TABLE IF NOT EXISTS tpl_exam_gumjinorder LIKE exam_gumjinorder;
+
 USE examlog;
 
 -- log copies written by MainForm.SaveExamLog(table, kind, auto, keycol): the row, then kind, user and time (no keys)
@@ -1097,6 +1110,12 @@ CREATE TABLE IF NOT EXISTS exam_gumjinlog SELECT t.*, 0 AS logkind, CAST('' AS C
 CREATE TABLE IF NOT EXISTS exam_sugumlog SELECT t.*, 0 AS logkind, CAST('' AS CHAR(20)) AS loguser, CAST('' AS CHAR(14)) AS logtime FROM exam.exam_sugum t LIMIT 0;
 CREATE TABLE IF NOT EXISTS exam_jupsulog SELECT t.*, 0 AS logkind, CAST('' AS CHAR(20)) AS loguser, CAST('' AS CHAR(14)) AS logtime FROM exam.exam_jupsu t LIMIT 0;
 CREATE TABLE IF NOT EXISTS exam_gumjinorderlog SELECT t.*, 0 AS logkind, CAST('' AS CHAR(20)) AS loguser, CAST('' AS CHAR(14)) AS logtime FROM exam.exam_gumjinorder t LIMIT 0;
+-- templates for TableCreate at start-up (KichoTableCreate, when 검진사용)
+CREATE TABLE IF NOT EXISTS tpl_exam_injuklog LIKE exam_injuklog;
+CREATE TABLE IF NOT EXISTS tpl_exam_gumjinlog LIKE exam_gumjinlog;
+CREATE TABLE IF NOT EXISTS tpl_exam_sugumlog LIKE exam_sugumlog;
+CREATE TABLE IF NOT EXISTS tpl_exam_jupsulog LIKE exam_jupsulog;
+CREATE TABLE IF NOT EXISTS tpl_exam_gumjinorderlog LIKE exam_gumjinorderlog;
 
 USE cpm;
 

@@ -290,14 +290,21 @@ Public Class RecordsAndHousekeepingTests
     End Sub
 
     <Fact>
-    Public Sub Opening_CreatesThisYearsPaymentTable_AndStartsTheAutoUpdater()
+    Public Sub Opening_CreatesTheMissingTables_AndStartsTheAutoUpdater()
         ' The auto-updater here: a script that notes the arguments it was started with.
         Dim updater = BasePath & "\prjAutoReg.exe", note = IO.Path.Combine(IO.Path.GetTempPath(), "autoreg" & Now.Ticks & ".txt")
         IO.File.WriteAllText(updater, "#!/bin/sh" & vbLf & "echo ""$@"" > " & note & vbLf)
         Process.Start("chmod", "+x " & updater.Replace("\", "/")).WaitForExit()
+        ' A database without the tables start-up makes (snbatch with Setup199 on).
+        Dim tables = {"sn" & Date.Today.Year, "snbatch", "patientchecklist", "birthinfolist"}.Select(Function(t) WSREC.DBDir & "." & t).Concat(
+            {"injuk", "gumjin", "sugum", "jupsu", "gumjinorder"}.SelectMany(Function(t) {"exam.exam_" & t, "examlog.exam_" & t & "log"})).ToList()
+        tables.ForEach(Sub(t) My_EXECUTE(myCon, "DROP TABLE IF EXISTS " & t))
+        Dim keep = WSREC.Setup199
+        WSREC.Setup199 = "Y"
         Try
             Dim w = Open()
-            Assert.Equal(1, My_SELECT(myCon, $"SELECT 1 FROM information_schema.tables WHERE table_schema = DATABASE() AND table_name = 'sn{Date.Today.Year}'").Rows.Count)
+            Assert.NotNull(w)
+            Assert.Empty(tables.Where(Function(t) Not TableExist(myCon, "", t.Split("."c)(0), t.Split("."c)(1))))
             For i = 1 To 50
                 If IO.File.Exists(note) Then Exit For
                 Threading.Thread.Sleep(100)
@@ -305,6 +312,7 @@ Public Class RecordsAndHousekeepingTests
             Assert.Equal("N prjJupsu.exe", IO.File.ReadAllText(note).Trim)
             w.Close()
         Finally
+            WSREC.Setup199 = keep
             IO.File.Delete(updater)
         End Try
     End Sub
