@@ -174,9 +174,15 @@ Namespace pelnodexModComSpread
             End If
             Try
                 WriteExcel(fileName, sheets, columnHeader)
-                If openAfter Then Process.Start(New ProcessStartInfo(fileName) With {.UseShellExecute = True})
             Catch ex As Exception
                 MessageBox.Show("엑셀 파일을 저장하지 못했습니다." & vbCrLf & ex.Message, title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End Try
+            Try
+                If openAfter Then Process.Start(New ProcessStartInfo(fileName) With {.UseShellExecute = True})
+            Catch ex As Exception
+                ' The file is saved; only opening it failed (no program to open it with).
+                MessageBox.Show("엑셀 파일을 저장했습니다." & vbCrLf & fileName, title, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End Try
         End Sub
 

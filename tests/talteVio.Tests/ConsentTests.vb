@@ -247,19 +247,9 @@ Public Class ConsentTests
             Raise(l, "BtnJohoi_Click", Nothing, EventArgs.Empty)
             Assert.DoesNotContain(charts(0), listed())
             Assert.Contains(charts(1), listed())
-            Dim file = Path.Combine(Path.GetTempPath(), "pilist" & Now.Ticks & ".xlsx")
-            ' Mono's save dialog: the file name typed into its name box, then 저장 (Save).
-            Dim t As New Timer With {.Interval = 200}
-            AddHandler t.Tick, Sub()
-                                   For Each x In Application.OpenForms.Cast(Of Form).Where(Function(o) o.Text = "Save As").ToList()
-                                       x.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.StartsWith("Excel")).Text = file
-                                       x.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
-                                   Next
-                               End Sub
-            t.Start()
+            d.SaveAs = Path.Combine(Path.GetTempPath(), "pilist" & Now.Ticks & ".xlsx")
             Raise(l, "BtnExcel_Click", Nothing, EventArgs.Empty)
-            t.Dispose()
-            Assert.True(IO.File.Exists(file))
+            Assert.True(IO.File.Exists(d.SaveAs))
             ' Without a printer the failure is told as a message, which Dialogs answers.
             Raise(l, "BtnChul_Click", Nothing, EventArgs.Empty)
             l.Close()

@@ -4,6 +4,8 @@
 Public Class Dialogs
     Implements IDisposable
     Public ReadOnly Texts As New List(Of String)
+    ''' <summary>The file name a Save As dialog is given, typed into its name box before Save is clicked.</summary>
+    Public SaveAs As String
     Private WithEvents timer As New Timer With {.Interval = 100}
 
     Public Sub New()
@@ -17,6 +19,10 @@ Public Class Dialogs
                                   Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) x.GetValue(f))))
             f.DialogResult = DialogResult.OK
             f.Close()
+        Next
+        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) SaveAs <> "" AndAlso x.Visible AndAlso x.Text = "Save As").ToList()
+            f.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso Not c.Text.StartsWith("Excel")).Text = SaveAs
+            f.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
         Next
     End Sub
 
