@@ -58,6 +58,10 @@ Public Class RecordsAndHousekeepingTests
             Assert.Equal({False, True}, {0, 1}.Select(Function(r) CBool(sh.Cells(r, sh.Columns("본인확인예외대상").Index).Value)))
             Assert.Equal({False, True}, {0, 1}.Select(Function(r) CBool(sh.Cells(r, sh.Columns("진료의뢰및회송").Index).Value)))
             Assert.Matches("^\d{6}-\d\*{6}$", sh.Cells(0, sh.Columns("주민등록번호").Index).Text)
+            d.SaveAs = IO.Path.Combine(IO.Path.GetTempPath(), "pcl" & Now.Ticks & ".xlsx")
+            Raise(f, "btnSeek_Click", f.btnExcel, EventArgs.Empty)
+            Assert.True(IO.File.Exists(d.SaveAs))
+            Assert.DoesNotContain(d.Texts, Function(t) t.Contains("저장하지 못했습니다"))
             Raise(f, "sprList_CellClick", f.sprList, Click(sh, 0, 0, True))
             Assert.True(CBool(sh.Cells(1, 0).Value))
             Raise(f, "btnSeek_Click", f.btnCancel, EventArgs.Empty)
@@ -277,7 +281,7 @@ Public Class RecordsAndHousekeepingTests
 
     <Fact>
     Public Sub IdleCheck_ComparesTheLastActivityWithThePeriod()
-        Dim ini = BasePath & "\SuClient.ini"
+        Dim ini = BasePath & "\suclient.ini"
         IniFile_Write(ini, "0002", "자동로그인", "1")
         IniFile_Write(ini, "0002", "체크주기(분)", "30")
         IniFile_Write(ini, "0002", "최종시간", Format(Now.AddMinutes(-31), "yyyy-MM-dd HH:mm:ss"))
@@ -291,14 +295,21 @@ Public Class RecordsAndHousekeepingTests
     End Sub
 
     <Fact>
-    Public Sub Opening_CreatesThisYearsPaymentTable_AndStartsTheAutoUpdater()
+    Public Sub Opening_CreatesTheMissingTables_AndStartsTheAutoUpdater()
         ' The auto-updater here: a script that notes the arguments it was started with.
         Dim updater = BasePath & "\prjAutoReg.exe", note = IO.Path.Combine(IO.Path.GetTempPath(), "autoreg" & Now.Ticks & ".txt")
         IO.File.WriteAllText(updater, "#!/bin/sh" & vbLf & "echo ""$@"" > " & note & vbLf)
         Process.Start("chmod", "+x " & updater.Replace("\", "/")).WaitForExit()
+        ' A database without the tables start-up makes (snbatch with Setup199 on).
+        Dim tables = {"sn" & Date.Today.Year, "snbatch", "patientchecklist", "birthinfolist"}.Select(Function(t) WSREC.DBDir & "." & t).Concat(
+            {"injuk", "gumjin", "sugum", "jupsu", "gumjinorder"}.SelectMany(Function(t) {"exam.exam_" & t, "examlog.exam_" & t & "log"})).ToList()
+        tables.ForEach(Sub(t) My_EXECUTE(myCon, "DROP TABLE IF EXISTS " & t))
+        Dim keep = WSREC.Setup199
+        WSREC.Setup199 = "Y"
         Try
             Dim w = Open()
-            Assert.Equal(1, My_SELECT(myCon, $"SELECT 1 FROM information_schema.tables WHERE table_schema = DATABASE() AND table_name = 'sn{Date.Today.Year}'").Rows.Count)
+            Assert.NotNull(w)
+            Assert.Empty(tables.Where(Function(t) Not TableExist(myCon, "", t.Split("."c)(0), t.Split("."c)(1))))
             For i = 1 To 50
                 If IO.File.Exists(note) Then Exit For
                 Threading.Thread.Sleep(100)
@@ -306,6 +317,7 @@ Public Class RecordsAndHousekeepingTests
             Assert.Equal("N prjJupsu.exe", IO.File.ReadAllText(note).Trim)
             w.Close()
         Finally
+            WSREC.Setup199 = keep
             IO.File.Delete(updater)
         End Try
     End Sub
