@@ -1,7 +1,7 @@
 Imports pelnodexModCommon.modCommon
 Public Class frmGongDanPw
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
@@ -80,7 +80,7 @@ Public Class frmGongDanPw
 
         Init()
 
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub frmGongDanPw_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -100,19 +100,35 @@ Public Class EligibilityTests
     Public Sub GongDanPw_ChangesThePassword_AfterTheCaseSensitiveCheck()
         Dim old = WSREC.Setup63
         Using d As New Dialogs
-            Dim f As New frmGongDanPw
-            f.Show()
-            f.txtPw.Text = UCase(old) & "x"
-            f.txtPw.Focus()
-            Application.DoEvents()
-            Assert.Equal(f.txtPw.Text.Length, f.txtPw.SelectionLength)
-            f.txtPw.Text = LCase(old)
-            f.txtNewPw.Text = "New" & Run : f.txtNewPw1.Text = "New" & Run
-            Raise(f, "btnSave_Click", EventArgs.Empty)
-            Assert.Contains(d.Texts, Function(t) t.Contains("대소문자"))
-            f.txtPw.Text = old
-            Raise(f, "btnSave_Click", EventArgs.Empty)
+            Dim w = Open(), selected = -1, rounds = 0
+            ' The menu shows the dialog modally: saved the first time, cancelled the second; the window answers after each.
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   Dim f = Application.OpenForms.OfType(Of frmGongDanPw).FirstOrDefault(Function(x) x.Visible)
+                                   If f Is Nothing Then Return
+                                   t.Stop()
+                                   rounds += 1
+                                   If rounds = 2 Then f.btnCancel.PerformClick() : Return
+                                   f.txtPw.Text = UCase(old) & "x"
+                                   f.txtPw.Focus()
+                                   Application.DoEvents()
+                                   selected = f.txtPw.SelectionLength
+                                   f.txtPw.Text = LCase(old)
+                                   f.txtNewPw.Text = "New" & Run : f.txtNewPw1.Text = "New" & Run
+                                   Raise(f, "btnSave_Click", EventArgs.Empty)
+                                   f.txtPw.Text = old
+                                   Raise(f, "btnSave_Click", EventArgs.Empty)
+                               End Sub
+            For Each round In {1, 2}
+                t.Start()
+                w.mnuGongDanPw.RaiseClick()
+                Assert.True(w.Enabled)
+            Next
+            t.Dispose()
+            Assert.Equal((old & "x").Length, selected)
+            Assert.Contains(d.Texts, Function(x) x.Contains("대소문자"))
             Assert.Equal("New" & Run, My_SELECT(myCon, "SELECT su_value FROM setup WHERE su_kwamok = '00' AND su_no = '080'").Rows(0)(0))
+            w.Close()
         End Using
         My_EXECUTE(myCon, "UPDATE setup SET su_value = '" & old & "' WHERE su_kwamok = '00' AND su_no = '080'")
         WSREC.Setup63 = old
