@@ -615,6 +615,9 @@ Public Class frmJupsu
             End If
         End With
         If Yuhyung = "" Then Yuhyung = CodeOf(cmbYuhyung)
+        ' Items ticked in sprGumjin (검진조회) make it a screening reception too.
+        Dim gs = sprGumjin.Sheets(0)
+        If Enumerable.Range(0, gs.RowCount).Any(Function(i) gs.Cells(i, 0).Value = True) Then ExamInfoSave(Chart, Suname, Jinchal, Jumin, Yuhyung, txtJuso.Text, txtBunji.Text)
         Return JupsuOk(Chart, PiboName, Jinchal, Trim(txtNewon.Text), Jumin, Yuhyung, Suname, chymd)
     End Function
 
@@ -798,7 +801,8 @@ Public Class frmJupsu
     Private examEjChart As String = "", examEjAuto As Long
 
     ''' <summary>
-    ''' 검진접수 of a chart booked for a screening (yk gubun 5) on the reception date, before JupsuOk receives it: the NHIS
+    ''' 검진접수 of a chart booked for a screening (yk gubun 5) on the reception date, or of the patient shown with items
+    ''' ticked in sprGumjin, before JupsuOk receives it: the NHIS
     ''' screening lookup goes to the exam database (exam_injuk; its targets in exam_gumjin, each with the history row of its
     ''' kind at the same position in exam_sugum; exam_jupsu; the ordered kinds in exam_gumjinorder), the booking to exam_yk.
     ''' Ordered are the items picked in sprGumjin for the patient shown, otherwise the targets not yet taken.
@@ -809,7 +813,10 @@ Public Class frmJupsu
         JupYmd(ymd)
         Dim ykAuto As Integer = modEMRJupsu.GetGumjinYkAuto(Chart, ymd)
         Dim wj = Sel("SELECT wj_birthday, wj_sex, wj_tel, wj_hptel, wj_email, " & Decryptsql("wj_jumin", "wjjumin") & " FROM wj WHERE wj_chart = @p0", Chart)
-        If ykAuto = 0 OrElse wj.Rows.Count = 0 Then Exit Sub
+        Dim sv = sprGumjin.Sheets(0)
+        Dim picked = If(Chart = txtChartNum.Text, Enumerable.Range(0, sv.RowCount).Where(Function(i) sv.Cells(i, 0).Value = True).
+                        Select(Function(i) CType(sv.Cells(i, 0).Tag, ExamGumjinRow)).ToList(), New List(Of ExamGumjinRow))
+        If (ykAuto = 0 AndAlso picked.Count = 0) OrElse wj.Rows.Count = 0 Then Exit Sub
         Dim w = wj.Rows(0)
         Jumin = Replace(Trim(Jumin), "-", "")
         If Jumin.Length <> 13 Then Jumin = Trim(w("wjjumin") & "")
@@ -846,15 +853,12 @@ Public Class frmJupsu
                          " VALUES (@p0, @p1, '접수', @p2, @p3, 'Y', @p4, DATE_FORMAT(NOW(), '%Y%m%d%H%i%s'), '0')", eiAuto, ymd, Chart, Trim(Yuhyung), jUsrR.ID & "")
         examEjChart = Chart
         SaveExamLog("exam_jupsu", SaveLogKind.Insert, examEjAuto, "ej_auto")
-        Dim sv = sprGumjin.Sheets(0)
-        Dim picked = If(Chart = txtChartNum.Text, Enumerable.Range(0, sv.RowCount).Where(Function(i) sv.Cells(i, 0).Value = True).
-                        Select(Function(i) CType(sv.Cells(i, 0).Tag, ExamGumjinRow)).ToList(), New List(Of ExamGumjinRow))
         If picked.Count = 0 Then picked = r.GumjinDataList.GumjinRows.Where(Function(x) x.Sugumyn <> "Y").ToList()
         For Each g In picked
             SaveExamLog("exam_gumjinorder", SaveLogKind.Insert, Exe("INSERT INTO exam.exam_gumjinorder (go_ejauto, go_pttn_cd, go_dc) VALUES (@p0, @p1, '0')",
                                                                       examEjAuto, g.HcTargetPatternCode & ""), "go_auto")
         Next
-        Exe("INSERT INTO exam.exam_yk (ey_ykauto) VALUES (@p0)", ykAuto)
+        If ykAuto > 0 Then Exe("INSERT INTO exam.exam_yk (ey_ykauto) VALUES (@p0)", ykAuto)
         _frmExamDaegi.SprExamDaegiListLoad()
     End Sub
 
@@ -865,7 +869,7 @@ Public Class frmJupsu
             .Cells(Row, 0).Value = Chk
             .Cells(Row, 0).Tag = gj
             .Cells(Row, 1).Text = gj.HcTargetPatternName
-            .Cells(Row, 2).Text = Dtrim(gj.Symd) & "~" & Dtrim(gj.Eymd)
+            .Cells(Row, 2).Text = YmdToString(gj.Symd) & "~" & YmdToString(gj.Eymd)
             .Cells(Row, 3).Text = sebuYuhyung
         End With
     End Sub

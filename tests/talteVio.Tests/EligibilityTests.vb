@@ -138,20 +138,39 @@ Public Class EligibilityTests
     Public Sub ScreeningLookup_PutsThePickedItemsIntoTheReceptionSheet()
         Using d As New Dialogs
             Dim w = Open()
+            Dim chart = NewPatient(w, "Choi Gumjin", "7001011234567")
             Dim args As New CheckExamArgs With {.Jinchal = "01", .Jumin = "7001011234567", .Ymd = Today(), .Suname = "Choi Gumjin"}
             Dim r = HsApi.FetchCheckExam(args).Result
             Dim f As New frmExamCheck2(r.ServiceType, r.InjukDataList, r.GumjinDataList, r.SugumDataList, w, "접수실", 0, args)
             f.Show()
             Assert.Equal("Choi Gumjin", f.txtName.Text)
             Assert.False(f.chkD104.Enabled)
+            ' 상세 shows each target with its period.
+            Dim period = ""
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each x In Application.OpenForms.OfType(Of frmExamCheck).ToList()
+                                       t.Stop() : period = x.flPanel.Controls.OfType(Of UserGumjinInfo).First().LabelControl8.Text : x.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            Raise(f, "btnDetail_Click", EventArgs.Empty)
+            t.Dispose()
+            Assert.Equal("검진 기간 : 2026-01-01 ~ 2026-12-31", period)
             f.chkD507.Checked = True
             Raise(f, "btnOk_Click", EventArgs.Empty)
             With w.sprGumjin.Sheets(0)
                 Assert.Equal(2, .RowCount)
                 Assert.Equal("자궁경부암검진", .Cells(1, 1).Text)
+                Assert.Equal("2026-01-01~2026-12-31", .Cells(1, 2).Text)
                 Assert.Equal(True, .Cells(1, 0).Value)
                 Assert.Equal("07", .Cells(1, 3).Text)
             End With
+            ' 접수 with items ticked is a screening reception of the visit, the ticked items its orders.
+            Raise(w, "btnJupsu_Click", EventArgs.Empty)
+            Dim ej = Value("SELECT jd_etc23 FROM jd WHERE jd_chart = @p0", chart)
+            Assert.Equal(chart, Value("SELECT ej_chart FROM exam.exam_jupsu WHERE ej_auto = @p0", ej))
+            Assert.Equal("D5", Value("SELECT GROUP_CONCAT(go_pttn_cd) FROM exam.exam_gumjinorder WHERE go_ejauto = @p0", ej))
             w.Close()
         End Using
     End Sub
