@@ -1040,7 +1040,19 @@ Public Class frmJupsu
         Dim code As String = patientCheckListProcedure.QRScanShow()
         If code = "" Then Exit Sub
         If Not patientCheckListProcedure.isQRCode(code) Then Msg("모바일 건강보험증 QR코드가 아닙니다.", MessageBoxButtons.OK, 1, "") : Exit Sub
-        Dim chart As String = patientCheckListProcedure.chartSeekFromJumin(code)
+        ' The card names its holder through the NHIS eligibility service ([NHIS] QualifyUrl).
+        Dim p As XElement
+        Try
+            Using c As New Net.WebClient
+                p = XElement.Parse(System.Text.Encoding.UTF8.GetString(c.UploadValues(IniFile_Read(BasePath & "\suclient.ini", "NHIS", "QualifyUrl"),
+                                                                                      New Specialized.NameValueCollection From {{"qr", code}})))
+            End Using
+        Catch ex As Exception
+            Msg("자격조회를 할 수 없습니다." & vbCrLf & ex.Message, MessageBoxButtons.OK, 1, "") : Exit Sub
+        End Try
+        If p.@found <> "Y" Then Msg("자격조회에서 확인되지 않는 QR코드입니다.", MessageBoxButtons.OK, 1, "") : Exit Sub
+        Dim chart As String = patientCheckListProcedure.chartSeekFromJumin(p.@jumin)
+        If chart = "NEW" Then btnNewChart_Click(btnNewChart, EventArgs.Empty) : txtSuname.Text = p.@name : txtJumin.Text = p.@jumin
         If chart <> "" AndAlso chart <> "NEW" Then LinkChartSelect(chart)
     End Sub
 

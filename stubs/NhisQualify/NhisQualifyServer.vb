@@ -4,6 +4,7 @@ Imports System.Net
 ''' <summary>
 ''' POST jumin, name (form fields): the PERSON of the data file with that resident number and name (its attributes are the
 ''' reply fields the program stores in nmessage2, its DIS children the nmsgdis rows), or &lt;PERSON found="N"/&gt;.
+''' POST qr (a mobile insurance card's QR code) instead: the PERSON whose qr attribute it is, in the same reply.
 ''' Usage: NhisQualify.exe [port] [data file]
 ''' </summary>
 Public Class NhisQualifyServer
@@ -21,7 +22,7 @@ Public Class NhisQualifyServer
                                              Exit While
                                          End Try
                                          Dim form = Web.HttpUtility.ParseQueryString(New IO.StreamReader(c.Request.InputStream).ReadToEnd())
-                                         Dim p = data.Root.Elements("PERSON").FirstOrDefault(Function(x) x.@jumin = form("jumin") AndAlso x.@name = form("name"))
+                                         Dim p = data.Root.Elements("PERSON").FirstOrDefault(Function(x) If(form("qr") <> "", x.@qr = form("qr"), x.@jumin = form("jumin") AndAlso x.@name = form("name")))
                                          Dim reply = If(p Is Nothing, <PERSON found="N"/>, New XElement(p))
                                          If p IsNot Nothing Then reply.SetAttributeValue("found", "Y")
                                          Dim b = Text.Encoding.UTF8.GetBytes(reply.ToString())

@@ -13,6 +13,8 @@ Public Class EligibilityTests
     Private Shared ReadOnly Run As String = Format(Now.Ticks Mod 1000000, "000000")
     ' A medical-aid patient of this run (no reply stored for it yet).
     Private Shared ReadOnly AidJumin As String = "7505052" & Run
+    ' The holder of a mobile insurance card of this run (QR Q + Run + 000001), no chart yet.
+    Private Shared ReadOnly QrJumin As String = "8202021" & Run
 
     Public Sub New()
         TestDb.Connect()
@@ -20,7 +22,7 @@ Public Class EligibilityTests
         File.WriteAllText(persons, "<PERSONS>" &
             "<PERSON jumin='8001011234567' name='Hong Insured' yuhyung='04' etc17=''><DIS index='4' symd='20240101' eymd='20281231' specialkiho='V193' number='2024-001' skcode1='C16'/></PERSON>" &
             "<PERSON jumin='6003031234567' name='Lee Lost' yuhyung='04' etc17='04' resymd='20200101'/>" &
-            "<PERSON jumin='9001012345678' name='Mother Kim' yuhyung='04'/>" &
+            "<PERSON jumin='9001012345678' name='Mother Kim' yuhyung='04'/><PERSON jumin='" & QrJumin & "' name='최큐알' qr='Q" & Run & "000001' yuhyung='04'/>" &
             "<PERSON jumin='" & AidJumin & "' name='Kim Uigeup' yuhyung='05' jongbl='1' specialcode='M001' ykiho1='99999999'/></PERSONS>")
         File.WriteAllText(targets, "<TARGETS><TARGET RRNO='7001011234567' OBJT_FNM='Choi Gumjin'>" &
             "<REQ1><ROW><OBJT_FNM>Choi Gumjin</OBJT_FNM><BZ_YYYY>2026</BZ_YYYY></ROW></REQ1><REQ2>" &
@@ -132,6 +134,40 @@ Public Class EligibilityTests
         End Using
         My_EXECUTE(myCon, "UPDATE setup SET su_value = '" & old & "' WHERE su_kwamok = '00' AND su_no = '080'")
         WSREC.Setup63 = old
+    End Sub
+
+    <Fact>
+    Public Sub QRScan_FindsTheCardHolderThroughTheService()
+        Using d As New Dialogs
+            Dim w = Open(), qr = "", first = ""
+            ' The clerk scans the card into frmQRScan; among several charts of the holder picks the first.
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each f In Application.OpenForms.OfType(Of frmQRScan).Where(Function(x) x.Visible).ToList()
+                                       f.txtQRCode.Text = qr
+                                       Raise(f, "txtQRCode_KeyDown", f.txtQRCode, New KeyEventArgs(Keys.Enter))
+                                   Next
+                                   For Each f In Application.OpenForms.OfType(Of frmChartDuplicate).Where(Function(x) x.Visible).ToList()
+                                       Dim sh = f.sprList.Sheets(0), r = Enumerable.Range(0, sh.RowCount).First(Function(i) sh.Cells(i, 0).Text = first)
+                                       Raise(f, "sprList_CellDoubleClick", f.sprList, New FarPoint.Win.Spread.CellClickEventArgs(sh, r, 0, 0, 0, MouseButtons.Left, False, False))
+                                   Next
+                               End Sub
+            t.Start()
+            qr = "Q999999999999"
+            w.mnuQRScan.RaiseClick()
+            Assert.Contains(d.Texts, Function(x) x.Contains("확인되지 않는 QR코드"))
+            ' No chart yet: a new chart with the holder's name and resident number.
+            qr = "Q" & Run & "000001"
+            w.mnuQRScan.RaiseClick()
+            Assert.Equal({"최큐알", QrJumin}, {w.txtSuname.Text, Replace(w.txtJumin.Text, "-", "")})
+            Raise(w, "btnSave_Click", w.btnSave, EventArgs.Empty)
+            first = w.txtChartNum.Text
+            NewPatient(w, "최큐알", QrJumin)
+            w.mnuQRScan.RaiseClick()
+            t.Dispose()
+            Assert.Equal(first, w.txtChartNum.Text)
+            w.Close()
+        End Using
     End Sub
 
     <Fact>
