@@ -617,6 +617,9 @@ Public Class frmJupsu
             End If
         End With
         If Yuhyung = "" Then Yuhyung = CodeOf(cmbYuhyung)
+        ' Items ticked in sprGumjin (검진조회) make it a screening reception too.
+        Dim gs = sprGumjin.Sheets(0)
+        If Enumerable.Range(0, gs.RowCount).Any(Function(i) gs.Cells(i, 0).Value = True) Then ExamInfoSave(Chart, Suname, Jinchal, Jumin, Yuhyung, txtJuso.Text, txtBunji.Text)
         Return JupsuOk(Chart, PiboName, Jinchal, Trim(txtNewon.Text), Jumin, Yuhyung, Suname, chymd)
     End Function
 
@@ -800,7 +803,8 @@ Public Class frmJupsu
     Private examEjChart As String = "", examEjAuto As Long
 
     ''' <summary>
-    ''' 검진접수 of a chart booked for a screening (yk gubun 5) on the reception date, before JupsuOk receives it: the NHIS
+    ''' 검진접수 of a chart booked for a screening (yk gubun 5) on the reception date, or of the patient shown with items
+    ''' ticked in sprGumjin, before JupsuOk receives it: the NHIS
     ''' screening lookup goes to the exam database (exam_injuk; its targets in exam_gumjin, each with the history row of its
     ''' kind at the same position in exam_sugum; exam_jupsu; the ordered kinds in exam_gumjinorder), the booking to exam_yk.
     ''' Ordered are the items picked in sprGumjin for the patient shown, otherwise the targets not yet taken.
@@ -811,7 +815,10 @@ Public Class frmJupsu
         JupYmd(ymd)
         Dim ykAuto As Integer = modEMRJupsu.GetGumjinYkAuto(Chart, ymd)
         Dim wj = Sel("SELECT wj_birthday, wj_sex, wj_tel, wj_hptel, wj_email, " & Decryptsql("wj_jumin", "wjjumin") & " FROM wj WHERE wj_chart = @p0", Chart)
-        If ykAuto = 0 OrElse wj.Rows.Count = 0 Then Exit Sub
+        Dim sv = sprGumjin.Sheets(0)
+        Dim picked = If(Chart = txtChartNum.Text, Enumerable.Range(0, sv.RowCount).Where(Function(i) sv.Cells(i, 0).Value = True).
+                        Select(Function(i) CType(sv.Cells(i, 0).Tag, ExamGumjinRow)).ToList(), New List(Of ExamGumjinRow))
+        If (ykAuto = 0 AndAlso picked.Count = 0) OrElse wj.Rows.Count = 0 Then Exit Sub
         Dim w = wj.Rows(0)
         Jumin = Replace(Trim(Jumin), "-", "")
         If Jumin.Length <> 13 Then Jumin = Trim(w("wjjumin") & "")
@@ -848,15 +855,12 @@ Public Class frmJupsu
                          " VALUES (@p0, @p1, '접수', @p2, @p3, 'Y', @p4, DATE_FORMAT(NOW(), '%Y%m%d%H%i%s'), '0')", eiAuto, ymd, Chart, Trim(Yuhyung), jUsrR.ID & "")
         examEjChart = Chart
         SaveExamLog("exam_jupsu", SaveLogKind.Insert, examEjAuto, "ej_auto")
-        Dim sv = sprGumjin.Sheets(0)
-        Dim picked = If(Chart = txtChartNum.Text, Enumerable.Range(0, sv.RowCount).Where(Function(i) sv.Cells(i, 0).Value = True).
-                        Select(Function(i) CType(sv.Cells(i, 0).Tag, ExamGumjinRow)).ToList(), New List(Of ExamGumjinRow))
         If picked.Count = 0 Then picked = r.GumjinDataList.GumjinRows.Where(Function(x) x.Sugumyn <> "Y").ToList()
         For Each g In picked
             SaveExamLog("exam_gumjinorder", SaveLogKind.Insert, Exe("INSERT INTO exam.exam_gumjinorder (go_ejauto, go_pttn_cd, go_dc) VALUES (@p0, @p1, '0')",
                                                                       examEjAuto, g.HcTargetPatternCode & ""), "go_auto")
         Next
-        Exe("INSERT INTO exam.exam_yk (ey_ykauto) VALUES (@p0)", ykAuto)
+        If ykAuto > 0 Then Exe("INSERT INTO exam.exam_yk (ey_ykauto) VALUES (@p0)", ykAuto)
         _frmExamDaegi.SprExamDaegiListLoad()
     End Sub
 
@@ -867,7 +871,7 @@ Public Class frmJupsu
             .Cells(Row, 0).Value = Chk
             .Cells(Row, 0).Tag = gj
             .Cells(Row, 1).Text = gj.HcTargetPatternName
-            .Cells(Row, 2).Text = Dtrim(gj.Symd) & "~" & Dtrim(gj.Eymd)
+            .Cells(Row, 2).Text = YmdToString(gj.Symd) & "~" & YmdToString(gj.Eymd)
             .Cells(Row, 3).Text = sebuYuhyung
         End With
     End Sub
@@ -1038,7 +1042,19 @@ Public Class frmJupsu
         Dim code As String = patientCheckListProcedure.QRScanShow()
         If code = "" Then Exit Sub
         If Not patientCheckListProcedure.isQRCode(code) Then Msg("모바일 건강보험증 QR코드가 아닙니다.", MessageBoxButtons.OK, 1, "") : Exit Sub
-        Dim chart As String = patientCheckListProcedure.chartSeekFromJumin(code)
+        ' The card names its holder through the NHIS eligibility service ([NHIS] QualifyUrl).
+        Dim p As XElement
+        Try
+            Using c As New Net.WebClient
+                p = XElement.Parse(System.Text.Encoding.UTF8.GetString(c.UploadValues(IniFile_Read(BasePath & "\suclient.ini", "NHIS", "QualifyUrl"),
+                                                                                      New Specialized.NameValueCollection From {{"qr", code}})))
+            End Using
+        Catch ex As Exception
+            Msg("자격조회를 할 수 없습니다." & vbCrLf & ex.Message, MessageBoxButtons.OK, 1, "") : Exit Sub
+        End Try
+        If p.@found <> "Y" Then Msg("자격조회에서 확인되지 않는 QR코드입니다.", MessageBoxButtons.OK, 1, "") : Exit Sub
+        Dim chart As String = patientCheckListProcedure.chartSeekFromJumin(p.@jumin)
+        If chart = "NEW" Then btnNewChart_Click(btnNewChart, EventArgs.Empty) : txtSuname.Text = p.@name : txtJumin.Text = p.@jumin
         If chart <> "" AndAlso chart <> "NEW" Then LinkChartSelect(chart)
     End Sub
 

@@ -13,6 +13,8 @@ Public Class EligibilityTests
     Private Shared ReadOnly Run As String = Format(Now.Ticks Mod 1000000, "000000")
     ' A medical-aid patient of this run (no reply stored for it yet).
     Private Shared ReadOnly AidJumin As String = "7505052" & Run
+    ' The holder of a mobile insurance card of this run (QR Q + Run + 000001), no chart yet.
+    Private Shared ReadOnly QrJumin As String = "8202021" & Run
 
     Public Sub New()
         TestDb.Connect()
@@ -20,7 +22,7 @@ Public Class EligibilityTests
         File.WriteAllText(persons, "<PERSONS>" &
             "<PERSON jumin='8001011234567' name='Hong Insured' yuhyung='04' etc17=''><DIS index='4' symd='20240101' eymd='20281231' specialkiho='V193' number='2024-001' skcode1='C16'/></PERSON>" &
             "<PERSON jumin='6003031234567' name='Lee Lost' yuhyung='04' etc17='04' resymd='20200101'/>" &
-            "<PERSON jumin='9001012345678' name='Mother Kim' yuhyung='04'/>" &
+            "<PERSON jumin='9001012345678' name='Mother Kim' yuhyung='04'/><PERSON jumin='" & QrJumin & "' name='최큐알' qr='Q" & Run & "000001' yuhyung='04'/>" &
             "<PERSON jumin='" & AidJumin & "' name='Kim Uigeup' yuhyung='05' jongbl='1' specialcode='M001' ykiho1='99999999'/></PERSONS>")
         File.WriteAllText(targets, "<TARGETS><TARGET RRNO='7001011234567' OBJT_FNM='Choi Gumjin'>" &
             "<REQ1><ROW><OBJT_FNM>Choi Gumjin</OBJT_FNM><BZ_YYYY>2026</BZ_YYYY></ROW></REQ1><REQ2>" &
@@ -100,42 +102,111 @@ Public Class EligibilityTests
     Public Sub GongDanPw_ChangesThePassword_AfterTheCaseSensitiveCheck()
         Dim old = WSREC.Setup63
         Using d As New Dialogs
-            Dim f As New frmGongDanPw
-            f.Show()
-            f.txtPw.Text = UCase(old) & "x"
-            f.txtPw.Focus()
-            Application.DoEvents()
-            Assert.Equal(f.txtPw.Text.Length, f.txtPw.SelectionLength)
-            f.txtPw.Text = LCase(old)
-            f.txtNewPw.Text = "New" & Run : f.txtNewPw1.Text = "New" & Run
-            Raise(f, "btnSave_Click", EventArgs.Empty)
-            Assert.Contains(d.Texts, Function(t) t.Contains("대소문자"))
-            f.txtPw.Text = old
-            Raise(f, "btnSave_Click", EventArgs.Empty)
+            Dim w = Open(), selected = -1, rounds = 0
+            ' The menu shows the dialog modally: saved the first time, cancelled the second; the window answers after each.
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   Dim f = Application.OpenForms.OfType(Of frmGongDanPw).FirstOrDefault(Function(x) x.Visible)
+                                   If f Is Nothing Then Return
+                                   t.Stop()
+                                   rounds += 1
+                                   If rounds = 2 Then f.btnCancel.PerformClick() : Return
+                                   f.txtPw.Text = UCase(old) & "x"
+                                   f.txtPw.Focus()
+                                   Application.DoEvents()
+                                   selected = f.txtPw.SelectionLength
+                                   f.txtPw.Text = LCase(old)
+                                   f.txtNewPw.Text = "New" & Run : f.txtNewPw1.Text = "New" & Run
+                                   Raise(f, "btnSave_Click", EventArgs.Empty)
+                                   f.txtPw.Text = old
+                                   Raise(f, "btnSave_Click", EventArgs.Empty)
+                               End Sub
+            For Each round In {1, 2}
+                t.Start()
+                w.mnuGongDanPw.RaiseClick()
+                Assert.True(w.Enabled)
+            Next
+            t.Dispose()
+            Assert.Equal((old & "x").Length, selected)
+            Assert.Contains(d.Texts, Function(x) x.Contains("대소문자"))
             Assert.Equal("New" & Run, My_SELECT(myCon, "SELECT su_value FROM setup WHERE su_kwamok = '00' AND su_no = '080'").Rows(0)(0))
+            w.Close()
         End Using
         My_EXECUTE(myCon, "UPDATE setup SET su_value = '" & old & "' WHERE su_kwamok = '00' AND su_no = '080'")
         WSREC.Setup63 = old
     End Sub
 
     <Fact>
+    Public Sub QRScan_FindsTheCardHolderThroughTheService()
+        Using d As New Dialogs
+            Dim w = Open(), qr = "", first = ""
+            ' The clerk scans the card into frmQRScan; among several charts of the holder picks the first.
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each f In Application.OpenForms.OfType(Of frmQRScan).Where(Function(x) x.Visible).ToList()
+                                       f.txtQRCode.Text = qr
+                                       Raise(f, "txtQRCode_KeyDown", f.txtQRCode, New KeyEventArgs(Keys.Enter))
+                                   Next
+                                   For Each f In Application.OpenForms.OfType(Of frmChartDuplicate).Where(Function(x) x.Visible).ToList()
+                                       Dim sh = f.sprList.Sheets(0), r = Enumerable.Range(0, sh.RowCount).First(Function(i) sh.Cells(i, 0).Text = first)
+                                       Raise(f, "sprList_CellDoubleClick", f.sprList, New FarPoint.Win.Spread.CellClickEventArgs(sh, r, 0, 0, 0, MouseButtons.Left, False, False))
+                                   Next
+                               End Sub
+            t.Start()
+            qr = "Q999999999999"
+            w.mnuQRScan.RaiseClick()
+            Assert.Contains(d.Texts, Function(x) x.Contains("확인되지 않는 QR코드"))
+            ' No chart yet: a new chart with the holder's name and resident number.
+            qr = "Q" & Run & "000001"
+            w.mnuQRScan.RaiseClick()
+            Assert.Equal({"최큐알", QrJumin}, {w.txtSuname.Text, Replace(w.txtJumin.Text, "-", "")})
+            Raise(w, "btnSave_Click", w.btnSave, EventArgs.Empty)
+            first = w.txtChartNum.Text
+            NewPatient(w, "최큐알", QrJumin)
+            w.mnuQRScan.RaiseClick()
+            t.Dispose()
+            Assert.Equal(first, w.txtChartNum.Text)
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ScreeningLookup_PutsThePickedItemsIntoTheReceptionSheet()
         Using d As New Dialogs
             Dim w = Open()
+            Dim chart = NewPatient(w, "Choi Gumjin", "7001011234567")
             Dim args As New CheckExamArgs With {.Jinchal = "01", .Jumin = "7001011234567", .Ymd = Today(), .Suname = "Choi Gumjin"}
             Dim r = HsApi.FetchCheckExam(args).Result
             Dim f As New frmExamCheck2(r.ServiceType, r.InjukDataList, r.GumjinDataList, r.SugumDataList, w, "접수실", 0, args)
             f.Show()
             Assert.Equal("Choi Gumjin", f.txtName.Text)
             Assert.False(f.chkD104.Enabled)
+            ' 상세 shows each target with its period.
+            Dim period = ""
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each x In Application.OpenForms.OfType(Of frmExamCheck).ToList()
+                                       t.Stop() : period = x.flPanel.Controls.OfType(Of UserGumjinInfo).First().LabelControl8.Text : x.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            Raise(f, "btnDetail_Click", EventArgs.Empty)
+            t.Dispose()
+            Assert.Equal("검진 기간 : 2026-01-01 ~ 2026-12-31", period)
             f.chkD507.Checked = True
             Raise(f, "btnOk_Click", EventArgs.Empty)
             With w.sprGumjin.Sheets(0)
                 Assert.Equal(2, .RowCount)
                 Assert.Equal("자궁경부암검진", .Cells(1, 1).Text)
+                Assert.Equal("2026-01-01~2026-12-31", .Cells(1, 2).Text)
                 Assert.Equal(True, .Cells(1, 0).Value)
                 Assert.Equal("07", .Cells(1, 3).Text)
             End With
+            ' 접수 with items ticked is a screening reception of the visit, the ticked items its orders.
+            Raise(w, "btnJupsu_Click", EventArgs.Empty)
+            Dim ej = Value("SELECT jd_etc23 FROM jd WHERE jd_chart = @p0", chart)
+            Assert.Equal(chart, Value("SELECT ej_chart FROM exam.exam_jupsu WHERE ej_auto = @p0", ej))
+            Assert.Equal("D5", Value("SELECT GROUP_CONCAT(go_pttn_cd) FROM exam.exam_gumjinorder WHERE go_ejauto = @p0", ej))
             w.Close()
         End Using
     End Sub
