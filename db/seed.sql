@@ -43,6 +43,9 @@ INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('검진실', '
 INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES ('접수실', '예약구분', '2');
 -- booking reasons (kt group 13) for the reason picker of the booking sheet (right-click on 예약사유).
 INSERT IGNORE INTO kt (kt_code, kt_myung) VALUES ('1301', '정기검진'), ('1302', '예방접종');
+-- issue 22: reason codes of 예약변경 (frmYKchg; labbase lb_index 'T', lb_gubun = the booking kind yk_gubun).
+INSERT IGNORE INTO labbase (lb_gubun, lb_code, lb_subcode, lb_myung, lb_index) VALUES
+  ('2', '01', '', '재진', 'T'), ('2', '02', '', '예방접종', 'T'), ('2', '03', '', '검사', 'T'), ('4', '01', '', '수술', 'T'), ('5', '01', '', '건강검진', 'T');
 -- issue 8: the patient barcode label on the waiting list's right-click menu (환자바코드출력).
 INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES ('00', 'UsePatientBarcodePrint', 'Y');
 -- issue 14: the MediHome link (baselist 실손보험청구: the stand-in server of stubs/MediHome on this machine; CIcorpName

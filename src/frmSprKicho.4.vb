@@ -593,8 +593,7 @@ Partial Public Class frmSprKicho
             Case Keys.Enter
                 tmpText = Trim(txtJdChart.Text)
                 If Trim(tmpText) <> "" Then
-                    ' The search runs on column 0 of the spread.
-                    SpreadSeek(sprKicho, 0, tmpText, True, False)
+                    SpreadSeek(sprKicho, sprKicho.ActiveSheet.Columns("차트번호").Index, tmpText, True, False)
                 End If
         End Select
     End Sub

@@ -306,7 +306,7 @@ Namespace pelnodexModCommon
                     Next
                     If o Is Nothing Then
                         Dim ymd = If(Mtrim(rows(r)(0)).Length = 8, Mtrim(rows(r)(0)), Format(Now, "yyyyMMdd"))
-                        args.AddRange({"@y", ymd, "@t", Format(Now, "HHmmss")})
+                        args.AddRange({"@y", ymd, "@t", Format(Now, "HHmm")})
                         NonQuery(myCon, $"INSERT INTO kc SET kc_chart = @c, kc_ymd = @y, kc_kctime = @t, kc_yuhyung = @yu, kc_username = @u, {cols}", WSREC.DBDir, args.ToArray)
                     Else
                         args.AddRange({"@y", o.ymd, "@t", o.kctime})

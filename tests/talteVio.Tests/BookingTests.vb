@@ -51,6 +51,13 @@ Public Class BookingTests
             Assert.Equal(-1, RowOf(s(2), surgery))
             Assert.Equal("O", s(2).Cells(RowOf(s(2), first), s(2).Columns("초진").Index).Text)
             Assert.Equal("23:59:00", s(2).Cells(RowOf(s(2), clinic), s(2).Columns("예약시간").Index).Text)
+            ' The chart search box of the first header (right-click), Enter on the typed chart.
+            k.sprKicho.ActiveSheetIndex = 2
+            s(2).SetActiveCell(RowOf(s(2), first), 0)
+            Raise(k, "sprKicho_CellClick", New FarPoint.Win.Spread.CellClickEventArgs(s(2), 0, 0, 0, 0, MouseButtons.Right, True, False))
+            k.txtJdChart.Text = chart
+            Raise(k, "txtJdChart_KeyDown", k.txtJdChart, New KeyEventArgs(Keys.Enter))
+            Assert.Equal(RowOf(s(2), clinic), s(2).ActiveRowIndex)
             w.Close()
         End Using
     End Sub
@@ -124,6 +131,7 @@ Public Class BookingTests
                                    For Each f In Application.OpenForms.OfType(Of frmYKchg).ToList()
                                        shown = {f.txtChart.Text, f.txtSayu.Text, f.cmbJinchal.Text, f.dtiHm.Text, f.yk.yktime}
                                        f.dtiHm.Text = "23:57"
+                                       f.cmbSayuCode.SelectedIndex = f.cmbSayuCode.FindStringExact("예방접종")
                                        f.cmbJinchal.SelectedIndex = f.cmbJinchal.FindString("02")
                                        f.btnSave.PerformClick()
                                    Next
@@ -135,7 +143,7 @@ Public Class BookingTests
                 t.Dispose()
             End Try
             Assert.Equal({chart, "chg", "01 김내과", "23:59"}, shown.Take(4).ToArray)
-            Assert.Equal("235700 02", Value("SELECT CONCAT(yk_yktime, ' ', yk_jinchal) FROM yk WHERE yk_auto = @p0", auto))
+            Assert.Equal("235700 02 02", Value("SELECT CONCAT(yk_yktime, ' ', yk_jinchal, ' ', yk_sayucode) FROM yk WHERE yk_auto = @p0", auto))
             Dim s = k.sprKicho.Sheets(2)
             Assert.Equal("23:57:00", s.Cells(RowOf(s, auto), s.Columns("예약시간").Index).Text)
             w.Close()
@@ -212,13 +220,18 @@ Public Class BookingTests
         Using d As New Dialogs
             Dim w = Open()
             Dim chart = NewPatient(w, "Kc Patient", "8708081234567")
+            Exec("INSERT INTO kc (kc_chart, kc_ymd, kc_kctime, kc_kc1) VALUES (@p0, '20240101', '0930', '110')", chart)
             w.LinkChartSelect(chart)
             Dim sheet = w._frmSprKicho.sprKicho.Sheets(0)
             sheet.Cells(0, 2).Text = "120"
             Raise(w, "btnJupsu_Click", EventArgs.Empty)
-            Assert.Equal("120", Value("SELECT kc_kc1 FROM kc WHERE kc_chart = @p0", chart))
+            Assert.Equal("120", Value("SELECT kc_kc1 FROM kc WHERE kc_chart = @p0 AND kc_ymd = @p1", chart, Today))
             w.LinkChartSelect(chart)
             Assert.Equal("120", sheet.Cells(1, 2).Text)
+            ' 삭제 on the row just saved deletes its own kc row; 전체삭제 the rest.
+            sheet.SetActiveCell(1, 0)
+            Raise(w._frmSprKicho, "mnuKDel_Click", EventArgs.Empty)
+            Assert.Equal("110", Value("SELECT GROUP_CONCAT(kc_kc1) FROM kc WHERE kc_chart = @p0", chart))
             Raise(w._frmSprKicho, "mnuKDelAll_Click", EventArgs.Empty)
             Assert.Equal("0", Value("SELECT COUNT(*) FROM kc WHERE kc_chart = @p0", chart))
             w.Close()
