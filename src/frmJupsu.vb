@@ -225,7 +225,7 @@ Public Class frmJupsu
         _frmSprKicho.YeyakListLoad(2)
         _frmSprKicho.Ykcount()
         _frmSprSd.sdListLoad(dgchoices)
-        _frmSprJiwon.JiwonListLoad(0)
+        _frmSprJiwon.JiwonListLoad(_frmSprJiwon.sprJiwon.ActiveSheetIndex)
         _frmExamDaegi.SprExamDaegiListLoad()
     End Sub
 

@@ -181,7 +181,7 @@ LnExit:
         JiwonDaegi("03", 0)
         ' Counts are taken only after all three sheets are filled.
         JiwonInwon()
-        sprJiwon.ActiveSheetIndex = 0
+        sprJiwon.ActiveSheetIndex = Idx
 
     End Sub
 

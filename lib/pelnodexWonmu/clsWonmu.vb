@@ -33,13 +33,13 @@ Namespace pelnodexWonmu
 
         ''' <summary>
         ''' Admits chart from the admission-wait list (jsd, kind 1): asks for the admission date and
-        ''' time, the bed (ward/room/bed as 000/0000/00) and the room, then writes the it row and the
-        ''' first bed-history row. False when there is no waiting entry, the patient is already in, or
-        ''' the user cancels.
+        ''' time, the bed (ward/room/bed as 000/0000/00) and the room, then writes the it row, the
+        ''' first bed-history row and the stay's coverage row (ich) with the wait's type. False when
+        ''' there is no waiting entry, the patient is already in, or the user cancels.
         ''' </summary>
         Public Function ItLoad(con As MySqlConnection, ws As Object, wks As Object, chart As String, usr As Object) As Boolean
             Dim db As String = ws.DBDir
-            Dim wait As DataTable = Sel(con, db, "SELECT jsd_ymd, jsd_suname, jsd_jinchal, jsd_sex FROM jsd WHERE jsd_chart = @p0 AND jsd_gubun = '1' ORDER BY jsd_ymd DESC, jsd_time DESC LIMIT 1", chart)
+            Dim wait As DataTable = Sel(con, db, "SELECT jsd_saup, jsd_ymd, jsd_suname, jsd_yuhyung, jsd_jinchal, jsd_sex, jsd_kwamok FROM jsd WHERE jsd_chart = @p0 AND jsd_gubun = '1' ORDER BY jsd_ymd DESC, jsd_time DESC LIMIT 1", chart)
             If wait.Rows.Count = 0 Then
                 MessageBox.Show("입원대기 환자가 아닙니다.", "입원")
                 Return False
@@ -57,11 +57,13 @@ Namespace pelnodexWonmu
                 MessageBox.Show("입원일자, 시간과 병상(9자리)을 확인하세요.", "입원")
             Loop
             Dim wj As DataTable = Sel(con, db, "SELECT wj_fymd, wj_birthday FROM wj WHERE wj_chart = @p0", chart)
-            Exec(con, db, "INSERT INTO it (it_chart, it_suname, it_fymd, it_ibymd, it_ibtime, it_jinchal, it_bscode, it_username, it_birthday, it_sex, it_gubun) " &
+            Dim auto As Long = Exec(con, db, "INSERT INTO it (it_chart, it_suname, it_fymd, it_ibymd, it_ibtime, it_jinchal, it_bscode, it_username, it_birthday, it_sex, it_gubun) " &
                           "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, '1')",
                  chart, w("jsd_suname") & "", If(wj.Rows.Count > 0, wj.Rows(0)("wj_fymd") & "", ""), v(0), v(1), v(3), v(2), usr.ID & "",
                  If(wj.Rows.Count > 0, wj.Rows(0)("wj_birthday") & "", ""), w("jsd_sex") & "")
             Exec(con, db, "INSERT INTO bsh (bsh_chart, bsh_ibymd, bsh_ymd, bsh_bscode) VALUES (@p0, @p1, @p1, @p2)", chart, v(0), v(2))
+            Exec(con, db, "INSERT INTO ich (ch_itauto, ch_chart, ch_ibymd, ch_saup, ch_kwamok, ch_jabo, ch_yuhyung, ch_startymd, ch_endymd) VALUES (@p0, @p1, @p2, @p3, @p4, '0', @p5, @p2, '')",
+                 auto, chart, v(0), w("jsd_saup") & "", w("jsd_kwamok") & "", w("jsd_yuhyung") & "")
             Return True
         End Function
     End Class

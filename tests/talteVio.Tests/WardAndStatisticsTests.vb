@@ -37,6 +37,8 @@ Public Class WardAndStatisticsTests
             Assert.Equal("외래", sheet.Cells(row, 6).Text)
             Assert.Equal(waiting & " 명", w.lblBangD.Text)
             j.sprJiwon.ActiveSheetIndex = 1
+            Raise(w, "Timer1_Tick", EventArgs.Empty)
+            Assert.Equal(1, j.sprJiwon.ActiveSheetIndex)
             sheet.SetActiveCell(row, 0)
             Raise(j, "mnuJOrder_Click", j.mnuJOrder, EventArgs.Empty)
             With j.sprJiw.ActiveSheet
@@ -75,6 +77,38 @@ Public Class WardAndStatisticsTests
         Using d As New Dialogs
             Dim w = Open()
             Assert.Equal(-1, RowOf(w._frmSprIt.sprIt.Sheets(0), 0, chart))
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AdmittingAWait_GivesTheStayItsType_OnTheInpatientAndDischargeLists()
+        Dim chart = NewChart()
+        My_EXECUTE(myCon, $"INSERT INTO jsd (jsd_saup, jsd_ymd, jsd_gubun, jsd_chk, jsd_time, jsd_chart, jsd_suname, jsd_yuhyung, jsd_jinchal, jsd_kwamok) VALUES ('01', '{ymd}', '1', 0, '0800', '{chart}', 'Admit Test', '04', '01', '01')")
+        Using d As New Dialogs
+            Dim w = Open(), it = w._frmSprIt, sheet = it.sprIt.Sheets(0)
+            ' The admission form: the bed is typed, the rest kept.
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Text.StartsWith("입원")).ToList()
+                                       f.Controls.OfType(Of TextBox)().ElementAt(2).Text = "201030405"
+                                       f.DialogResult = DialogResult.OK
+                                   Next
+                               End Sub
+            t.Start()
+            Try
+                Raise(it, "sprIt_CellDoubleClick", it.sprIt, New CellClickEventArgs(sheet, RowOf(sheet, 0, chart), 0, 0, 0, MouseButtons.Left, False, False))
+            Finally
+                t.Dispose()
+            End Try
+            it.sprIt.ActiveSheetIndex = 2
+            Raise(it, "sprIt_SheetTabClick", it.sprIt, New SheetTabClickEventArgs(2))
+            Assert.Equal("04", it.sprIt.Sheets(2).Cells(RowOf(it.sprIt.Sheets(2), 0, chart), 1).Text)
+            My_EXECUTE(myCon, $"INSERT INTO jsd (jsd_saup, jsd_ymd, jsd_gubun, jsd_chk, jsd_time, jsd_chart, jsd_suname, jsd_yuhyung, jsd_jinchal) VALUES ('01', '{ymd}', '2', 2, '1500', '{chart}', 'Admit Test', '04', '01')")
+            Dim te = w._frmSprTe, leave = te.sprJsd.Sheets(2)
+            te.sprJsd.ActiveSheetIndex = 2
+            Raise(te, "sprJsd_SheetTabClick", te.sprJsd, New SheetTabClickEventArgs(2))
+            Assert.True(RowOf(leave, leave.Columns("차트번호").Index, chart) >= 0)
             w.Close()
         End Using
     End Sub
