@@ -33,6 +33,9 @@ Public Class frmExamDaegi
 
         mySheet = sprExamDaegi.Sheets(0)
         rowIndex = 0
+        ' The list reloads on the window's timer: the picked reception stays picked.
+        Dim keep As New clsSpread.Remember(mySheet, mySheet.Columns("Auto").Index, False)
+        keep.FixRows(True)
 
         ' An empty result still clears the sheet, so rows from another date do not linger.
         If myTable.Rows.Count = 0 Then
@@ -73,6 +76,7 @@ Public Class frmExamDaegi
         Next
 
         sprExamDaegi.ResumeLayout()
+        keep.FixRows(False)
 
         myTable.Dispose()
     End Sub

@@ -92,6 +92,7 @@ Public Class ScreeningTests
         Assert.Equal("General" & vbNewLine & "Cervical", sv.Cells(row, sv.Columns("검사항목").Index).Value)
         Assert.Equal("미수검" & vbNewLine & "수검", sv.Cells(row, sv.Columns("일반검진").Index).Value)
         sv.SetActiveCell(row, 0)
+        Raise(w, "Timer1_Tick", EventArgs.Empty)
         ' Asked whether to cancel: yes.
         Dim yes As New Timer With {.Interval = 100}
         AddHandler yes.Tick, Sub()
