@@ -379,8 +379,9 @@ Namespace FarPoint.Win.Spread
             End Using
         End Sub
 
-        ''' <summary>Draws (or only measures) the Spread header text: /n new line, /l /c /r alignment, /fz"size" /fb1 font,
-        ''' /p page, /pc page count, other /f codes ignored. Returns the height it takes.</summary>
+        ''' <summary>Draws (or only measures) the Spread header text: /n new line, /l /c /r alignment, /fn"name" /fz"size" /fb1 /fu1
+        ''' font, /p page, /pc page count, // a slash; the other font codes (/fs1, /f1, a bare /fn) print nothing. A part of
+        ''' blanks keeps its line's height. Returns the height it takes.</summary>
         Private Function PrintHeaderText(g As Graphics, header As String, mb As Rectangle, page As Integer, pages As Integer, measureOnly As Boolean) As Integer
             If String.IsNullOrEmpty(header) Then Return 0
             Dim y = mb.Top
@@ -389,11 +390,12 @@ Namespace FarPoint.Win.Spread
                 For Each part In Regex.Split(line, "(?=/[lcr](?![a-z]))")
                     Dim align = If(part.StartsWith("/c"), StringAlignment.Center, If(part.StartsWith("/r"), StringAlignment.Far, StringAlignment.Near))
                     Dim size = Regex.Matches(part, "/fz""([\d.]+)""").Cast(Of Match)().Select(Function(m) Single.Parse(m.Groups(1).Value, CultureInfo.InvariantCulture)).LastOrDefault()
-                    Dim bold = part.Contains("/fb1")
-                    Dim text = Regex.Replace(part, "^/[lcr]|/f[a-z]""[^""]*""|/f[a-z]\d|/f\d", "")
-                    text = text.Replace("/pc", pages.ToString()).Replace("/p", page.ToString()).Replace("//", "/")
-                    If text.Trim() = "" Then Continue For
-                    Using f As New Font(Font.FontFamily, If(size > 0, size, 10), If(bold, FontStyle.Bold, FontStyle.Regular))
+                    Dim name = Regex.Matches(part, "/fn""([^""]+)""").Cast(Of Match)().Select(Function(m) m.Groups(1).Value).LastOrDefault()
+                    Dim style = If(part.Contains("/fb1"), FontStyle.Bold, FontStyle.Regular) Or If(part.Contains("/fu1"), FontStyle.Underline, FontStyle.Regular)
+                    Dim text = Regex.Replace(part, "^/[lcr]|/f(?:[biknsuz](?:""[^""]*""|\d)?|\d)", "")
+                    text = Regex.Replace(text, "/pc|/p|//", Function(m) If(m.Value = "/pc", pages.ToString(), If(m.Value = "/p", page.ToString(), "/")))
+                    If text = "" Then Continue For
+                    Using f As New Font(If(name, Font.FontFamily.Name), If(size > 0, size, 10), style)
                         lineH = Math.Max(lineH, CInt(g.MeasureString(text, f).Height))
                         If Not measureOnly Then
                             Using sf As New StringFormat With {.Alignment = align}
