@@ -29,7 +29,7 @@ INSERT IGNORE INTO ilbanform (form_gubun, form_code, form_myung, form_dup, form_
 
 -- the names of the insurance types (유형, CodeMyungSeek) that the waiting and payment lists show.
 INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES
-  ('유형', '04', '보험'), ('유형', '05', '의료급여'), ('유형', '06', '일반'), ('유형', '07', '자보'), ('유형', '08', '산재'), ('유형', '09', '100%');
+  ('유형', '04', '보험'), ('유형', '05', '의료급여'), ('유형', '06', '일반'), ('유형', '07', '자보'), ('유형', '08', '산재'), ('유형', '09', '보험100%');
 
 -- issue 13: the NHIS id and password frmGongDanPw checks (Setup62, Setup63 in su_no '080'), and the screening API key
 -- of site 01 that HsApi sends (the stand-in server in stubs/NhisExamApi accepts any).

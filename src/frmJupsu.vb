@@ -610,7 +610,7 @@ Public Class frmJupsu
             End If
             BhSave()
             If Yuhyung = "" AndAlso .RowCount > 0 AndAlso Trim(.Cells(0, 4).Text) <> "" Then
-                Yuhyung = Format(Val(.Cells(0, 4).Text), "00")
+                Yuhyung = Format(Val(Split(.Cells(0, 4).Text, ".")(0)), "00")
                 chymd = Mtrim(.Cells(0, 0).Text)
             End If
         End With
@@ -718,6 +718,7 @@ Public Class frmJupsu
                          yewe, kwamok, duty, exam, bohun, yk, If(ddid <> "", "1", ""), ddid, ddnonftf)
 
         Exe("UPDATE wj SET wj_lymd = @p1, wj_fymd = IF(wj_fymd = '', @p1, wj_fymd), wj_jinchal = @p2 WHERE wj_chart = @p0", Chart, ymd, Jinchal)
+        If Model.SdRepository.IsSdExistsWithJupsuSave(Chart, ymd) Then Model.SdRepository.SdUpdateWithJupsuSave(Chart, ymd, Suname, jUsrR.ID & "")
         If ykAuto > 0 Then Exe("UPDATE yk SET yk_check = '1' WHERE yk_auto = @p0", ykAuto)
         If examEjChart = Chart Then Exe("UPDATE jd SET jd_etc23 = @p0 WHERE jd_auto = @p1", examEjAuto, jdAuto) : examEjChart = ""
         If mine Then

@@ -59,11 +59,17 @@ Public Class ReceptionWindowTests
     Public Sub Reception_WritesTheJdRow_ThatTheWaitingListShows()
         Using d As New Dialogs
             Dim w = Open("admin")
-            Dim chart = NewPatient(w, "Lee Waiting", "9107072234567")
+            Dim chart = NewPatient(w, "이대기", "9107072234567")
+            ' Newest coverage 보험100% (09), and a payment row already made today under another name.
+            Exec("INSERT INTO bh (bh_chart, bh_chymd, bh_yuhyung, bh_kwange) VALUES (@p0, '20240101', '09', '1')", chart)
+            Exec("INSERT INTO sd (sd_saup, sd_weibgu, sd_chart, sd_yuhyung, sd_ymd, sd_suname, sd_jinchal, sd_username) VALUES ('01', '2', @p0, '09', @p1, '이전', '01', 'other')", chart, Format(Date.Today, "yyyyMMdd"))
+            w.LinkChartSelect(chart)
             Raise(w, "btnJupsu_Click", EventArgs.Empty)
             Dim jd = My_SELECT(myCon, "SELECT jd_check, jd_jinchal, jd_yuhyung FROM jd WHERE jd_chart = '" & chart & "' AND jd_ymd = '" & Format(Date.Today, "yyyyMMdd") & "'")
             Assert.Equal(1, jd.Rows.Count)
             Assert.Equal("0", jd.Rows(0)("jd_check"))
+            Assert.Equal("09", jd.Rows(0)("jd_yuhyung"))
+            Assert.Equal("이대기|admin", Value("SELECT CONCAT(sd_suname, '|', sd_username) FROM sd WHERE sd_chart = @p0", chart))
             Dim sheet = w._frmSprDaegi.sprDaegi.Sheets(0)
             Assert.Contains(chart, Enumerable.Range(0, sheet.RowCount).Select(Function(r) sheet.Cells(r, sheet.Columns("차트번호").Index).Text))
             w.Close()

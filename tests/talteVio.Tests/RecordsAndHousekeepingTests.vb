@@ -163,11 +163,13 @@ Public Class RecordsAndHousekeepingTests
         Dim f As New frmYuhyung, n As Integer
         Assert.True(f.YuhyungLoad(chart, Today, n))
         Assert.Equal((1, "20240101", "04"), (n, f.SChymd, f.SYuhyung))
-        My_EXECUTE(myCon, $"INSERT INTO bh (bh_chart, bh_chymd, bh_yuhyung) VALUES ('{chart}', '20240301', '07')")
+        My_EXECUTE(myCon, $"INSERT INTO bh (bh_chart, bh_chymd, bh_yuhyung) VALUES ('{chart}', '20240301', '09')")
         f = New frmYuhyung
         Assert.True(f.YuhyungLoad(chart, Today, n))
         Assert.Equal(2, n)
         Assert.Equal(2, f.sprYuhyung.Sheets(0).RowCount)
+        Raise(f, "sprYuhyung_CellDoubleClick", f.sprYuhyung, Click(f.sprYuhyung.Sheets(0), 0, 1))
+        Assert.Equal(("20240301", "09"), (f.SChymd, f.SYuhyung))
         Assert.False(New frmYuhyung().YuhyungLoad(chart, "20231231", n))
     End Sub
 
