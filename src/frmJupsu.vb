@@ -969,7 +969,7 @@ Public Class frmJupsu
     Private Sub mnuFamily_Click(sender As Object, e As EventArgs) Handles mnuFamily.Click
         If Not PatientShown() Then Exit Sub
         Dim f As New frmFamily With {.MainForm = Me}
-        f.FcApp(txtChartNum.Text, txtSuname.Text, If(txtHp.Text <> "", txtHp.Text, txtTel.Text), CodeOf(cmbJinchal), CodeOf(cmbYuhyung), modEMRJupsu.FamNumSeek(txtChartNum.Text))
+        f.FcApp(txtChartNum.Text, txtSuname.Text, txtTel.Text, CodeOf(cmbJinchal), CodeOf(cmbYuhyung), modEMRJupsu.FamNumSeek(txtChartNum.Text))
     End Sub
 
     Private Sub mnuJupHis_Click(sender As Object, e As EventArgs) Handles mnuJupHis.Click

@@ -249,8 +249,8 @@ Public Class BookingTests
             Dim w = Open()
             Dim tel = "02-" & Now.Ticks Mod 10000000
             Dim mother = NewPatient(w, "Fam Mother", "7001012234567", tel), child = NewPatient(w, "Fam Child", "1501013234567", tel)
-            ' No room of their own in the family grid: the main window's room applies.
-            Exec("UPDATE wj SET wj_jinchal = '' WHERE wj_chart IN (@p0, @p1)", mother, child)
+            ' No room of their own in the family grid: the main window's room applies. Each has a mobile of their own.
+            Exec("UPDATE wj SET wj_jinchal = '', wj_hptel = CONCAT('010-', wj_chart) WHERE wj_chart IN (@p0, @p1)", mother, child)
             w.LinkChartSelect(mother)
             w.cmbJinchal.SelectedIndex = 1
             Raise(w, "mnuFamily_Click", EventArgs.Empty)
