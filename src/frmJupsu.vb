@@ -505,10 +505,14 @@ Public Class frmJupsu
             _frmSprJupsu.sprJubsu.Sheets(0).RowCount = 5
         End If
         chkChartChng.Checked = True
-        txtChartNum.Text = Format(Val(Sel("SELECT IFNULL(MAX(CAST(wj_chart AS UNSIGNED)), 0) + 1 FROM wj").Rows(0)(0) & ""), "00000000")
+        txtChartNum.Text = NextChart()
         sTabInjuk.SelectedTabIndex = 1
         txtSuname.Focus()
     End Sub
+
+    Private Function NextChart() As String
+        Return Format(Val(Sel("SELECT IFNULL(MAX(CAST(wj_chart AS UNSIGNED)), 0) + 1 FROM wj").Rows(0)(0) & ""), "00000000")
+    End Function
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         If InjukSave() Then Msg("저장되었습니다.", MessageBoxButtons.OK, 1, "")
@@ -522,6 +526,8 @@ Public Class frmJupsu
     ''' <summary>Saves the patient on screen: a new chart through WjRepository.WjReplace, an existing one through WjUpdate.</summary>
     Private Function InjukSave() As Boolean
         Dim jumin As String = Replace(Trim(txtJumin.Text), "-", "") & ""
+        ' 신규 ticked without a number (백신접종예약's prefill): the next one, as 신환 gives.
+        If txtChartNum.Text = "" AndAlso chkChartChng.Checked Then txtChartNum.Text = NextChart()
         If txtChartNum.Text = "" Then Msg("차트번호를 입력하세요", MessageBoxButtons.OK, 1, "") : txtChartNum.Focus() : Return False
         If Trim(txtSuname.Text) = "" Then Msg("수진자 성명을 입력하세요", MessageBoxButtons.OK, 1, "") : txtSuname.Focus() : Return False
         If jumin.Length <> 13 OrElse Not IsNumeric(jumin) Then Msg("주민번호를 확인하세요.", MessageBoxButtons.OK, 1, "") : txtJumin.Focus() : Return False

@@ -239,7 +239,7 @@ Public Class RecordsAndHousekeepingTests
             Using s As New FpSpread(LegacyBehaviors.None, Nothing)
                 s.Sheets(0).RowCount = 5 : s.Sheets(0).ColumnCount = 8
                 s.Sheets(0).Cells(3, 5).Value = name : s.Sheets(0).Cells(3, 6).Value = "651212-1234567" : s.Sheets(0).Cells(3, 7).Value = "flu"
-                s.Sheets(0).Cells(4, 5).Value = "Newbaby" & Now.Ticks : s.Sheets(0).Cells(4, 6).Value = "240101-3234567" : s.Sheets(0).Cells(4, 7).Value = "bcg"
+                s.Sheets(0).Cells(4, 5).Value = "신생아" & Now.Ticks : s.Sheets(0).Cells(4, 6).Value = "240101-3234567" : s.Sheets(0).Cells(4, 7).Value = "bcg"
                 s.Save(file, False)
             End Using
             Dim f As New frmVaccineYeyak With {.MainForm = w}
@@ -253,6 +253,10 @@ Public Class RecordsAndHousekeepingTests
             Assert.Equal("20240101", Mtrim(w.mtxtBirth.Text))
             Assert.Equal("2401013", w.txtJumin.Text.Replace("-", "").Trim)
             Assert.Equal("bcg", w.txtNewon.Text)
+            ' The prefilled person, its number completed, is saved as a new chart with 저장.
+            w.txtJumin.Text = "240101-3234567"
+            Raise(w, "btnSave_Click", w.btnSave, EventArgs.Empty)
+            Assert.Equal(sh.Cells(4, 5).Text, Value("SELECT wj_suname FROM wj WHERE wj_chart = @p0", w.txtChartNum.Text))
             f.Close() : w.Close()
         End Using
     End Sub
