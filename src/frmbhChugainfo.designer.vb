@@ -169,7 +169,7 @@ Partial Class frmbhChugainfo
         Me.pnlSanjae.Controls.Add(Me.LabelX1)
         Me.pnlSanjae.Controls.Add(Me.LabelX4)
         Me.pnlSanjae.DisabledBackColor = System.Drawing.Color.Empty
-        Me.pnlSanjae.Location = New System.Drawing.Point(229, 6)
+        Me.pnlSanjae.Location = New System.Drawing.Point(7, 83)
         Me.pnlSanjae.Name = "pnlSanjae"
         Me.pnlSanjae.Size = New System.Drawing.Size(346, 186)
         Me.pnlSanjae.Style.Alignment = System.Drawing.StringAlignment.Center
@@ -291,7 +291,7 @@ Partial Class frmbhChugainfo
         Me.pnlJabo.Controls.Add(Me.LabelX10)
         Me.pnlJabo.Controls.Add(Me.LabelX9)
         Me.pnlJabo.Controls.Add(Me.txtGahaeMyung)
-        Me.pnlJabo.Controls.Add(Me.pnlSanjae)
+        Me.Controls.Add(Me.pnlSanjae)
         Me.pnlJabo.Controls.Add(Me.txtCarNumber)
         Me.pnlJabo.Controls.Add(Me.txtVouchNO)
         Me.pnlJabo.Controls.Add(Me.txtAcceptNO)

@@ -234,6 +234,22 @@ Public Class ReceptionPanelTests
         Assert.Equal({"A-123", "V-456", "12가3456"}, {bh(0), bh(1), bh(2)})
         Assert.Equal("A-123", One($"SELECT bh_acceptno FROM bhlog WHERE bh_chart = '{chart}' AND bh_chk = 1"))
         Assert.Equal("12가3456", spr.Sheets(0).Cells(0, 11).Text)
+        ' A newer 산재 (08) row: its own fields are shown and saved.
+        My_EXECUTE(myCon, $"INSERT INTO jh (jh_saupkiho, jh_saupmyung, jh_yuhyung) VALUES ('S{code}', '근로복지공단', '08')")
+        My_EXECUTE(myCon, $"INSERT INTO bh (bh_chart, bh_chymd, bh_yuhyung, bh_saupkiho, bh_kwange) VALUES ('{chart}', '20260201', '08', 'S{code}', '1')")
+        Invoke(w, "LinkChartSelect", chart)
+        spr.Sheets(0).SetActiveCell(0, 3)
+        Dim shown As Boolean
+        Using ans As New Answers(Sub(f)
+                                     Dim x = DirectCast(f, frmbhChugainfo)
+                                     shown = x.txtSungKiho.Visible
+                                     x.txtSungKiho.Text = "12345678901" : x.txtUpcheMyung.Text = "대한건설"
+                                     x.BeginInvoke(New Action(Sub() Raise(x, "btnSave_Click", x, EventArgs.Empty)))
+                                 End Sub)
+            Raise(w._frmSprJupsu, "sprJubsu_KeyDown", spr, New KeyEventArgs(Keys.Enter))
+        End Using
+        Assert.True(shown)
+        Assert.Equal("12345678901|대한건설", One($"SELECT CONCAT(bh_sungkiho, '|', bh_upchemyung) FROM bh WHERE bh_chart = '{chart}' AND bh_yuhyung = '08'"))
         w.Close()
     End Sub
 
