@@ -6,7 +6,7 @@ Public Class clsEMRJupsu
     Public Sub ShowJupsuWithPatient(tUsrR As userRecord, chart As String)
         ' If a reception window is already open, the chart is sent to every open one and no
         ' permission check or new window follows.
-        Dim frm1 = Application.OpenForms.OfType(Of frmJupsu)()
+        Dim frm1 = Application.OpenForms.OfType(Of frmJupsu)().ToList()
         If frm1.Any Then
             For Each frm In frm1
                 frm.LinkChartSelect(chart)

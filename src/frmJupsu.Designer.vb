@@ -56,6 +56,8 @@ Partial Class frmJupsu
         Me.LabelX13 = New DevComponents.DotNetBar.LabelX()
         Me.txtIbwonMisu = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.chkDdocdoc = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.rtxtMemo = New DevComponents.DotNetBar.Controls.RichTextBoxEx()
+        Me.rtxtChamgo = New DevComponents.DotNetBar.Controls.RichTextBoxEx()
         Me.capCapture = New VidGrab.VideoGrabber()
         Me.lblSM = New DevComponents.DotNetBar.LabelX()
         Me.lblykAuto = New DevComponents.DotNetBar.LabelX()
@@ -285,6 +287,8 @@ Partial Class frmJupsu
         Me.pnlInjuk.Controls.Add(Me.LabelX13)
         Me.pnlInjuk.Controls.Add(Me.txtIbwonMisu)
         Me.pnlInjuk.Controls.Add(Me.chkDdocdoc)
+        Me.pnlInjuk.Controls.Add(Me.rtxtMemo)
+        Me.pnlInjuk.Controls.Add(Me.rtxtChamgo)
         Me.pnlInjuk.Controls.Add(Me.capCapture)
         Me.pnlInjuk.Controls.Add(Me.lblSM)
         Me.pnlInjuk.Controls.Add(Me.lblykAuto)
@@ -592,6 +596,20 @@ Partial Class frmJupsu
         Me.chkDdocdoc.Size = New System.Drawing.Size(100, 21)
         Me.chkDdocdoc.TabIndex = 35
         Me.chkDdocdoc.Text = "똑닥접수"
+        '
+        'rtxtMemo
+        '
+        Me.rtxtMemo.Location = New System.Drawing.Point(5, 240)
+        Me.rtxtMemo.Name = "rtxtMemo"
+        Me.rtxtMemo.Size = New System.Drawing.Size(235, 36)
+        Me.rtxtMemo.TabIndex = 42
+        '
+        'rtxtChamgo
+        '
+        Me.rtxtChamgo.Location = New System.Drawing.Point(5, 280)
+        Me.rtxtChamgo.Name = "rtxtChamgo"
+        Me.rtxtChamgo.Size = New System.Drawing.Size(235, 36)
+        Me.rtxtChamgo.TabIndex = 43
         '
         'capCapture
         '
@@ -1883,6 +1901,8 @@ Partial Class frmJupsu
     Public WithEvents LabelX13 As DevComponents.DotNetBar.LabelX
     Public WithEvents txtIbwonMisu As DevComponents.DotNetBar.Controls.TextBoxX
     Public WithEvents chkDdocdoc As DevComponents.DotNetBar.Controls.CheckBoxX
+    Public WithEvents rtxtMemo As DevComponents.DotNetBar.Controls.RichTextBoxEx
+    Public WithEvents rtxtChamgo As DevComponents.DotNetBar.Controls.RichTextBoxEx
     Public WithEvents capCapture As VidGrab.VideoGrabber
     Public WithEvents lblSM As DevComponents.DotNetBar.LabelX
     Public WithEvents lblykAuto As DevComponents.DotNetBar.LabelX

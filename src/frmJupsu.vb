@@ -369,6 +369,8 @@ Public Class frmJupsu
         txtJuso.Text = juso
         txtEmail.Text = Trim(dR("wj_email") & "")
         lblDdocdocid.Text = Trim(dR("wj_etc16") & "")
+        RtfShow(rtxtMemo, dR("wj_memortf") & "", dR("wj_memo") & "")
+        RtfShow(rtxtChamgo, dR("wj_rtf") & "", dR("wj_chamgo") & "")
         txtNewon.Text = Sayu
         modEMRJupsu.lalRecordSetting(jUsrR.plogAuto, PGNAME, "1", "수진자조회", txtChartNum.Text, txtSuname.Text, Trim(dR("wj_sex") & ""), Trim(dR("wj_birthday") & ""))
         Dim jin As String = Trim(dR("wj_jinchal") & "")
@@ -382,6 +384,14 @@ Public Class frmJupsu
             _frmSprKicho.nMsgdisplay()
             _frmSprKicho.KichoDisplay(txtChartNum.Text)
         End If
+    End Sub
+
+    ' A memo/참고 box from its RTF, or from its text where the RTF does not read back as it (Mono reads Hangul RTF bytewise).
+    Private Shared Sub RtfShow(box As RichTextBox, rtf As String, text As String)
+        box.Text = text
+        If rtf <> "" Then box.Rtf = rtf
+        If box.Text.TrimEnd() <> text.TrimEnd() Then box.Text = text
+        box.Modified = False
     End Sub
 
     Private Shared ReadOnly YuNames As String() = {"", "", "", "", "보험", "의급", "일반", "자보", "산재", "100%"}
@@ -452,7 +462,7 @@ Public Class frmJupsu
         wjAuto = 0
         For Each c As Control In {txtChartNum, txtSuname, txtCSuname, txtJumin, mtxtBirth, txtTel, txtHp, mtxtPost, txtJuso, txtBunji, txtEmail, txtIbwonMisu,
                                   txtPiboname, txtSaupkiho, txtSaupMyung, txtJungNo, txtUpcheMyung, txtSungKiho, mtxtSDate, mtxtADate, txtAcceptNO,
-                                  txtVouchNO, txtCarNumber, txtGahaeMyung, mtxtJDate, mtxtJTime, lblSM, lblykAuto, lblDdocdocid, lblDdocdocJupsuid, lblddNonftf}
+                                  txtVouchNO, txtCarNumber, txtGahaeMyung, mtxtJDate, mtxtJTime, rtxtMemo, rtxtChamgo, lblSM, lblykAuto, lblDdocdocid, lblDdocdocJupsuid, lblddNonftf}
             c.Text = ""
         Next
         chkChartChng.Checked = False
@@ -569,6 +579,8 @@ Public Class frmJupsu
         Else
             Model.WjRepository.WjUpdate(wjR, lblDdocdocid.Text, False)
         End If
+        ' 메모 always; 참고 (chamgoIndex 1) when it was edited.
+        Model.WjRepository.WjUpdate_Memo_Chamgo(wjR.Chart, rtxtMemo.Text, rtxtMemo.Rtf, If(rtxtChamgo.Modified, 1, 0), rtxtChamgo.Text, rtxtChamgo.Rtf)
         ' 인적사항 변경이력 (frmWjLogList): the saved row, its time and PC, into wjlog.
         Dim cols As String = String.Join(", ", Sel("SELECT column_name FROM information_schema.columns WHERE table_schema = DATABASE() AND table_name = 'wjlog' AND column_name IN " &
             "(SELECT column_name FROM information_schema.columns WHERE table_schema = DATABASE() AND table_name = 'wj')").AsEnumerable.Select(Function(r) r(0).ToString))

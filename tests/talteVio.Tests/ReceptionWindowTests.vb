@@ -45,12 +45,22 @@ Public Class ReceptionWindowTests
             Dim w = Open("admin")
             Dim name = "Park" & Now.Ticks
             Dim chart = NewPatient(w, name, "7703031234567")
+            ' 메모 and 참고 typed in, then 저장.
+            w.rtxtMemo.Text = "페니실린 알레르기" : w.rtxtChamgo.Text = "보호자 동행" : w.rtxtChamgo.Modified = True
+            Raise(w, "btnSave_Click", w.btnSave, EventArgs.Empty)
             w.btnNewChart_Click(w.btnNewChart, EventArgs.Empty)
             w.txtJo.Text = Left(name, name.Length - 2)
             Raise(w, "txtJo_KeyDown", New KeyEventArgs(Keys.Enter))
             Assert.Equal(chart, w.txtChartNum.Text)
             Assert.Equal(name, w.txtSuname.Text)
             Assert.Equal("770303-1234567", w.txtJumin.Text)
+            Assert.Equal({"페니실린 알레르기", "보호자 동행"}, {w.rtxtMemo.Text.TrimEnd, w.rtxtChamgo.Text.TrimEnd})
+            ' The host's call while the window is open: an unknown chart is told, a known one is shown.
+            w.btnNewChart_Click(w.btnNewChart, EventArgs.Empty)
+            Call New clsEMRJupsu().ShowJupsuWithPatient(jUsrR, "99999999")
+            Assert.Contains(d.Texts, Function(t) t.Contains("99999999"))
+            Call New clsEMRJupsu().ShowJupsuWithPatient(jUsrR, chart)
+            Assert.Equal(name, w.txtSuname.Text)
             w.Close()
         End Using
     End Sub
