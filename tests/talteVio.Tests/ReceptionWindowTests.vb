@@ -48,7 +48,9 @@ Public Class ReceptionWindowTests
             ' 메모 and 참고 typed in, then 저장.
             w.rtxtMemo.Text = "페니실린 알레르기" : w.rtxtChamgo.Text = "보호자 동행" : w.rtxtChamgo.Modified = True
             Raise(w, "btnSave_Click", w.btnSave, EventArgs.Empty)
+            Assert.Equal("페니실린 알레르기|보호자 동행", Value("SELECT CONCAT(wj_memo, '|', wj_chamgo) FROM wj WHERE wj_chart = @p0", chart))
             w.btnNewChart_Click(w.btnNewChart, EventArgs.Empty)
+            Assert.Equal("", w.rtxtMemo.Text & w.rtxtChamgo.Text)
             w.txtJo.Text = Left(name, name.Length - 2)
             Raise(w, "txtJo_KeyDown", New KeyEventArgs(Keys.Enter))
             Assert.Equal(chart, w.txtChartNum.Text)
