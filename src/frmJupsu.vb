@@ -371,6 +371,8 @@ Public Class frmJupsu
         txtJuso.Text = juso
         txtEmail.Text = Trim(dR("wj_email") & "")
         lblDdocdocid.Text = Trim(dR("wj_etc16") & "")
+        RtfShow(rtxtMemo, dR("wj_memortf") & "", dR("wj_memo") & "")
+        RtfShow(rtxtChamgo, dR("wj_rtf") & "", dR("wj_chamgo") & "")
         txtNewon.Text = Sayu
         modEMRJupsu.lalRecordSetting(jUsrR.plogAuto, PGNAME, "1", "수진자조회", txtChartNum.Text, txtSuname.Text, Trim(dR("wj_sex") & ""), Trim(dR("wj_birthday") & ""))
         Dim jin As String = Trim(dR("wj_jinchal") & "")
@@ -384,6 +386,14 @@ Public Class frmJupsu
             _frmSprKicho.nMsgdisplay()
             _frmSprKicho.KichoDisplay(txtChartNum.Text)
         End If
+    End Sub
+
+    ' A memo/참고 box from its RTF, or from its text where the RTF does not read back as it (Mono reads Hangul RTF bytewise).
+    Private Shared Sub RtfShow(box As RichTextBox, rtf As String, text As String)
+        box.Text = text
+        If rtf <> "" Then box.Rtf = rtf
+        If box.Text.TrimEnd() <> text.TrimEnd() Then box.Text = text
+        box.Modified = False
     End Sub
 
     Private Shared ReadOnly YuNames As String() = {"", "", "", "", "보험", "의급", "일반", "자보", "산재", "100%"}
@@ -454,7 +464,7 @@ Public Class frmJupsu
         wjAuto = 0
         For Each c As Control In {txtChartNum, txtSuname, txtCSuname, txtJumin, mtxtBirth, txtTel, txtHp, mtxtPost, txtJuso, txtBunji, txtEmail, txtIbwonMisu,
                                   txtPiboname, txtSaupkiho, txtSaupMyung, txtJungNo, txtUpcheMyung, txtSungKiho, mtxtSDate, mtxtADate, txtAcceptNO,
-                                  txtVouchNO, txtCarNumber, txtGahaeMyung, mtxtJDate, mtxtJTime, lblSM, lblykAuto, lblDdocdocid, lblDdocdocJupsuid, lblddNonftf}
+                                  txtVouchNO, txtCarNumber, txtGahaeMyung, mtxtJDate, mtxtJTime, rtxtMemo, rtxtChamgo, lblSM, lblykAuto, lblDdocdocid, lblDdocdocJupsuid, lblddNonftf}
             c.Text = ""
         Next
         chkChartChng.Checked = False
@@ -507,10 +517,14 @@ Public Class frmJupsu
             _frmSprJupsu.sprJubsu.Sheets(0).RowCount = 5
         End If
         chkChartChng.Checked = True
-        txtChartNum.Text = Format(Val(Sel("SELECT IFNULL(MAX(CAST(wj_chart AS UNSIGNED)), 0) + 1 FROM wj").Rows(0)(0) & ""), "00000000")
+        txtChartNum.Text = NextChart()
         sTabInjuk.SelectedTabIndex = 1
         txtSuname.Focus()
     End Sub
+
+    Private Function NextChart() As String
+        Return Format(Val(Sel("SELECT IFNULL(MAX(CAST(wj_chart AS UNSIGNED)), 0) + 1 FROM wj").Rows(0)(0) & ""), "00000000")
+    End Function
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         If InjukSave() Then Msg("저장되었습니다.", MessageBoxButtons.OK, 1, "")
@@ -524,6 +538,8 @@ Public Class frmJupsu
     ''' <summary>Saves the patient on screen: a new chart through WjRepository.WjReplace, an existing one through WjUpdate.</summary>
     Private Function InjukSave() As Boolean
         Dim jumin As String = Replace(Trim(txtJumin.Text), "-", "") & ""
+        ' 신규 ticked without a number (백신접종예약's prefill): the next one, as 신환 gives.
+        If txtChartNum.Text = "" AndAlso chkChartChng.Checked Then txtChartNum.Text = NextChart()
         If txtChartNum.Text = "" Then Msg("차트번호를 입력하세요", MessageBoxButtons.OK, 1, "") : txtChartNum.Focus() : Return False
         If Trim(txtSuname.Text) = "" Then Msg("수진자 성명을 입력하세요", MessageBoxButtons.OK, 1, "") : txtSuname.Focus() : Return False
         If jumin.Length <> 13 OrElse Not IsNumeric(jumin) Then Msg("주민번호를 확인하세요.", MessageBoxButtons.OK, 1, "") : txtJumin.Focus() : Return False
@@ -565,6 +581,8 @@ Public Class frmJupsu
         Else
             Model.WjRepository.WjUpdate(wjR, lblDdocdocid.Text, False)
         End If
+        ' 메모 always; 참고 (chamgoIndex 1) when it was edited.
+        Model.WjRepository.WjUpdate_Memo_Chamgo(wjR.Chart, rtxtMemo.Text, rtxtMemo.Rtf, If(rtxtChamgo.Modified, 1, 0), rtxtChamgo.Text, rtxtChamgo.Rtf)
         ' 인적사항 변경이력 (frmWjLogList): the saved row, its time and PC, into wjlog.
         Dim cols As String = String.Join(", ", Sel("SELECT column_name FROM information_schema.columns WHERE table_schema = DATABASE() AND table_name = 'wjlog' AND column_name IN " &
             "(SELECT column_name FROM information_schema.columns WHERE table_schema = DATABASE() AND table_name = 'wj')").AsEnumerable.Select(Function(r) r(0).ToString))
@@ -612,7 +630,7 @@ Public Class frmJupsu
             End If
             BhSave()
             If Yuhyung = "" AndAlso .RowCount > 0 AndAlso Trim(.Cells(0, 4).Text) <> "" Then
-                Yuhyung = Format(Val(.Cells(0, 4).Text), "00")
+                Yuhyung = Format(Val(Split(.Cells(0, 4).Text, ".")(0)), "00")
                 chymd = Mtrim(.Cells(0, 0).Text)
             End If
         End With
@@ -723,6 +741,7 @@ Public Class frmJupsu
                          yewe, kwamok, duty, exam, bohun, yk, If(ddid <> "", "1", ""), ddid, ddnonftf)
 
         Exe("UPDATE wj SET wj_lymd = @p1, wj_fymd = IF(wj_fymd = '', @p1, wj_fymd), wj_jinchal = @p2 WHERE wj_chart = @p0", Chart, ymd, Jinchal)
+        If Model.SdRepository.IsSdExistsWithJupsuSave(Chart, ymd) Then Model.SdRepository.SdUpdateWithJupsuSave(Chart, ymd, Suname, jUsrR.ID & "")
         If ykAuto > 0 Then Exe("UPDATE yk SET yk_check = '1' WHERE yk_auto = @p0", ykAuto)
         If examEjChart = Chart Then Exe("UPDATE jd SET jd_etc23 = @p0 WHERE jd_auto = @p1", examEjAuto, jdAuto) : examEjChart = ""
         If mine Then
@@ -974,7 +993,7 @@ Public Class frmJupsu
     Private Sub mnuFamily_Click(sender As Object, e As EventArgs) Handles mnuFamily.Click
         If Not PatientShown() Then Exit Sub
         Dim f As New frmFamily With {.MainForm = Me}
-        f.FcApp(txtChartNum.Text, txtSuname.Text, If(txtHp.Text <> "", txtHp.Text, txtTel.Text), CodeOf(cmbJinchal), CodeOf(cmbYuhyung), modEMRJupsu.FamNumSeek(txtChartNum.Text))
+        f.FcApp(txtChartNum.Text, txtSuname.Text, txtTel.Text, CodeOf(cmbJinchal), CodeOf(cmbYuhyung), modEMRJupsu.FamNumSeek(txtChartNum.Text))
     End Sub
 
     Private Sub mnuJupHis_Click(sender As Object, e As EventArgs) Handles mnuJupHis.Click
