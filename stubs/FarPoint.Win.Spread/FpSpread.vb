@@ -576,7 +576,9 @@ Namespace FarPoint.Win.Spread
             Dim s = ActiveSheet
             If s Is Nothing Then Return False
             Select Case keyData And Keys.KeyCode
-                Case Keys.Enter, Keys.Tab, Keys.Escape, Keys.Up, Keys.Down, Keys.Left, Keys.Right
+                Case Keys.Enter, Keys.Tab, Keys.Escape, Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Delete
+                    ' Delete in an editor deletes text; on the grid it is raised first and clears the cell only when unhandled.
+                    If editing AndAlso (keyData And Keys.KeyCode) = Keys.Delete Then Exit Select
                     ' Keys that leave the cell hand the edited text to the cell before DialogKey reads it.
                     If editing AndAlso Array.IndexOf({Keys.Enter, Keys.Tab, Keys.Up, Keys.Down}, keyData And Keys.KeyCode) >= 0 Then StopEdit(True)
                     Dim dk As New DialogKeyEventArgs(keyData)

@@ -25,6 +25,13 @@ Public Module TestWindow
         target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {sender, e})
     End Sub
 
+    ''' <summary>A key pressed on a control: its key-down message goes where the message loop sends it (PreProcessMessage,
+    ''' then the control's WndProc).</summary>
+    Public Sub Press(c As Control, key As Keys)
+        Dim m = Message.Create(c.Handle, &H100, New IntPtr(key), IntPtr.Zero)
+        If Not c.PreProcessMessage(m) Then GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {m})
+    End Sub
+
     ''' <summary>A new chart through 신환 and 저장; returns its chart number.</summary>
     Public Function NewPatient(w As frmJupsu, name As String, jumin As String) As String
         w.btnNewChart_Click(w.btnNewChart, EventArgs.Empty)

@@ -184,10 +184,10 @@ Public Class WaitingListTests
             Dim w = Open("admin"), d = w._frmSprDaegi
             Dim chart = Receive(w, "01", "cough")
             Pick(d, chart, "내원사유")
-            Raise(d, "sprDaegi_DialogKey", New DialogKeyEventArgs(Keys.Delete))
+            Press(d.sprDaegi, Keys.Delete)
             Assert.Equal("0", Jd(chart)("jd_check"))
             Pick(d, chart, "수진자명")
-            Raise(d, "sprDaegi_DialogKey", New DialogKeyEventArgs(Keys.Delete))
+            Press(d.sprDaegi, Keys.Delete)
             Assert.Equal("4", Jd(chart)("jd_check"))
             w.Close()
         End Using
