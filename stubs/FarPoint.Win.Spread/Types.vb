@@ -732,7 +732,8 @@ Namespace FarPoint.Win.Spread.CellType
         End Function
         Friend Overrides Function Parse(text As String) As Object
             If text Is Nothing OrElse text = "" Then Return Nothing
-            Dim s = String.Concat(text.Where(Function(ch) IsSlot(ch) OrElse Mask.IndexOf(ch) < 0))
+            ' The editor shows places left unfilled as spaces; they hold MaskChar, not a typed space.
+            Dim s = String.Concat(text.Where(Function(ch) IsSlot(ch) OrElse Mask.IndexOf(ch) < 0)).Replace(" "c, MaskChar)
             Return s.PadRight(Mask.Count(AddressOf IsSlot), MaskChar)
         End Function
     End Class

@@ -121,10 +121,17 @@ Public Class WaitingListTests
         Using dl As New Dialogs
             Dim w = Open("admin"), d = w._frmSprDaegi
             Dim chart = Receive(w, "01", "cough")
-            Dim s = d.sprDaegi.Sheets(0), r = Pick(d, chart, "시간")
-            ' The masked editor hands over the digits typed, unfilled places as "_".
-            s.Cells(r, s.Columns("시간").Index).Text = "10:30:__"
-            Raise(d, "sprDaegi_DialogKey", New DialogKeyEventArgs(Keys.Enter))
+            Dim s = d.sprDaegi.Sheets(0), r = Pick(d, chart, "시간"), time = Jd(chart)("jd_time")
+            ' Typed into the cell's masked editor and Enter pressed there: fewer than four digits save nothing.
+            d.sprDaegi.EditMode = True
+            Dim ed = d.sprDaegi.Controls.OfType(Of MaskedTextBox).Single()
+            ed.Text = "09"
+            Press(ed, Keys.Enter)
+            Assert.Equal(time, Jd(chart)("jd_time"))
+            r = Pick(d, chart, "시간")
+            d.sprDaegi.EditMode = True
+            ed.Text = "1030"
+            Press(ed, Keys.Enter)
             Assert.Equal("103000", Jd(chart)("jd_time"))
 
             r = Pick(d, chart, "내원사유")
