@@ -365,6 +365,12 @@ Namespace FarPoint.Win.Spread
                 Else
                     DrawText(g, cap, font, fore, inner, CellHorizontalAlignment.Center, CellVerticalAlignment.Center, False)
                 End If
+            ElseIf TypeOf ct Is RichTextCellType Then
+                Dim x = inner.X
+                For Each run In DirectCast(ct, RichTextCellType).Runs(value)
+                    DrawText(g, run.Key, font, If(run.Value.IsEmpty OrElse Not showColor, fore, run.Value), New Rectangle(x, inner.Y, inner.Right - x, inner.Height), CellHorizontalAlignment.Left, look.VAlign, False)
+                    x += CInt(g.MeasureString(run.Key, font, PointF.Empty, StringFormat.GenericTypographic).Width)
+                Next
             ElseIf TypeOf value Is Image Then
                 DrawPicture(g, DirectCast(value, Image), inner, If(TryCast(ct, ImageCellType)?.Style, RenderStyle.StretchAndScale))
             Else

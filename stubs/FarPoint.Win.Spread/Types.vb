@@ -707,10 +707,84 @@ Namespace FarPoint.Win.Spread.CellType
         Public Property BackgroundImage As Picture
     End Class
 
+    ''' <summary>The value is an RTF document; the cell shows its text, each run in its colour.</summary>
     Public Class RichTextCellType
         Inherits EditBaseCellType
         Public Property [ReadOnly] As Boolean
         Public Property Multiline As Boolean = True
+        Friend Overrides Function Format(value As Object) As String
+            Return String.Concat(Runs(value).Select(Function(x) x.Key))
+        End Function
+
+        ''' <summary>The text of the value in runs of one colour (Empty: the cell's own); a value that is not RTF is one run.
+        ''' A \'hh escape is a byte in the \ansicpg code page, but Mono's RichTextBox writes there the character's code in
+        ''' hex of any length (\'B2F9 for 당), so in its documents up to four hex digits make one character.</summary>
+        Friend Function Runs(value As Object) As List(Of KeyValuePair(Of String, Color))
+            Dim rtf = MyBase.Format(value), list As New List(Of KeyValuePair(Of String, Color))
+            Dim cf = Color.Empty, lf = "", pending = 0, uc = 1, depth = 0, skipAt = -1, inTable = -1
+            Dim add = Sub(t As String)
+                          If pending > 0 AndAlso t.Length = 1 Then pending -= 1 : Return
+                          t = lf & t : lf = ""
+                          If list.Count > 0 AndAlso list(list.Count - 1).Value = cf Then t = list(list.Count - 1).Key & t : list.RemoveAt(list.Count - 1)
+                          If t <> "" Then list.Add(New KeyValuePair(Of String, Color)(t, cf))
+                      End Sub
+            If Not rtf.StartsWith("{\rtf") Then add(rtf) : Return list
+            Dim mono = rtf.Contains("\generator Mono"), enc = Text.Encoding.Default, bytes As New List(Of Byte)
+            Dim colors As New List(Of Color), rgb(2) As Integer, given = False, saved As New Stack(Of Color)
+            Dim letter = Function(k As Integer) k < rtf.Length AndAlso (rtf(k) >= "a"c AndAlso rtf(k) <= "z"c OrElse rtf(k) >= "A"c AndAlso rtf(k) <= "Z"c)
+            Dim i = 0
+            While i < rtf.Length
+                Dim ch = rtf(i), esc = ch = "\"c AndAlso i + 1 < rtf.Length AndAlso rtf(i + 1) = "'"c, shown = skipAt < 0 AndAlso inTable < 0
+                If bytes.Count > 0 AndAlso Not esc Then add(enc.GetString(bytes.ToArray())) : bytes.Clear()
+                i += 1
+                If ch = "{"c Then
+                    depth += 1 : saved.Push(cf)
+                ElseIf ch = "}"c Then
+                    If skipAt = depth Then skipAt = -1
+                    If inTable = depth Then inTable = -1
+                    depth -= 1
+                    If saved.Count > 0 Then cf = saved.Pop()
+                ElseIf esc Then
+                    Dim n = If(mono, 0, 2)
+                    While mono AndAlso n < 4 AndAlso i + 1 + n < rtf.Length AndAlso Uri.IsHexDigit(rtf(i + 1 + n)) : n += 1 : End While
+                    Dim code = Convert.ToInt32(rtf.Substring(i + 1, n), 16)
+                    i += 1 + n
+                    If Not shown Then Continue While
+                    If mono OrElse pending > 0 Then add(ChrW(code)) Else bytes.Add(CByte(code))
+                ElseIf ch = "\"c AndAlso letter(i) Then
+                    Dim j = i, k = i
+                    While letter(j) : j += 1 : End While
+                    k = j + If(j < rtf.Length AndAlso rtf(j) = "-"c, 1, 0)
+                    While k < rtf.Length AndAlso Char.IsDigit(rtf(k)) : k += 1 : End While
+                    Dim word = rtf.Substring(i, j - i), num = If(k > j + 1 OrElse (k > j AndAlso rtf(j) <> "-"c), CInt(rtf.Substring(j, k - j)), -1)
+                    i = If(k < rtf.Length AndAlso rtf(k) = " "c, k + 1, k)
+                    Select Case word
+                        Case "fonttbl", "stylesheet", "info", "pict" : If skipAt < 0 Then skipAt = depth
+                        Case "colortbl" : inTable = depth : colors.Clear()
+                        Case "red", "green", "blue" : rgb(Array.IndexOf({"red", "green", "blue"}, word)) = num : given = True
+                        Case "cf" : cf = If(num >= 0 AndAlso num < colors.Count, colors(num), Color.Empty)
+                        Case "uc" : uc = num
+                        Case "u" : If shown Then add(ChrW(num)) : pending = uc
+                        Case "par", "line" : If shown Then lf &= vbLf
+                        Case "ansicpg"
+                            Try
+                                enc = Text.Encoding.GetEncoding(num)
+                            Catch ex As Exception
+                            End Try
+                    End Select
+                ElseIf ch = "\"c Then
+                    If i < rtf.Length AndAlso rtf(i) = "*"c AndAlso skipAt < 0 Then skipAt = depth
+                    If i < rtf.Length AndAlso "\{}".IndexOf(rtf(i)) >= 0 AndAlso shown Then add(rtf(i))
+                    i += 1
+                ElseIf ch = ";"c AndAlso inTable >= 0 Then
+                    colors.Add(If(given, Color.FromArgb(rgb(0), rgb(1), rgb(2)), Color.Empty)) : given = False
+                ElseIf shown AndAlso ch <> vbCr AndAlso ch <> vbLf Then
+                    add(ch)
+                End If
+            End While
+            If bytes.Count > 0 Then add(enc.GetString(bytes.ToArray()))
+            Return list
+        End Function
     End Class
 
     ''' <summary>The value holds the typed characters without the mask's literals ("0930__" for "09:30:__" under "##:##:##").</summary>

@@ -58,6 +58,21 @@ Public Class WaitingListTests
             Dim waiting = My_SELECT(myCon, "SELECT COUNT(*) FROM jd WHERE jd_ymd = '" & Today & "' AND jd_check IN ('0','6') AND jd_boryu <> '1' AND IFNULL(jd_etc7,'') <> '1'").Rows(0)(0)
             Assert.Equal(waiting & " 명", w.lblJupWe.Text)
 
+            ' The patient's classes (kt 6200-6300) show as their names, each drawn in its colour.
+            Exec("REPLACE INTO kt (kt_code, kt_myung, kt_username) VALUES ('6201', 'VIP', '255,0,0,255'), ('6202', '당뇨', '255,0,128,0')")
+            Exec("INSERT IGNORE INTO wjbunryu (wb_chart, wb_code) VALUES (@p0, '6201'), (@p0, '6202')", chart)
+            Raise(w, "Timer1_Tick", EventArgs.Empty)
+            r = RowOf(s0, chart)
+            Assert.Equal("VIP,당뇨", s0.Cells(r, s0.Columns("환자분류").Index).Text)
+            d.sprDaegi.ActiveSheetIndex = 0
+            d.sprDaegi.SetViewportLeftColumn(0, s0.Columns("환자분류").Index)
+            Using bmp As New Drawing.Bitmap(d.sprDaegi.Width, d.sprDaegi.Height)
+                d.sprDaegi.DrawToBitmap(bmp, New Drawing.Rectangle(0, 0, bmp.Width, bmp.Height))
+                Dim drawn = Enumerable.Range(0, bmp.Width * bmp.Height).Select(Function(i) bmp.GetPixel(i Mod bmp.Width, i \ bmp.Width).ToArgb()).ToList()
+                Assert.Contains(Drawing.Color.Blue.ToArgb(), drawn)
+                Assert.Contains(Drawing.Color.FromArgb(0, 128, 0).ToArgb(), drawn)
+            End Using
+
             Dim room = Enumerable.Range(2, d.sprDaegi.Sheets.Count - 2).First(Function(i) d.sprDaegi.Sheets(i).SheetName.StartsWith("02 "))
             Raise(d, "sprDaegi_SheetTabClick", New SheetTabClickEventArgs(room))
             Assert.Matches("^02 .*\(외래-\d+,보류-\d+\)$", d.sprDaegi.Sheets(room).SheetName)
