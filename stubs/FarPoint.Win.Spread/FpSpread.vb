@@ -894,7 +894,7 @@ Namespace FarPoint.Win.Spread
             ed.Focus()
             Dim tbb = TryCast(ed, TextBoxBase)
             If tbb IsNot Nothing Then
-                If typed Is Nothing AndAlso EditModeReplace Then tbb.SelectAll() Else tbb.SelectionStart = tbb.TextLength
+                If typed Is Nothing AndAlso EditModeReplace Then tbb.SelectAll() Else tbb.SelectionStart = If(typed, tbb.Text).Length
             End If
             Return True
         End Function
