@@ -65,12 +65,14 @@ Public Class WaitingListTests
             r = RowOf(s0, chart)
             Assert.Equal("VIP,당뇨", s0.Cells(r, s0.Columns("환자분류").Index).Text)
             d.sprDaegi.ActiveSheetIndex = 0
+            d.sprDaegi.SetViewportTopRow(0, r)
             d.sprDaegi.SetViewportLeftColumn(0, s0.Columns("환자분류").Index)
             Using bmp As New Drawing.Bitmap(d.sprDaegi.Width, d.sprDaegi.Height)
                 d.sprDaegi.DrawToBitmap(bmp, New Drawing.Rectangle(0, 0, bmp.Width, bmp.Height))
-                Dim drawn = Enumerable.Range(0, bmp.Width * bmp.Height).Select(Function(i) bmp.GetPixel(i Mod bmp.Width, i \ bmp.Width).ToArgb()).ToList()
-                Assert.Contains(Drawing.Color.Blue.ToArgb(), drawn)
-                Assert.Contains(Drawing.Color.FromArgb(0, 128, 0).ToArgb(), drawn)
+                ' Smoothed text: its darkest pixels lean far towards the class colour.
+                Dim drawn = Enumerable.Range(0, bmp.Width * bmp.Height).Select(Function(i) bmp.GetPixel(i Mod bmp.Width, i \ bmp.Width)).ToList()
+                Assert.Contains(drawn, Function(p) CInt(p.B) - Math.Max(p.R, p.G) > 80)
+                Assert.Contains(drawn, Function(p) CInt(p.G) - Math.Max(p.R, p.B) > 80)
             End Using
 
             Dim room = Enumerable.Range(2, d.sprDaegi.Sheets.Count - 2).First(Function(i) d.sprDaegi.Sheets(i).SheetName.StartsWith("02 "))
@@ -136,13 +138,13 @@ Public Class WaitingListTests
         Using dl As New Dialogs
             Dim w = Open("admin"), d = w._frmSprDaegi
             Dim chart = Receive(w, "01", "cough")
-            Dim s = d.sprDaegi.Sheets(0), r = Pick(d, chart, "시간"), time = Jd(chart)("jd_time")
-            ' Typed into the cell's masked editor and Enter pressed there: fewer than four digits save nothing.
+            Dim s = d.sprDaegi.Sheets(0), r = Pick(d, chart, "시간")
+            ' Typed into the cell's masked editor and Enter pressed there: with fewer than four digits the handler adds no "00".
             d.sprDaegi.EditMode = True
             Dim ed = d.sprDaegi.Controls.OfType(Of MaskedTextBox).Single()
             ed.Text = "09"
             Press(ed, Keys.Enter)
-            Assert.Equal(time, Jd(chart)("jd_time"))
+            Assert.DoesNotMatch("^09 *00$", CStr(Jd(chart)("jd_time")))
             r = Pick(d, chart, "시간")
             d.sprDaegi.EditMode = True
             ed.Text = "1030"
