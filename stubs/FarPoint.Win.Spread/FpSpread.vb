@@ -365,6 +365,12 @@ Namespace FarPoint.Win.Spread
                 Else
                     DrawText(g, cap, font, fore, inner, CellHorizontalAlignment.Center, CellVerticalAlignment.Center, False)
                 End If
+            ElseIf TypeOf ct Is RichTextCellType Then
+                Dim x = inner.X
+                For Each run In DirectCast(ct, RichTextCellType).Runs(value)
+                    DrawText(g, run.Key, font, If(run.Value.IsEmpty OrElse Not showColor, fore, run.Value), New Rectangle(x, inner.Y, inner.Right - x, inner.Height), CellHorizontalAlignment.Left, look.VAlign, False)
+                    x += CInt(g.MeasureString(run.Key, font, PointF.Empty, StringFormat.GenericTypographic).Width)
+                Next
             ElseIf TypeOf value Is Image Then
                 DrawPicture(g, DirectCast(value, Image), inner, If(TryCast(ct, ImageCellType)?.Style, RenderStyle.StretchAndScale))
             Else
@@ -576,7 +582,9 @@ Namespace FarPoint.Win.Spread
             Dim s = ActiveSheet
             If s Is Nothing Then Return False
             Select Case keyData And Keys.KeyCode
-                Case Keys.Enter, Keys.Tab, Keys.Escape, Keys.Up, Keys.Down, Keys.Left, Keys.Right
+                Case Keys.Enter, Keys.Tab, Keys.Escape, Keys.Up, Keys.Down, Keys.Left, Keys.Right, Keys.Delete
+                    ' Delete in an editor deletes text; on the grid it is raised first and clears the cell only when unhandled.
+                    If editing AndAlso (keyData And Keys.KeyCode) = Keys.Delete Then Exit Select
                     ' Keys that leave the cell hand the edited text to the cell before DialogKey reads it.
                     If editing AndAlso Array.IndexOf({Keys.Enter, Keys.Tab, Keys.Up, Keys.Down}, keyData And Keys.KeyCode) >= 0 Then StopEdit(True)
                     Dim dk As New DialogKeyEventArgs(keyData)
@@ -886,7 +894,7 @@ Namespace FarPoint.Win.Spread
             ed.Focus()
             Dim tbb = TryCast(ed, TextBoxBase)
             If tbb IsNot Nothing Then
-                If typed Is Nothing AndAlso EditModeReplace Then tbb.SelectAll() Else tbb.SelectionStart = tbb.TextLength
+                If typed Is Nothing AndAlso EditModeReplace Then tbb.SelectAll() Else tbb.SelectionStart = If(typed, tbb.Text).Length
             End If
             Return True
         End Function

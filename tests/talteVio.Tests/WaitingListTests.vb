@@ -58,6 +58,23 @@ Public Class WaitingListTests
             Dim waiting = My_SELECT(myCon, "SELECT COUNT(*) FROM jd WHERE jd_ymd = '" & Today & "' AND jd_check IN ('0','6') AND jd_boryu <> '1' AND IFNULL(jd_etc7,'') <> '1'").Rows(0)(0)
             Assert.Equal(waiting & " 명", w.lblJupWe.Text)
 
+            ' The patient's classes (kt 6200-6300) show as their names, each drawn in its colour.
+            Exec("REPLACE INTO kt (kt_code, kt_myung, kt_username) VALUES ('6201', 'VIP', '255,0,0,255'), ('6202', '당뇨', '255,0,128,0')")
+            Exec("INSERT IGNORE INTO wjbunryu (wb_chart, wb_code) VALUES (@p0, '6201'), (@p0, '6202')", chart)
+            Raise(w, "Timer1_Tick", EventArgs.Empty)
+            r = RowOf(s0, chart)
+            Assert.Equal("VIP,당뇨", s0.Cells(r, s0.Columns("환자분류").Index).Text)
+            d.sprDaegi.ActiveSheetIndex = 0
+            d.sprDaegi.SetViewportTopRow(0, r)
+            d.sprDaegi.SetViewportLeftColumn(0, s0.Columns("환자분류").Index)
+            Using bmp As New Drawing.Bitmap(d.sprDaegi.Width, d.sprDaegi.Height)
+                d.sprDaegi.DrawToBitmap(bmp, New Drawing.Rectangle(0, 0, bmp.Width, bmp.Height))
+                ' Smoothed text: its darkest pixels lean far towards the class colour.
+                Dim drawn = Enumerable.Range(0, bmp.Width * bmp.Height).Select(Function(i) bmp.GetPixel(i Mod bmp.Width, i \ bmp.Width)).ToList()
+                Assert.Contains(drawn, Function(p) CInt(p.B) - Math.Max(p.R, p.G) > 80)
+                Assert.Contains(drawn, Function(p) CInt(p.G) - Math.Max(p.R, p.B) > 80)
+            End Using
+
             Dim room = Enumerable.Range(2, d.sprDaegi.Sheets.Count - 2).First(Function(i) d.sprDaegi.Sheets(i).SheetName.StartsWith("02 "))
             Raise(d, "sprDaegi_SheetTabClick", New SheetTabClickEventArgs(room))
             Assert.Matches("^02 .*\(외래-\d+,보류-\d+\)$", d.sprDaegi.Sheets(room).SheetName)
@@ -122,9 +139,16 @@ Public Class WaitingListTests
             Dim w = Open("admin"), d = w._frmSprDaegi
             Dim chart = Receive(w, "01", "cough")
             Dim s = d.sprDaegi.Sheets(0), r = Pick(d, chart, "시간")
-            ' The masked editor hands over the digits typed, unfilled places as "_".
-            s.Cells(r, s.Columns("시간").Index).Text = "10:30:__"
-            Raise(d, "sprDaegi_DialogKey", New DialogKeyEventArgs(Keys.Enter))
+            ' Typed into the cell's masked editor and Enter pressed there: with fewer than four digits the handler adds no "00".
+            d.sprDaegi.EditMode = True
+            Dim ed = d.sprDaegi.Controls.OfType(Of MaskedTextBox).Single()
+            ed.Text = "09"
+            Press(ed, Keys.Enter)
+            Assert.DoesNotMatch("^09 *00$", CStr(Jd(chart)("jd_time")))
+            r = Pick(d, chart, "시간")
+            d.sprDaegi.EditMode = True
+            ed.Text = "1030"
+            Press(ed, Keys.Enter)
             Assert.Equal("103000", Jd(chart)("jd_time"))
 
             r = Pick(d, chart, "내원사유")
@@ -184,10 +208,10 @@ Public Class WaitingListTests
             Dim w = Open("admin"), d = w._frmSprDaegi
             Dim chart = Receive(w, "01", "cough")
             Pick(d, chart, "내원사유")
-            Raise(d, "sprDaegi_DialogKey", New DialogKeyEventArgs(Keys.Delete))
+            Press(d.sprDaegi, Keys.Delete)
             Assert.Equal("0", Jd(chart)("jd_check"))
             Pick(d, chart, "수진자명")
-            Raise(d, "sprDaegi_DialogKey", New DialogKeyEventArgs(Keys.Delete))
+            Press(d.sprDaegi, Keys.Delete)
             Assert.Equal("4", Jd(chart)("jd_check"))
             w.Close()
         End Using
