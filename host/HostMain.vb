@@ -31,8 +31,13 @@ Module HostMain
         End If
         ' The partner apps' objects, when the clinic uses them (suclient.ini [Partner] Goodoc / Ddocdoc = Y).
         Dim uses = Function(k As String) IniFile_Read(dir & "\suclient.ini", "Partner", k).ToUpper = "Y"
-        emr.JupsuStart(myCon, WSREC, WKSREC, usr, BasePath, If(args.Length > 1, args(1), ""), "",
-                       If(uses("Goodoc"), New PartnerApps.clsGoodoc, Nothing), If(uses("Ddocdoc"), New PartnerApps.clsDdocdoc, Nothing))
+        ' With a chart, reception is opened on that patient as the host EMR does from a chart (ShowJupsuWithPatient).
+        If args.Length > 1 Then
+            emr.ShowJupsuWithPatient(usr, args(1))
+        Else
+            emr.JupsuStart(myCon, WSREC, WKSREC, usr, BasePath, "", "",
+                           If(uses("Goodoc"), New PartnerApps.clsGoodoc, Nothing), If(uses("Ddocdoc"), New PartnerApps.clsDdocdoc, Nothing))
+        End If
 
         ' JupsuStart only shows the window (none when the permission check refused it).
         Dim f = Application.OpenForms.OfType(Of talteVio.frmJupsu)().FirstOrDefault()

@@ -12,7 +12,7 @@ Public Class clsEMRJupsu
                 frm.LinkChartSelect(chart)
             Next
         Else
-            If authReadFromID(jUsrR, "접수실", True) Then
+            If authReadFromID(tUsrR, "접수실", True) Then
                 JupsuStart(Nothing, Nothing, Nothing, tUsrR, BasePath, chart, "", Nothing, Nothing, Nothing)
             End If
         End If

@@ -461,6 +461,7 @@ Public Class frmJupsu
     ' Patient and insurance fields.
     Private Sub InjukClear()
         curRow = Nothing
+        sprGumjin.Sheets(0).RowCount = 0
         wjAuto = 0
         For Each c As Control In {txtChartNum, txtSuname, txtCSuname, txtJumin, mtxtBirth, txtTel, txtHp, mtxtPost, txtJuso, txtBunji, txtEmail, txtIbwonMisu,
                                   txtPiboname, txtSaupkiho, txtSaupMyung, txtJungNo, txtUpcheMyung, txtSungKiho, mtxtSDate, mtxtADate, txtAcceptNO,
@@ -635,10 +636,13 @@ Public Class frmJupsu
             End If
         End With
         If Yuhyung = "" Then Yuhyung = CodeOf(cmbYuhyung)
-        ' Items ticked in sprGumjin (검진조회) make it a screening reception too.
+        ' Items ticked in sprGumjin (검진조회) make it a screening reception too, once the visit is received.
         Dim gs = sprGumjin.Sheets(0)
-        If Enumerable.Range(0, gs.RowCount).Any(Function(i) gs.Cells(i, 0).Value = True) Then ExamInfoSave(Chart, Suname, Jinchal, Jumin, Yuhyung, txtJuso.Text, txtBunji.Text)
-        Return JupsuOk(Chart, PiboName, Jinchal, Trim(txtNewon.Text), Jumin, Yuhyung, Suname, chymd)
+        Dim ticked = Enumerable.Range(0, gs.RowCount).Any(Function(i) gs.Cells(i, 0).Value = True)
+        If Not JupsuOk(Chart, PiboName, Jinchal, Trim(txtNewon.Text), Jumin, Yuhyung, Suname, chymd) Then Return False
+        If ticked Then ExamInfoSave(Chart, Suname, Jinchal, Jumin, Yuhyung, txtJuso.Text, txtBunji.Text)
+        If examEjChart = Chart Then Exe("UPDATE jd SET jd_etc23 = @p0 WHERE jd_chart = @p1 ORDER BY jd_auto DESC LIMIT 1", examEjAuto, Chart) : examEjChart = ""
+        Return True
     End Function
 
     ' Rows of the 접수정보 sheet without bhAuto become bh rows.

@@ -246,7 +246,7 @@ Namespace pelnodexModCommon
                 For i = 0 To list.Count - 1
                     Dim r = startRow + i, v = list(i).Values
                     sheet.Cells(r, 0).Value = Dtrim(list(i).ymd)
-                    sheet.Cells(r, 1).Value = Format(Val(Left(list(i).kctime, 4)), "00:00")
+                    sheet.Cells(r, 1).Value = System.Text.RegularExpressions.Regex.Replace(Trim(list(i).kctime), "(\d\d)(?=\d)", "$1:")
                     For c = 0 To v.Length - 1
                         sheet.Cells(r, c + 2).Value = v(c)
                         SetDisplayFontColorAsOption(sheet, r, c + 2, Items(c).Title, v(c))
@@ -306,7 +306,7 @@ Namespace pelnodexModCommon
                     Next
                     If o Is Nothing Then
                         Dim ymd = If(Mtrim(rows(r)(0)).Length = 8, Mtrim(rows(r)(0)), Format(Now, "yyyyMMdd"))
-                        args.AddRange({"@y", ymd, "@t", Format(Now, "HHmm")})
+                        args.AddRange({"@y", ymd, "@t", Format(Now, "HHmmss")})
                         NonQuery(myCon, $"INSERT INTO kc SET kc_chart = @c, kc_ymd = @y, kc_kctime = @t, kc_yuhyung = @yu, kc_username = @u, {cols}", WSREC.DBDir, args.ToArray)
                     Else
                         args.AddRange({"@y", o.ymd, "@t", o.kctime})

@@ -717,6 +717,7 @@ Namespace FarPoint.Win.Spread.CellType
         End Function
 
         ''' <summary>The text of the value in runs of one colour (Empty: the cell's own); a value that is not RTF is one run.
+        ''' Text before any \cf has colour-table entry 0, as Mono's RichTextBox writes a one-colour text without \cf.
         ''' A \'hh escape is a byte in the \ansicpg code page, but Mono's RichTextBox writes there the character's code in
         ''' hex of any length (\'B2F9 for 당), so in its documents up to four hex digits make one character.</summary>
         Friend Function Runs(value As Object) As List(Of KeyValuePair(Of String, Color))
@@ -741,9 +742,11 @@ Namespace FarPoint.Win.Spread.CellType
                     depth += 1 : saved.Push(cf)
                 ElseIf ch = "}"c Then
                     If skipAt = depth Then skipAt = -1
-                    If inTable = depth Then inTable = -1
+                    Dim tableEnds = inTable = depth
+                    If tableEnds Then inTable = -1
                     depth -= 1
                     If saved.Count > 0 Then cf = saved.Pop()
+                    If tableEnds AndAlso colors.Count > 0 Then cf = colors(0)
                 ElseIf esc Then
                     Dim n = If(mono, 0, 2)
                     While mono AndAlso n < 4 AndAlso i + 1 + n < rtf.Length AndAlso Uri.IsHexDigit(rtf(i + 1 + n)) : n += 1 : End While

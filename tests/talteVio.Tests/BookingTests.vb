@@ -226,12 +226,19 @@ Public Class BookingTests
             sheet.Cells(0, 2).Text = "120"
             Raise(w, "btnJupsu_Click", EventArgs.Empty)
             Assert.Equal("120", Value("SELECT kc_kc1 FROM kc WHERE kc_chart = @p0 AND kc_ymd = @p1", chart, Today))
+            ' A second measurement within the minute (received again after a cancel) is kept beside the first.
+            Exec("UPDATE jd SET jd_check = '4' WHERE jd_chart = @p0", chart)
             w.LinkChartSelect(chart)
-            Assert.Equal("120", sheet.Cells(1, 2).Text)
+            sheet.Cells(0, 2).Text = "130"
+            Threading.Thread.Sleep(1000)
+            Raise(w, "btnJupsu_Click", EventArgs.Empty)
+            Assert.Equal("120,130", Value("SELECT GROUP_CONCAT(kc_kc1 ORDER BY kc_kc1) FROM kc WHERE kc_chart = @p0 AND kc_ymd = @p1", chart, Today))
+            w.LinkChartSelect(chart)
+            Assert.Equal("130", sheet.Cells(1, 2).Text)
             ' 삭제 on the row just saved deletes its own kc row; 전체삭제 the rest.
             sheet.SetActiveCell(1, 0)
             Raise(w._frmSprKicho, "mnuKDel_Click", EventArgs.Empty)
-            Assert.Equal("110", Value("SELECT GROUP_CONCAT(kc_kc1) FROM kc WHERE kc_chart = @p0", chart))
+            Assert.Equal("110,120", Value("SELECT GROUP_CONCAT(kc_kc1 ORDER BY kc_kc1) FROM kc WHERE kc_chart = @p0", chart))
             Raise(w._frmSprKicho, "mnuKDelAll_Click", EventArgs.Empty)
             Assert.Equal("0", Value("SELECT COUNT(*) FROM kc WHERE kc_chart = @p0", chart))
             w.Close()

@@ -202,11 +202,31 @@ Public Class EligibilityTests
                 Assert.Equal(True, .Cells(1, 0).Value)
                 Assert.Equal("07", .Cells(1, 3).Text)
             End With
+            ' A visit refused (already waiting, not received again) gets no screening reception.
+            Exec("INSERT INTO jd (jd_ymd, jd_time, jd_chart, jd_jinchal, jd_check) VALUES (@p0, '090000', @p1, @p2, '0')", Today(), chart, w.cmbJinchal.SelectedValue)
+            Raise(w, "btnJupsu_Click", EventArgs.Empty)
+            Assert.Equal("0", Value("SELECT COUNT(*) FROM exam.exam_jupsu WHERE ej_chart = @p0", chart))
+            Exec("UPDATE jd SET jd_check = '4' WHERE jd_chart = @p0", chart)
             ' 접수 with items ticked is a screening reception of the visit, the ticked items its orders.
             Raise(w, "btnJupsu_Click", EventArgs.Empty)
-            Dim ej = Value("SELECT jd_etc23 FROM jd WHERE jd_chart = @p0", chart)
+            Dim ej = Value("SELECT jd_etc23 FROM jd WHERE jd_chart = @p0 AND jd_check = '0'", chart)
             Assert.Equal(chart, Value("SELECT ej_chart FROM exam.exam_jupsu WHERE ej_auto = @p0", ej))
             Assert.Equal("D5", Value("SELECT GROUP_CONCAT(go_pttn_cd) FROM exam.exam_gumjinorder WHERE go_ejauto = @p0", ej))
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ScreeningItems_StayWithThePatientTheyWerePickedFor()
+        Using d As New Dialogs
+            Dim w = Open()
+            NewPatient(w, "Choi Gumjin", "7001011234567")
+            w.GetCheckGumjinList(New ExamGumjinRow With {.HcTargetPatternCode = "D5", .HcTargetPatternName = "자궁경부암검진"}, True, 0, "07")
+            ' 신환: a second chart of the same person, received without the first one's items.
+            Dim chart = NewPatient(w, "Choi Gumjin", "7001011234567")
+            Raise(w, "btnJupsu_Click", EventArgs.Empty)
+            Assert.Equal("0", Value("SELECT COUNT(*) FROM exam.exam_jupsu WHERE ej_chart = @p0", chart))
+            Assert.Equal("1", Value("SELECT COUNT(*) FROM jd WHERE jd_chart = @p0", chart))
             w.Close()
         End Using
     End Sub

@@ -84,9 +84,10 @@ Public Class PaymentTests
 
     ' The laid-out text of the PDF page (README's CUPS-PDF printer, ~/PDF) that holds key; waits for it up to 20 s.
     Private Shared Function PdfText(key As String) As String
-        Dim until = Now.AddSeconds(20)
+        Dim until = Now.AddSeconds(20), dir = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Do
-            For Each f In New DirectoryInfo(Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime > Now.AddMinutes(-1))
+            ' cups-pdf makes the folder with its first printout.
+            For Each f In If(Directory.Exists(dir), New DirectoryInfo(dir).GetFiles("*.pdf"), Array.Empty(Of FileInfo)()).Where(Function(x) x.LastWriteTime > Now.AddMinutes(-1))
                 Using p = Process.Start(New ProcessStartInfo("pdftotext", $"-layout ""{f.FullName}"" -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                     Dim text = p.StandardOutput.ReadToEnd()
                     If text.Contains(key) Then Return text

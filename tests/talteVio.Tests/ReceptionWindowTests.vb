@@ -17,9 +17,14 @@ Public Class ReceptionWindowTests
         Using d As New Dialogs
             Assert.Null(Open("nurse1"))
             Assert.Contains(d.Texts, Function(t) t.Contains("사용권한이 없습니다"))
+            ' A host whose first call is ShowJupsuWithPatient: the user handed in is checked, the window opens on the chart.
+            d.Texts.Clear()
+            jUsrR = New userRecord
+            Call New clsEMRJupsu().ShowJupsuWithPatient(New userRecord With {.ID = "admin"}, Value("SELECT MAX(wj_chart) FROM wj"))
+            Assert.Empty(d.Texts)
         End Using
-        Dim w = Open("admin")
-        Assert.NotNull(w)
+        Dim w = Application.OpenForms.OfType(Of frmJupsu).FirstOrDefault()
+        Assert.Equal(Value("SELECT MAX(wj_chart) FROM wj"), w.txtChartNum.Text)
         Assert.True(My_SELECT(myCon, "SELECT 1 FROM loginlog WHERE ll_user = 'admin'").Rows.Count > 0)
         w.Close()
     End Sub

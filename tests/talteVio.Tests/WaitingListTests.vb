@@ -58,22 +58,27 @@ Public Class WaitingListTests
             Dim waiting = My_SELECT(myCon, "SELECT COUNT(*) FROM jd WHERE jd_ymd = '" & Today & "' AND jd_check IN ('0','6') AND jd_boryu <> '1' AND IFNULL(jd_etc7,'') <> '1'").Rows(0)(0)
             Assert.Equal(waiting & " 명", w.lblJupWe.Text)
 
-            ' The patient's classes (kt 6200-6300) show as their names, each drawn in its colour.
+            ' The patient's classes (kt 6200-6300) show as their names, each drawn in its colour, one class alone too.
             Exec("REPLACE INTO kt (kt_code, kt_myung, kt_username) VALUES ('6201', 'VIP', '255,0,0,255'), ('6202', '당뇨', '255,0,128,0')")
             Exec("INSERT IGNORE INTO wjbunryu (wb_chart, wb_code) VALUES (@p0, '6201'), (@p0, '6202')", chart)
-            Raise(w, "Timer1_Tick", EventArgs.Empty)
-            r = RowOf(s0, chart)
+            Dim drawn = Function() As List(Of Drawing.Color)
+                            Raise(w, "Timer1_Tick", EventArgs.Empty)
+                            r = RowOf(s0, chart)
+                            d.sprDaegi.ActiveSheetIndex = 0
+                            d.sprDaegi.SetViewportTopRow(0, r)
+                            d.sprDaegi.SetViewportLeftColumn(0, s0.Columns("환자분류").Index)
+                            Using bmp As New Drawing.Bitmap(d.sprDaegi.Width, d.sprDaegi.Height)
+                                d.sprDaegi.DrawToBitmap(bmp, New Drawing.Rectangle(0, 0, bmp.Width, bmp.Height))
+                                Return Enumerable.Range(0, bmp.Width * bmp.Height).Select(Function(i) bmp.GetPixel(i Mod bmp.Width, i \ bmp.Width)).ToList()
+                            End Using
+                        End Function
+            ' Smoothed text: its darkest pixels lean far towards the class colour.
+            Dim px = drawn()
             Assert.Equal("VIP,당뇨", s0.Cells(r, s0.Columns("환자분류").Index).Text)
-            d.sprDaegi.ActiveSheetIndex = 0
-            d.sprDaegi.SetViewportTopRow(0, r)
-            d.sprDaegi.SetViewportLeftColumn(0, s0.Columns("환자분류").Index)
-            Using bmp As New Drawing.Bitmap(d.sprDaegi.Width, d.sprDaegi.Height)
-                d.sprDaegi.DrawToBitmap(bmp, New Drawing.Rectangle(0, 0, bmp.Width, bmp.Height))
-                ' Smoothed text: its darkest pixels lean far towards the class colour.
-                Dim drawn = Enumerable.Range(0, bmp.Width * bmp.Height).Select(Function(i) bmp.GetPixel(i Mod bmp.Width, i \ bmp.Width)).ToList()
-                Assert.Contains(drawn, Function(p) CInt(p.B) - Math.Max(p.R, p.G) > 80)
-                Assert.Contains(drawn, Function(p) CInt(p.G) - Math.Max(p.R, p.B) > 80)
-            End Using
+            Assert.Contains(px, Function(p) CInt(p.B) - Math.Max(p.R, p.G) > 80)
+            Assert.Contains(px, Function(p) CInt(p.G) - Math.Max(p.R, p.B) > 80)
+            Exec("DELETE FROM wjbunryu WHERE wb_chart = @p0 AND wb_code = '6201'", chart)
+            Assert.Contains(drawn(), Function(p) CInt(p.G) - Math.Max(p.R, p.B) > 80)
 
             Dim room = Enumerable.Range(2, d.sprDaegi.Sheets.Count - 2).First(Function(i) d.sprDaegi.Sheets(i).SheetName.StartsWith("02 "))
             Raise(d, "sprDaegi_SheetTabClick", New SheetTabClickEventArgs(room))
