@@ -140,7 +140,7 @@ Partial Class frmSprKicho
         Me.sprKicho_기초검사.Columns.Get(1).Label = "시간"
         Me.sprKicho_기초검사.Columns.Get(1).Tag = "시간"
         Me.sprKicho_기초검사.Columns.Get(1).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
-        Me.sprKicho_기초검사.Columns.Get(1).Width = 51.0!
+        Me.sprKicho_기초검사.Columns.Get(1).Width = 60.0!
         Me.sprKicho_기초검사.Columns.Get(2).CellType = TextCellType2
         Me.sprKicho_기초검사.Columns.Get(2).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Left
         Me.sprKicho_기초검사.Columns.Get(2).Label = "체중"
