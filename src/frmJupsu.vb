@@ -101,7 +101,8 @@ Public Class frmJupsu
         _frmSprJiwon = New frmSprJiwon(Me) With {.MainForm = Me} : Embed(_frmSprJiwon, pnlJiwon)
         _frmExamDaegi = New frmExamDaegi(Me) With {.MainForm = Me} : Embed(_frmExamDaegi, pnlExamDaegi)
 
-        If New My.MySettings().DgChoiceJin?.Count > 0 Then dgchoices = "1" : sdRooms = Split(New My.MySettings().DgChoiceJin(0), " ")
+        Dim rooms = New My.MySettings().DgChoiceJin
+        If rooms?.Count > 0 Then dgchoices = "1" : sdRooms = Split(rooms(0), " ")
         _frmSprDaegi.SprDaegiSetup(0, dgchoices)
         _frmSprKicho.Init()
         _frmSprKicho.KcLoad()
@@ -777,6 +778,13 @@ Public Class frmJupsu
         If _frmSprKicho IsNot Nothing Then _frmSprKicho.nMsgdisplay()
     End Function
 
+    ' The reply of the NHIS eligibility service (suclient.ini [NHIS] QualifyUrl) to the form fields posted.
+    Private Shared Function QualifyPost(fields As Specialized.NameValueCollection) As XElement
+        Using c As New Net.WebClient
+            Return XElement.Parse(System.Text.Encoding.UTF8.GetString(c.UploadValues(IniFile_Read(BasePath & "\suclient.ini", "NHIS", "QualifyUrl"), fields)))
+        End Using
+    End Function
+
     ''' <summary>
     ''' NHIS eligibility query to the service named in suclient.ini [NHIS] QualifyUrl; needs no window state (careSupply).
     ''' The reply goes to nmessage2 (Message2Read) and nmsgdis (자격확인내역). True when the person is insured and has not
@@ -784,15 +792,11 @@ Public Class frmJupsu
     ''' </summary>
     Function qualifySeek(Jumin As String, Suname As String, Saup As String, yoyangKiho As String, Ymd As String, Jinchal As String, Baby As String,
                          motherJumin As String, motherName As String, Flag As Boolean, s1 As String, s2 As String, s3 As String) As Boolean
-        Dim url As String = IniFile_Read(BasePath & "\suclient.ini", "NHIS", "QualifyUrl")
         Jumin = Replace(Trim(Jumin), "-", "") & ""
         If Trim(Baby) <> "" AndAlso Jumin.Length <> 13 Then Jumin = Replace(Trim(motherJumin), "-", "") : Suname = Trim(motherName)
         Dim p As XElement
         Try
-            Using c As New Net.WebClient
-                p = XElement.Parse(System.Text.Encoding.UTF8.GetString(c.UploadValues(url, New Specialized.NameValueCollection From {
-                    {"jumin", Jumin}, {"name", Trim(Suname)}, {"ymd", Ymd}, {"yoyangkiho", yoyangKiho}})))
-            End Using
+            p = QualifyPost(New Specialized.NameValueCollection From {{"jumin", Jumin}, {"name", Trim(Suname)}, {"ymd", Ymd}, {"yoyangkiho", yoyangKiho}})
         Catch ex As Exception
             If Not Flag Then Msg("자격조회를 할 수 없습니다." & vbCrLf & ex.Message, MessageBoxButtons.OK, 1, "")
             Return False
@@ -1068,10 +1072,7 @@ Public Class frmJupsu
         ' The card names its holder through the NHIS eligibility service ([NHIS] QualifyUrl).
         Dim p As XElement
         Try
-            Using c As New Net.WebClient
-                p = XElement.Parse(System.Text.Encoding.UTF8.GetString(c.UploadValues(IniFile_Read(BasePath & "\suclient.ini", "NHIS", "QualifyUrl"),
-                                                                                      New Specialized.NameValueCollection From {{"qr", code}})))
-            End Using
+            p = QualifyPost(New Specialized.NameValueCollection From {{"qr", code}})
         Catch ex As Exception
             Msg("자격조회를 할 수 없습니다." & vbCrLf & ex.Message, MessageBoxButtons.OK, 1, "") : Exit Sub
         End Try

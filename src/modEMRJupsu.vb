@@ -1,4 +1,4 @@
-﻿Option Strict Off
+Option Strict Off
 Option Explicit On
 Imports pelnodexModCommon.modCommon
 Imports pelnodexRefInterface.modRefInterface

@@ -577,6 +577,9 @@ Namespace FarPoint.Win.Spread
             MyBase.OnLeave(e)
         End Sub
 
+        ' Keys that leave the cell being edited: its text goes into the cell first.
+        Private Shared ReadOnly LeavingKeys As Keys() = {Keys.Enter, Keys.Tab, Keys.Up, Keys.Down}
+
         ''' <summary>Runs the action mapped to a key: maps set for the operation mode, then the built-in defaults.</summary>
         Private Function HandleKey(keyData As Keys, editing As Boolean) As Boolean
             Dim s = ActiveSheet
@@ -586,7 +589,7 @@ Namespace FarPoint.Win.Spread
                     ' Delete in an editor deletes text; on the grid it is raised first and clears the cell only when unhandled.
                     If editing AndAlso (keyData And Keys.KeyCode) = Keys.Delete Then Exit Select
                     ' Keys that leave the cell hand the edited text to the cell before DialogKey reads it.
-                    If editing AndAlso Array.IndexOf({Keys.Enter, Keys.Tab, Keys.Up, Keys.Down}, keyData And Keys.KeyCode) >= 0 Then StopEdit(True)
+                    If editing AndAlso Array.IndexOf(LeavingKeys, keyData And Keys.KeyCode) >= 0 Then StopEdit(True)
                     Dim dk As New DialogKeyEventArgs(keyData)
                     RaiseEvent DialogKey(Me, dk)
                     If dk.Handled Then Return True
@@ -839,7 +842,7 @@ Namespace FarPoint.Win.Spread
             End If
             If TypeOf sender Is TextBox AndAlso DirectCast(sender, TextBox).Multiline AndAlso (e.KeyCode = Keys.Up OrElse e.KeyCode = Keys.Down) Then Return
             ' A key that leaves the cell puts the edit into the cell, then reaches the grid's own KeyDown handlers.
-            If Array.IndexOf({Keys.Enter, Keys.Tab, Keys.Up, Keys.Down}, e.KeyCode) >= 0 Then
+            If Array.IndexOf(LeavingKeys, e.KeyCode) >= 0 Then
                 StopEdit(True)
                 MyBase.OnKeyDown(e)
                 If e.Handled Then e.SuppressKeyPress = True : Return
