@@ -170,6 +170,8 @@ Partial Public Class frmSprKicho
 
                 Select Case e.KeyCode
                     Case Keys.Enter
+                        ' The move below (or none, after a warning) is the only one: the grid adds none.
+                        e.Handled = True
                         Select Case ActColumn
                             Case 0
                                 If .Cells(ActRow, 0).Text = "" Then
@@ -194,9 +196,9 @@ Partial Public Class frmSprKicho
                                 Dim t0 As String = Replace(.Cells(ActRow, 0).Text, "-", "")
                                 tSTR = Replace(.Cells(ActRow, 1).Text, ":", "")
 
-                                ' Date digits, four time digits and "00" seconds must form a valid
-                                ' 14-digit date-time.
-                                If Not IsDate(Format(Val(t0 & tSTR & "00"), "0000-00-00 00:00:00")) Then
+                                ' Date digits and the time as shown (HH:mm gets "00" seconds, HH:mm:ss
+                                ' keeps its own) must form a valid 14-digit date-time.
+                                If Not IsDate(Format(Val(t0 & tSTR & If(tSTR.Length = 4, "00", "")), "0000-00-00 00:00:00")) Then
                                     Msg(" " & ActRow & " 줄의 시간 형식이 잘못 되었습니다.", MessageBoxButtons.OK, 1, "")
                                     Exit Sub
                                 End If
@@ -218,7 +220,8 @@ Partial Public Class frmSprKicho
 
                     Case Keys.Left
                     Case Keys.Delete
-                        ' Delete runs the same handler as the delete menu item.
+                        ' Delete runs the same handler as the delete menu item, and clears no cell of its own.
+                        e.Handled = True
                         mnuKDel_Click(mnuKDel, e)
 
                 End Select

@@ -220,8 +220,8 @@ Namespace pelnodexModCommon
         Private Shared ReadOnly Items As (Title As String, Low As Double, High As Double)() = {
             ("신장", Double.NaN, Double.NaN), ("체중", Double.NaN, Double.NaN), ("체온", 35.5, 37.5), ("수축기혈압", 90, 139),
             ("이완기혈압", 60, 89), ("맥박", 60, 100), ("호흡", 12, 20), ("혈당", 70, 139), ("산소포화도", 95, 100), ("BMI", 18.5, 24.9)}
-        ' What KichoDisplay showed last: chart, rows and the first sheet row.
-        Private Shared Loaded As New List(Of KcModel), LoadedChart As String = "", FirstRow As Integer = 1
+        ' What KichoDisplay showed last: chart and rows.
+        Private Shared Loaded As New List(Of KcModel), LoadedChart As String = ""
 
         ''' <summary>kc rows of a chart, newest first; remembered for SpreadSave.</summary>
         Public Shared Function GetDisplayList(chart As String) As List(Of KcModel)
@@ -242,7 +242,6 @@ Namespace pelnodexModCommon
             End Sub
 
             Public Shared Sub SetSheetData(sheet As Object, list As List(Of KcModel), startRow As Integer)
-                FirstRow = startRow
                 For i = 0 To list.Count - 1
                     Dim r = startRow + i, v = list(i).Values
                     sheet.Cells(r, 0).Value = Dtrim(list(i).ymd)
@@ -276,9 +275,9 @@ Namespace pelnodexModCommon
                 DataChange = Enumerable.Range(0, rows.Count).Any(Function(r) Changed(r))
             End Sub
 
+            ' The loaded row a sheet row shows: the one with its date and time, wherever rows were removed.
             Private Function Old(r As Integer) As KcModel
-                Dim i = r - FirstRow
-                Return If(i >= 0 AndAlso i < Loaded.Count, Loaded(i), Nothing)
+                Return Loaded.FirstOrDefault(Function(m) m.ymd = Mtrim(rows(r)(0)) AndAlso m.kctime = Replace(rows(r)(1), ":", ""))
             End Function
 
             Private Function Changed(r As Integer) As Boolean
@@ -287,11 +286,12 @@ Namespace pelnodexModCommon
                 Return Not v.SequenceEqual(o.Values)
             End Function
 
-            ''' <summary>True when the chart's kc rows were changed elsewhere since they were shown.</summary>
+            ''' <summary>True when a kc row still on the sheet was changed or deleted elsewhere since it was shown.</summary>
             Public Function DataChanged(chart As String) As Boolean
                 Dim cur = Query(myCon, "SELECT * FROM kc WHERE kc_chart = @c ORDER BY kc_ymd DESC, kc_kctime DESC", WSREC.DBDir, "@c", chart).Rows.Cast(Of DataRow).Select(Function(r) New KcModel(r)).ToList
                 If chart <> LoadedChart Then Return cur.Count > 0
-                Return cur.Count <> Loaded.Count OrElse cur.Where(Function(m, i) m.ymd <> Loaded(i).ymd OrElse m.kctime <> Loaded(i).kctime OrElse Not m.Values.SequenceEqual(Loaded(i).Values)).Any
+                Return Enumerable.Range(0, rows.Count).Select(AddressOf Old).Any(Function(o) o IsNot Nothing AndAlso
+                    Not cur.Any(Function(m) m.ymd = o.ymd AndAlso m.kctime = o.kctime AndAlso m.Values.SequenceEqual(o.Values)))
             End Function
 
             ''' <summary>Inserts new rows, updates edited ones and deletes emptied ones.</summary>

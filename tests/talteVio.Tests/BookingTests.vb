@@ -246,6 +246,67 @@ Public Class BookingTests
     End Sub
 
     <Fact>
+    Public Sub BasicMeasurementGrid_KeysAndRowDeletes_TouchOnlyTheirOwnRow()
+        Using d As New Dialogs
+            Dim w = Open()
+            Dim chart = NewPatient(w, "기초 김", "8709091234567")
+            For Each kc In {({"20240103", "1100", "112"}), ({"20240102", "101500", "111"}), ({"20240101", "0930", "110"})}
+                Exec("INSERT INTO kc (kc_chart, kc_ymd, kc_kctime, kc_kc1) VALUES (@p0, @p1, @p2, @p3)", chart, kc(0), kc(1), kc(2))
+            Next
+            w.LinkChartSelect(chart)
+            Dim spr = w._frmSprKicho.sprKicho, sheet = spr.Sheets(0)
+            Dim kept = Function() Value("SELECT GROUP_CONCAT(CONCAT(kc_ymd, ' ', kc_kctime, ' ', kc_kc1) ORDER BY kc_ymd) FROM kc WHERE kc_chart = @p0 AND kc_ymd < '2025'", chart)
+            ' Enter passes the time of an HH:mm:ss row and of an HH:mm row; a wrong time warns and keeps the cursor.
+            For Each r In {2, 1}
+                sheet.SetActiveCell(r, 1)
+                Press(spr, Keys.Enter)
+                Assert.Equal((r, 2), (sheet.ActiveRowIndex, sheet.ActiveColumnIndex))
+            Next
+            sheet.Cells(0, 0).Text = "2024-01-05" : sheet.Cells(0, 1).Text = "25:00"
+            sheet.SetActiveCell(0, 1)
+            Press(spr, Keys.Enter)
+            Assert.Contains(d.Texts, Function(t) t.Contains("시간 형식"))
+            Assert.Equal((0, 1), (sheet.ActiveRowIndex, sheet.ActiveColumnIndex))
+            sheet.Cells(0, 0).Text = "" : sheet.Cells(0, 1).Text = ""
+            ' 신장 170, Enter, 체중 60 typed in the blank row stay in that row.
+            sheet.SetActiveCell(0, 2)
+            For Each v In {"170", "60"}
+                spr.EditMode = True
+                Dim ed = spr.Controls.OfType(Of TextBox).Single(Function(x) x.Visible)
+                ed.Text = v
+                Press(ed, Keys.Enter)
+            Next
+            Assert.Equal((0, 4), (sheet.ActiveRowIndex, sheet.ActiveColumnIndex))
+            ' Delete on the middle stored row removes that row only; 접수 keeps the others and adds the new one.
+            sheet.SetActiveCell(2, 2)
+            Press(spr, Keys.Delete)
+            Assert.Equal("110", sheet.Cells(2, 2).Text)
+            Raise(w, "btnJupsu_Click", EventArgs.Empty)
+            Assert.Equal("20240101 0930 110,20240103 1100 112", kept())
+            Assert.Equal("170 60", Value("SELECT CONCAT(kc_kc1, ' ', kc_kc2) FROM kc WHERE kc_chart = @p0 AND kc_ymd = @p1", chart, Today))
+            ' 줄삭제 on the blank row, then a value in the blank row at the bottom: the stored rows keep their times.
+            Exec("UPDATE jd SET jd_check = '4' WHERE jd_chart = @p0", chart)
+            w.LinkChartSelect(chart)
+            sheet.SetActiveCell(0, 0)
+            Raise(w._frmSprKicho, "mnuKDel_Click", EventArgs.Empty)
+            sheet.Cells(sheet.RowCount - 1, 2).Text = "175"
+            Threading.Thread.Sleep(1000)
+            Raise(w, "btnJupsu_Click", EventArgs.Empty)
+            Assert.Equal("20240101 0930 110,20240103 1100 112", kept())
+            Assert.Equal("170,175", Value("SELECT GROUP_CONCAT(kc_kc1 ORDER BY kc_kc1) FROM kc WHERE kc_chart = @p0 AND kc_ymd = @p1", chart, Today))
+            ' A shown row changed at another desk meanwhile: nothing is saved, and the user is told.
+            Exec("UPDATE jd SET jd_check = '4' WHERE jd_chart = @p0", chart)
+            w.LinkChartSelect(chart)
+            Exec("UPDATE kc SET kc_kc1 = '109' WHERE kc_chart = @p0 AND kc_ymd = '20240101'", chart)
+            sheet.Cells(0, 2).Text = "180"
+            Raise(w, "btnJupsu_Click", EventArgs.Empty)
+            Assert.Contains(d.Texts, Function(t) t.Contains("다른 자리에서 기초검사가 수정되었습니다"))
+            Assert.Equal("0", Value("SELECT COUNT(*) FROM kc WHERE kc_chart = @p0 AND kc_kc1 = '180'", chart))
+            w.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EligibilityRecords_AreShownAndDeleted()
         Using d As New Dialogs
             Dim w = Open()
