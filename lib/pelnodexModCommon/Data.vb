@@ -231,9 +231,8 @@ Namespace pelnodexModCommon
         End Function
 
         Public Class View
-            ''' <summary>Columns: 일자, 시간, then kc1..kc10 (Tag = field name).</summary>
+            ''' <summary>Columns: 일자, 시간, then kc1..kc10 (Tag = field name); the sheet's UserName column after them stays.</summary>
             Public Shared Sub SetColumnHeader(sheet As Object)
-                sheet.ColumnCount = Items.Length + 2
                 Dim heads = {("일자", "ymd"), ("시간", "kctime")}.Concat(Items.Select(Function(x, i) (x.Title, "kc" & (i + 1)))).ToArray
                 For c = 0 To heads.Length - 1
                     sheet.ColumnHeader.Columns(c).Label = heads(c).Item1
@@ -246,6 +245,7 @@ Namespace pelnodexModCommon
                     Dim r = startRow + i, v = list(i).Values
                     sheet.Cells(r, 0).Value = Dtrim(list(i).ymd)
                     sheet.Cells(r, 1).Value = System.Text.RegularExpressions.Regex.Replace(Trim(list(i).kctime), "(\d\d)(?=\d)", "$1:")
+                    sheet.Cells(r, Items.Length + 2).Value = list(i).username
                     For c = 0 To v.Length - 1
                         sheet.Cells(r, c + 2).Value = v(c)
                         SetDisplayFontColorAsOption(sheet, r, c + 2, Items(c).Title, v(c))

@@ -124,7 +124,7 @@ Namespace pelnodexModCommon
 
     ''' <summary>Basic-exam row (kc).</summary>
     Public Class KcModel : Inherits RowModel
-        Public ymd, kctime, kc1, kc2, kc3, kc4, kc5, kc6, kc7, kc8, kc9, kc10 As String
+        Public ymd, kctime, username, kc1, kc2, kc3, kc4, kc5, kc6, kc7, kc8, kc9, kc10 As String
         Public Sub New(row As DataRow)
             MyBase.New("kc", row)
         End Sub

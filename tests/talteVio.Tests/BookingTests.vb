@@ -256,12 +256,16 @@ Public Class BookingTests
             w.LinkChartSelect(chart)
             Dim spr = w._frmSprKicho.sprKicho, sheet = spr.Sheets(0)
             Dim kept = Function() Value("SELECT GROUP_CONCAT(CONCAT(kc_ymd, ' ', kc_kctime, ' ', kc_kc1) ORDER BY kc_ymd) FROM kc WHERE kc_chart = @p0 AND kc_ymd < '2025'", chart)
-            ' Enter passes the time of an HH:mm:ss row and of an HH:mm row; a wrong time warns and keeps the cursor.
+            ' Enter passes the time of an HH:mm:ss row and of an HH:mm row, and BMI goes on to the sheet's last
+            ' column; a wrong time warns and keeps the cursor.
             For Each r In {2, 1}
                 sheet.SetActiveCell(r, 1)
                 Press(spr, Keys.Enter)
                 Assert.Equal((r, 2), (sheet.ActiveRowIndex, sheet.ActiveColumnIndex))
             Next
+            sheet.SetActiveCell(1, 11)
+            Press(spr, Keys.Enter)
+            Assert.Equal((1, 12), (sheet.ActiveRowIndex, sheet.ActiveColumnIndex))
             sheet.Cells(0, 0).Text = "2024-01-05" : sheet.Cells(0, 1).Text = "25:00"
             sheet.SetActiveCell(0, 1)
             Press(spr, Keys.Enter)
@@ -287,6 +291,7 @@ Public Class BookingTests
             ' 줄삭제 on the blank row, then a value in the blank row at the bottom: the stored rows keep their times.
             Exec("UPDATE jd SET jd_check = '4' WHERE jd_chart = @p0", chart)
             w.LinkChartSelect(chart)
+            Assert.Equal("admin", sheet.Cells(1, 12).Text)
             sheet.SetActiveCell(0, 0)
             Raise(w._frmSprKicho, "mnuKDel_Click", EventArgs.Empty)
             sheet.Cells(sheet.RowCount - 1, 2).Text = "175"
