@@ -214,7 +214,7 @@ Partial Public Class frmSprKicho
                                     .SetActiveCell(ActRow, ActColumn + 1)
                                 End If
 
-                            Case 13
+                            Case .ColumnCount - 1
                                 .SetActiveCell(ActRow + 1, 0)
                         End Select
 

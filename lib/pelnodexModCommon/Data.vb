@@ -220,14 +220,13 @@ Namespace pelnodexModCommon
         Private Shared ReadOnly Items As (Title As String, Low As Double, High As Double)() = {
             ("신장", Double.NaN, Double.NaN), ("체중", Double.NaN, Double.NaN), ("체온", 35.5, 37.5), ("수축기혈압", 90, 139),
             ("이완기혈압", 60, 89), ("맥박", 60, 100), ("호흡", 12, 20), ("혈당", 70, 139), ("산소포화도", 95, 100), ("BMI", 18.5, 24.9)}
-        ' What KichoDisplay showed last: chart and rows.
-        Private Shared Loaded As New List(Of KcModel), LoadedChart As String = ""
+        ' The chart KichoDisplay showed last.
+        Private Shared LoadedChart As String = ""
 
-        ''' <summary>kc rows of a chart, newest first; remembered for SpreadSave.</summary>
+        ''' <summary>kc rows of a chart, newest first.</summary>
         Public Shared Function GetDisplayList(chart As String) As List(Of KcModel)
-            Loaded = RowModel.ListOf(Of KcModel)(Query(myCon, "SELECT * FROM kc WHERE kc_chart = @c ORDER BY kc_ymd DESC, kc_kctime DESC", WSREC.DBDir, "@c", chart))
             LoadedChart = chart
-            Return Loaded
+            Return RowModel.ListOf(Of KcModel)(Query(myCon, "SELECT * FROM kc WHERE kc_chart = @c ORDER BY kc_ymd DESC, kc_kctime DESC", WSREC.DBDir, "@c", chart))
         End Function
 
         Public Class View
@@ -246,6 +245,7 @@ Namespace pelnodexModCommon
                     sheet.Cells(r, 0).Value = Dtrim(list(i).ymd)
                     sheet.Cells(r, 1).Value = System.Text.RegularExpressions.Regex.Replace(Trim(list(i).kctime), "(\d\d)(?=\d)", "$1:")
                     sheet.Cells(r, Items.Length + 2).Value = list(i).username
+                    sheet.Rows(r).Tag = list(i)
                     For c = 0 To v.Length - 1
                         sheet.Cells(r, c + 2).Value = v(c)
                         SetDisplayFontColorAsOption(sheet, r, c + 2, Items(c).Title, v(c))
@@ -264,33 +264,43 @@ Namespace pelnodexModCommon
 
         ''' <summary>Compares the grid with what was shown and writes the differences.</summary>
         Public Class SpreadSave
-            ' Sheet rows: ymd, time and the ten values.
-            Private ReadOnly rows As New List(Of String())
+            ' Sheet rows: ymd, time and the ten values; and the loaded row each was filled from (its Tag).
+            Private ReadOnly rows As New List(Of String()), olds As New List(Of KcModel)
             Public ReadOnly DataChange As Boolean
 
             Public Sub New(sheet As Object)
                 For r = 0 To sheet.RowCount - 1
                     rows.Add(Enumerable.Range(0, Items.Length + 2).Select(Function(c) Trim(sheet.Cells(r, c).Text & "")).ToArray)
+                    olds.Add(TryCast(sheet.Rows(r).Tag, KcModel))
+                    ' The caller clears the sheet after this save: its rows show no loaded row any more.
+                    sheet.Rows(r).Tag = Nothing
                 Next
                 DataChange = Enumerable.Range(0, rows.Count).Any(Function(r) Changed(r))
             End Sub
 
-            ' The loaded row a sheet row shows: the one with its date and time, wherever rows were removed.
-            Private Function Old(r As Integer) As KcModel
-                Return Loaded.FirstOrDefault(Function(m) m.ymd = Mtrim(rows(r)(0)) AndAlso m.kctime = Replace(rows(r)(1), ":", ""))
+            ' The date and time a row is stored under, as shown: HH:mm gets the clock's seconds (two entries in one
+            ' minute stay apart), a blank date or time today's or the clock's; a loaded row's own time stays as it is.
+            Private Function Key(r As Integer) As (ymd As String, kctime As String)
+                Dim ymd = Mtrim(rows(r)(0)), t = Replace(rows(r)(1), ":", "")
+                If t = "" Then
+                    t = Format(Now, "HHmmss")
+                ElseIf t.Length = 4 AndAlso (olds(r) Is Nothing OrElse t <> olds(r).kctime) Then
+                    t &= Format(Now, "ss")
+                End If
+                Return (If(ymd.Length = 8, ymd, Format(Now, "yyyyMMdd")), t)
             End Function
 
             Private Function Changed(r As Integer) As Boolean
-                Dim o = Old(r), v = rows(r).Skip(2).ToArray
+                Dim o = olds(r), v = rows(r).Skip(2).ToArray
                 If o Is Nothing Then Return v.Any(Function(x) x <> "")
-                Return Not v.SequenceEqual(o.Values)
+                Return Not v.SequenceEqual(o.Values) OrElse Not Key(r).Equals((o.ymd, o.kctime))
             End Function
 
             ''' <summary>True when a kc row still on the sheet was changed or deleted elsewhere since it was shown.</summary>
             Public Function DataChanged(chart As String) As Boolean
                 Dim cur = Query(myCon, "SELECT * FROM kc WHERE kc_chart = @c ORDER BY kc_ymd DESC, kc_kctime DESC", WSREC.DBDir, "@c", chart).Rows.Cast(Of DataRow).Select(Function(r) New KcModel(r)).ToList
                 If chart <> LoadedChart Then Return cur.Count > 0
-                Return Enumerable.Range(0, rows.Count).Select(AddressOf Old).Any(Function(o) o IsNot Nothing AndAlso
+                Return olds.Any(Function(o) o IsNot Nothing AndAlso
                     Not cur.Any(Function(m) m.ymd = o.ymd AndAlso m.kctime = o.kctime AndAlso m.Values.SequenceEqual(o.Values)))
             End Function
 
@@ -299,19 +309,18 @@ Namespace pelnodexModCommon
                 Dim cols = String.Join(", ", Enumerable.Range(1, Items.Length).Select(Function(i) $"kc_kc{i} = @k{i}"))
                 For r = 0 To rows.Count - 1
                     If Not Changed(r) Then Continue For
-                    Dim o = Old(r), v = rows(r).Skip(2).ToArray
+                    Dim o = olds(r), v = rows(r).Skip(2).ToArray, k = Key(r)
                     Dim args As New List(Of Object) From {"@c", chart, "@yu", yuhyung & "", "@u", userId & ""}
                     For i = 0 To v.Length - 1
                         args.AddRange({"@k" & (i + 1), v(i)})
                     Next
                     If o Is Nothing Then
-                        Dim ymd = If(Mtrim(rows(r)(0)).Length = 8, Mtrim(rows(r)(0)), Format(Now, "yyyyMMdd"))
-                        args.AddRange({"@y", ymd, "@t", Format(Now, "HHmmss")})
+                        args.AddRange({"@y", k.ymd, "@t", k.kctime})
                         NonQuery(myCon, $"INSERT INTO kc SET kc_chart = @c, kc_ymd = @y, kc_kctime = @t, kc_yuhyung = @yu, kc_username = @u, {cols}", WSREC.DBDir, args.ToArray)
                     Else
-                        args.AddRange({"@y", o.ymd, "@t", o.kctime})
+                        args.AddRange({"@y", o.ymd, "@t", o.kctime, "@ny", k.ymd, "@nt", k.kctime})
                         NonQuery(myCon, If(v.All(Function(x) x = ""), "DELETE FROM kc WHERE kc_chart = @c AND kc_ymd = @y AND kc_kctime = @t",
-                                 $"UPDATE kc SET kc_yuhyung = @yu, kc_username = @u, {cols} WHERE kc_chart = @c AND kc_ymd = @y AND kc_kctime = @t"), WSREC.DBDir, args.ToArray)
+                                 $"UPDATE kc SET kc_ymd = @ny, kc_kctime = @nt, kc_yuhyung = @yu, kc_username = @u, {cols} WHERE kc_chart = @c AND kc_ymd = @y AND kc_kctime = @t"), WSREC.DBDir, args.ToArray)
                     End If
                 Next
             End Sub

@@ -256,8 +256,8 @@ Public Class BookingTests
             w.LinkChartSelect(chart)
             Dim spr = w._frmSprKicho.sprKicho, sheet = spr.Sheets(0)
             Dim kept = Function() Value("SELECT GROUP_CONCAT(CONCAT(kc_ymd, ' ', kc_kctime, ' ', kc_kc1) ORDER BY kc_ymd) FROM kc WHERE kc_chart = @p0 AND kc_ymd < '2025'", chart)
-            ' Enter passes the time of an HH:mm:ss row and of an HH:mm row, and BMI goes on to the sheet's last
-            ' column; a wrong time warns and keeps the cursor.
+            ' Enter passes the time of an HH:mm:ss row and of an HH:mm row, BMI goes on to the sheet's last
+            ' column and that to the next row's 일자; a wrong time warns and keeps the cursor.
             For Each r In {2, 1}
                 sheet.SetActiveCell(r, 1)
                 Press(spr, Keys.Enter)
@@ -266,14 +266,18 @@ Public Class BookingTests
             sheet.SetActiveCell(1, 11)
             Press(spr, Keys.Enter)
             Assert.Equal((1, 12), (sheet.ActiveRowIndex, sheet.ActiveColumnIndex))
+            Press(spr, Keys.Enter)
+            Assert.Equal((2, 0), (sheet.ActiveRowIndex, sheet.ActiveColumnIndex))
             sheet.Cells(0, 0).Text = "2024-01-05" : sheet.Cells(0, 1).Text = "25:00"
             sheet.SetActiveCell(0, 1)
             Press(spr, Keys.Enter)
             Assert.Contains(d.Texts, Function(t) t.Contains("시간 형식"))
             Assert.Equal((0, 1), (sheet.ActiveRowIndex, sheet.ActiveColumnIndex))
-            sheet.Cells(0, 0).Text = "" : sheet.Cells(0, 1).Text = ""
-            ' 신장 170, Enter, 체중 60 typed in the blank row stay in that row.
-            sheet.SetActiveCell(0, 2)
+            ' Enter fills today's date; 08:05 typed in 시간, then 신장 170, Enter, 체중 60 stay in that row.
+            sheet.Cells(0, 0).Text = "" : sheet.Cells(0, 1).Text = "08:05"
+            sheet.SetActiveCell(0, 0)
+            Press(spr, Keys.Enter)
+            Press(spr, Keys.Enter)
             For Each v In {"170", "60"}
                 spr.EditMode = True
                 Dim ed = spr.Controls.OfType(Of TextBox).Single(Function(x) x.Visible)
@@ -287,22 +291,32 @@ Public Class BookingTests
             Assert.Equal("110", sheet.Cells(2, 2).Text)
             Raise(w, "btnJupsu_Click", EventArgs.Empty)
             Assert.Equal("20240101 0930 110,20240103 1100 112", kept())
-            Assert.Equal("170 60", Value("SELECT CONCAT(kc_kc1, ' ', kc_kc2) FROM kc WHERE kc_chart = @p0 AND kc_ymd = @p1", chart, Today))
-            ' 줄삭제 on the blank row, then a value in the blank row at the bottom: the stored rows keep their times.
+            Assert.Matches("^0805\d\d 170 60$", Value("SELECT CONCAT(kc_kctime, ' ', kc_kc1, ' ', kc_kc2) FROM kc WHERE kc_chart = @p0 AND kc_ymd = @p1", chart, Today))
+            ' 줄삭제 on the blank row; the rows that move up are stored under the time and the date changed on them,
+            ' and a value in the blank row at the bottom under the minute Enter filled in.
             Exec("UPDATE jd SET jd_check = '4' WHERE jd_chart = @p0", chart)
             w.LinkChartSelect(chart)
             Assert.Equal("admin", sheet.Cells(1, 12).Text)
             sheet.SetActiveCell(0, 0)
             Raise(w._frmSprKicho, "mnuKDel_Click", EventArgs.Empty)
-            sheet.Cells(sheet.RowCount - 1, 2).Text = "175"
-            Threading.Thread.Sleep(1000)
+            For Each c In {(1, 1, "11:20:00"), (2, 0, "2024-01-02")}
+                sheet.Cells(c.Item1, c.Item2).Text = c.Item3
+                sheet.SetActiveCell(c.Item1, c.Item2)
+                Press(spr, Keys.Enter)
+            Next
+            sheet.SetActiveCell(3, 0)
+            Press(spr, Keys.Enter)
+            Press(spr, Keys.Enter)
+            Dim hm = Replace(sheet.Cells(3, 1).Text, ":", "")
+            sheet.Cells(3, 2).Text = "175"
             Raise(w, "btnJupsu_Click", EventArgs.Empty)
-            Assert.Equal("20240101 0930 110,20240103 1100 112", kept())
+            Assert.Equal("20240102 0930 110,20240103 112000 112", kept())
+            Assert.Matches("^" & hm & "\d\d$", Value("SELECT kc_kctime FROM kc WHERE kc_chart = @p0 AND kc_kc1 = '175'", chart))
             Assert.Equal("170,175", Value("SELECT GROUP_CONCAT(kc_kc1 ORDER BY kc_kc1) FROM kc WHERE kc_chart = @p0 AND kc_ymd = @p1", chart, Today))
             ' A shown row changed at another desk meanwhile: nothing is saved, and the user is told.
             Exec("UPDATE jd SET jd_check = '4' WHERE jd_chart = @p0", chart)
             w.LinkChartSelect(chart)
-            Exec("UPDATE kc SET kc_kc1 = '109' WHERE kc_chart = @p0 AND kc_ymd = '20240101'", chart)
+            Exec("UPDATE kc SET kc_kc1 = '109' WHERE kc_chart = @p0 AND kc_ymd = '20240102'", chart)
             sheet.Cells(0, 2).Text = "180"
             Raise(w, "btnJupsu_Click", EventArgs.Empty)
             Assert.Contains(d.Texts, Function(t) t.Contains("다른 자리에서 기초검사가 수정되었습니다"))
