@@ -226,6 +226,10 @@ Namespace pelnodexModCommon
         ''' <summary>kc rows of a chart, newest first.</summary>
         Public Shared Function GetDisplayList(chart As String) As List(Of KcModel)
             LoadedChart = chart
+            Return Stored(chart)
+        End Function
+
+        Private Shared Function Stored(chart As String) As List(Of KcModel)
             Return RowModel.ListOf(Of KcModel)(Query(myCon, "SELECT * FROM kc WHERE kc_chart = @c ORDER BY kc_ymd DESC, kc_kctime DESC", WSREC.DBDir, "@c", chart))
         End Function
 
@@ -298,7 +302,7 @@ Namespace pelnodexModCommon
 
             ''' <summary>True when a kc row still on the sheet was changed or deleted elsewhere since it was shown.</summary>
             Public Function DataChanged(chart As String) As Boolean
-                Dim cur = Query(myCon, "SELECT * FROM kc WHERE kc_chart = @c ORDER BY kc_ymd DESC, kc_kctime DESC", WSREC.DBDir, "@c", chart).Rows.Cast(Of DataRow).Select(Function(r) New KcModel(r)).ToList
+                Dim cur = Stored(chart)
                 If chart <> LoadedChart Then Return cur.Count > 0
                 Return olds.Any(Function(o) o IsNot Nothing AndAlso
                     Not cur.Any(Function(m) m.ymd = o.ymd AndAlso m.kctime = o.kctime AndAlso m.Values.SequenceEqual(o.Values)))
