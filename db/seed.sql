@@ -49,8 +49,9 @@ INSERT IGNORE INTO labbase (lb_gubun, lb_code, lb_subcode, lb_myung, lb_index) V
 -- issue 8: the patient barcode label on the waiting list's right-click menu (환자바코드출력).
 INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES ('00', 'UsePatientBarcodePrint', 'Y');
 -- issue 14: the MediHome link (baselist 실손보험청구: the stand-in server of stubs/MediHome on this machine; CIcorpName
--- turns the notices on) and the SMS relay login (Setup222 id,password; Setup219 branch; Setup220 the SMS centre's
--- SQL Server, none here).
+-- turns the notices on) and the SMS relay login (Setup222 id,password; Setup219 branch; Setup220/221 the SMS centre's
+-- SQL Server and database: the stand-in of stubs/SmsCentre on this machine).
 INSERT IGNORE INTO baselist (bl_gubun, bl_code, bl_myung) VALUES
   ('실손보험청구', 'IP', '127.0.0.1'), ('실손보험청구', 'Port', '8093'), ('실손보험청구', 'CIcorpName', 'MediHome');
 INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES ('00', '219', 'BR01,sms,0001'), ('00', '222', 'smsid,smspw');
+INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES ('00', '220', '127.0.0.1,8095'), ('00', '221', 'sms');

@@ -108,29 +108,50 @@ Public Class PartnerLinkTests
     End Sub
 
     <Fact>
-    Public Sub SmsRequest_ServerAsksForTheMobileLink_QueuesItOnce_AndTheSmsCentreErrorKeepsItQueued()
+    Public Sub SmsRequest_ServerAsksForTheMobileLink_QueuesItOnce_AndTheSmsCentreTakesItWhenItRuns()
         Dim ini = "[SMSRelay]" & vbCrLf & "Host=" & New MySqlConnectionStringBuilder(TestDb.ConnectionString).Server & vbCrLf &
                   "Port=" & New MySqlConnectionStringBuilder(TestDb.ConnectionString).Port & vbCrLf & "Uid=talte" & vbCrLf & "Pwd=talte" & vbCrLf
         WithIni(ini, Sub()
                          Using d As New Dialogs, srv = New Disposer(MediHome(
                              <REPLIES><REPLY title="SendSMS">{"TITLE":"SendSMSData","Chart":"{Chart}","URL":"http://127.0.0.1/m/{Chart}"}</REPLY></REPLIES>))
                              Dim w = Open()
-                             Dim chart = NewPatient(w, "010-5555-" & Format(Now.Ticks Mod 10000, "0000"))
+                             Dim phone = "010-5555-" & Format(Now.Ticks Mod 10000, "0000")
+                             Dim chart = NewPatient(w, phone)
                              ' Texts of the last five minutes hold back the next one: these are older.
                              Exec("UPDATE brsmslist SET sms_sendymd = '20000101000000' WHERE sms_sendymd >= @p0", Now.AddMinutes(-10).ToString("yyyyMMddHHmmss"))
+                             ' The SMS centre is not running yet: SMSSendData stops at its connection and the text stays queued.
+                             Dim s As String = Nothing
+                             WSREC.Setup220 = "127.0.0.1," & FreePort()
+                             WSREC.Setup221 = "sms"
                              clsMediHomeReceive.MHClientSendSMS("SendSMS", WKSREC(1).Yoyangno, chart, "01", "")
                              Assert.NotNull(Logged("< "))
                              Dim rows = My_SELECT(myCon, "SELECT * FROM brsmslist WHERE sms_chart = '" & chart & "'")
                              Assert.Equal(1, rows.Rows.Count)
                              Assert.Contains("URL : http://127.0.0.1/m/" & chart, rows.Rows(0)("sms_msg").ToString)
-                             ' No SQL Server here: SMSSendData stops at the SMS centre's connection and the text stays queued.
                              Assert.Equal("T", rows.Rows(0)("sms_click"))
+                             Assert.Equal("T", rows.Rows(0)("sms_center"))
                              clsMediHomeReceive.MHClientSendSMS("SendSMS", WKSREC(1).Yoyangno, chart, "01", "")
                              Assert.Equal("1", Value("SELECT COUNT(*) FROM brsmslist WHERE sms_chart = @p0", chart))
-                             ' Another patient's link within the same five minutes is queued too.
-                             Dim other = NewPatient(w, "010-5556-" & Format(Now.Ticks Mod 10000, "0000"))
-                             clsMediHomeReceive.MHClientSendSMS("SendSMS", WKSREC(1).Yoyangno, other, "01", "")
-                             Assert.Equal("1", Value("SELECT COUNT(*) FROM brsmslist WHERE sms_chart = @p0", other))
+                             ' With the centre running, another patient's link within the same five minutes is queued, and
+                             ' both texts go to the relay and the centre (on another port: the client's pool holds back a
+                             ' failed connection's retries for some seconds).
+                             Dim port = FreePort()
+                             WSREC.Setup220 = "127.0.0.1," & port
+                             Using centre = New Disposer(SmsCentreServer.Start(port))
+                                 While SmsCentreServer.Log.TryDequeue(s) : End While
+                                 While MediHomeServer.Log.TryDequeue(s) : End While
+                                 Dim otherPhone = "010-5556-" & Format(Now.Ticks Mod 10000, "0000")
+                                 Dim other = NewPatient(w, otherPhone)
+                                 clsMediHomeReceive.MHClientSendSMS("SendSMS", WKSREC(1).Yoyangno, other, "01", "")
+                                 Assert.NotNull(Logged("< "))
+                                 For Each p In {New With {.Chart = chart, .Phone = phone}, New With {.Chart = other, .Phone = otherPhone}}
+                                     Assert.Equal("1", Value("SELECT COUNT(*) FROM cpm.smslist WHERE sms_chart = @p0 AND sms_hptel = @p1 AND sms_msg LIKE @p2",
+                                                             p.Chart, p.Phone, "%URL : http://127.0.0.1/m/" & p.Chart))
+                                     Assert.Contains(SmsCentreServer.Log, Function(l) l.Contains("INSERT INTO MMS_MSG") AndAlso
+                                                         l.Contains("'" & p.Phone.Replace("-", "") & "'") AndAlso l.Contains("URL : http://127.0.0.1/m/" & p.Chart))
+                                     Assert.Equal("Y Y", Value("SELECT CONCAT(sms_click, ' ', sms_center) FROM brsmslist WHERE sms_chart = @p0", p.Chart))
+                                 Next
+                             End Using
                              w.Close()
                          End Using
                      End Sub)
