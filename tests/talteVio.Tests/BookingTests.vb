@@ -172,19 +172,7 @@ Public Class BookingTests
             Dim w = Open()
             Dim chart = NewPatient(w, "Yk New", "8506061234567")
             ' clsWonmu asks for the date, time and reason in its own small form.
-            Dim t As New Timer With {.Interval = 200}
-            AddHandler t.Tick, Sub()
-                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Text.StartsWith("예약")).ToList()
-                                       f.Controls.OfType(Of TextBox)().ElementAt(1).Text = "2358"
-                                       f.DialogResult = DialogResult.OK
-                                   Next
-                               End Sub
-            t.Start()
-            Try
-                w.YeyakInsert(chart, "04", Today, "Yk New", "8506061234567", "02 이소아")
-            Finally
-                t.Dispose()
-            End Try
+            Answering("예약", 1, "2358", Sub() w.YeyakInsert(chart, "04", Today, "Yk New", "8506061234567", "02 이소아"))
             Dim yk = My_SELECT(myCon, "SELECT yk_auto, yk_jinchal, yk_yktime, yk_dc, yk_check FROM yk WHERE yk_chart = '" & chart & "'").Rows(0)
             Assert.Equal({"02", "235800", "0", "0"}, {yk("yk_jinchal"), yk("yk_yktime"), yk("yk_dc"), yk("yk_check")})
             Assert.True(RowOf(w._frmSprKicho.sprKicho.Sheets(2), yk("yk_auto")) >= 0)

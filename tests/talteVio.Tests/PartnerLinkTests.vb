@@ -120,7 +120,6 @@ Public Class PartnerLinkTests
                              ' Texts of the last five minutes hold back the next one: these are older.
                              Exec("UPDATE brsmslist SET sms_sendymd = '20000101000000' WHERE sms_sendymd >= @p0", Now.AddMinutes(-10).ToString("yyyyMMddHHmmss"))
                              ' The SMS centre is not running yet: SMSSendData stops at its connection and the text stays queued.
-                             Dim s As String = Nothing
                              WSREC.Setup220 = "127.0.0.1," & FreePort()
                              WSREC.Setup221 = "sms"
                              clsMediHomeReceive.MHClientSendSMS("SendSMS", WKSREC(1).Yoyangno, chart, "01", "")
@@ -138,6 +137,7 @@ Public Class PartnerLinkTests
                              Dim port = FreePort()
                              WSREC.Setup220 = "127.0.0.1," & port
                              Using centre = New Disposer(SmsCentreServer.Start(port))
+                                 Dim s As String = Nothing
                                  While SmsCentreServer.Log.TryDequeue(s) : End While
                                  While MediHomeServer.Log.TryDequeue(s) : End While
                                  Dim otherPhone = "010-5556-" & Format(Now.Ticks Mod 10000, "0000")

@@ -32,6 +32,21 @@ Public Module TestWindow
         If Not c.PreProcessMessage(m) Then GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {m})
     End Sub
 
+    ''' <summary>Runs body while a user answers a library's small input form: each open form whose title starts with
+    ''' title gets text in its box-th TextBox and closes with OK.</summary>
+    Public Sub Answering(title As String, box As Integer, text As String, body As Action)
+        Using t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Text.StartsWith(title)).ToList()
+                                       f.Controls.OfType(Of TextBox)().ElementAt(box).Text = text
+                                       f.DialogResult = DialogResult.OK
+                                   Next
+                               End Sub
+            t.Start()
+            body()
+        End Using
+    End Sub
+
     ''' <summary>A new chart through 신환 and 저장; returns its chart number.</summary>
     Public Function NewPatient(w As frmJupsu, name As String, jumin As String) As String
         w.btnNewChart_Click(w.btnNewChart, EventArgs.Empty)

@@ -88,19 +88,7 @@ Public Class WardAndStatisticsTests
         Using d As New Dialogs
             Dim w = Open(), it = w._frmSprIt, sheet = it.sprIt.Sheets(0)
             ' The admission form: the bed is typed, the rest kept.
-            Dim t As New Timer With {.Interval = 200}
-            AddHandler t.Tick, Sub()
-                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Text.StartsWith("입원")).ToList()
-                                       f.Controls.OfType(Of TextBox)().ElementAt(2).Text = "201030405"
-                                       f.DialogResult = DialogResult.OK
-                                   Next
-                               End Sub
-            t.Start()
-            Try
-                Raise(it, "sprIt_CellDoubleClick", it.sprIt, New CellClickEventArgs(sheet, RowOf(sheet, 0, chart), 0, 0, 0, MouseButtons.Left, False, False))
-            Finally
-                t.Dispose()
-            End Try
+            Answering("입원", 2, "201030405", Sub() Raise(it, "sprIt_CellDoubleClick", it.sprIt, New CellClickEventArgs(sheet, RowOf(sheet, 0, chart), 0, 0, 0, MouseButtons.Left, False, False)))
             it.sprIt.ActiveSheetIndex = 2
             Raise(it, "sprIt_SheetTabClick", it.sprIt, New SheetTabClickEventArgs(2))
             Assert.Equal("04", it.sprIt.Sheets(2).Cells(RowOf(it.sprIt.Sheets(2), 0, chart), 1).Text)
