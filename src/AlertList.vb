@@ -105,13 +105,13 @@ Public Class AlertList
                 ' The value 1 or 2 passed to QualifyPopup comes from jd_etc6 being "1".
                 If goodfall = "1" Then
                     If MainForm.QualifyPopup(jupsuid, chartno, yuhyung, 1, sayu) = True Then
-                        listShow(0)
+                        listShow(0, Format(MainForm.mainform.dtpNow1.value, "yyyyMMdd"))
                     Else
                         sprAL.Sheets(0).SetActiveCell(0, 0)
                     End If
                 Else
                     If MainForm.QualifyPopup(jupsuid, chartno, yuhyung, 2, sayu) = True Then
-                        listShow(0)
+                        listShow(0, Format(MainForm.mainform.dtpNow1.value, "yyyyMMdd"))
                     Else
                         sprAL.Sheets(0).SetActiveCell(0, 0)
                     End If
