@@ -162,7 +162,7 @@ Public Class HsApi
             result.InjukDataList = Await ExamRequestApiSend(Of ExamInjukDataList)("1", args, ecRecord)
         End If
         If result.InjukDataList.InjukRows.Count = 0 Then
-            ecRecord.YY = Val(ecRecord.YY) - 1
+            If ecRecord.YY <> "0000" Then ecRecord.YY = Val(ecRecord.YY) - 1
             result.InjukDataList = Await ExamRequestApiSend(Of ExamInjukDataList)("1", args, ecRecord)
         End If
         If result.InjukDataList.InjukRows.Count = 0 Then '결과없는 경우 서비스유형 반대로 돌려서 다시 수신
