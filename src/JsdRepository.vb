@@ -29,7 +29,7 @@ Public Class JsdModels
 
             .TeYmd = Trim(dr("jsd_ymd") & "") '퇴원 
             .TeTime = Trim(dr("jsd_time") & "") '퇴원시간
-            .JinChal = Trim(dr("jsd_jinchal"))
+            .JinChal = Trim(dr("jsd_jinchal") & "")
         End With
     End Sub
 End Class
