@@ -19,10 +19,10 @@ AND sd_ymd =  '{ymd}'  "
     Friend Shared Sub SdUpdateWithJupsuSave(chart As String, ymd As String, suname As String, userId As String)
         Dim SQL As String = $"
 UPDATE sd SET 
-  sd_suname = '{suname}' 
-, sd_username = '{userId}'  
-WHERE sd_chart = '{chart}'  
-AND  sd_ymd = '{ymd}'  "
+  sd_suname = '{Replace(suname, "'", "''")}' 
+, sd_username = '{Replace(userId, "'", "''")}'  
+WHERE sd_chart = '{Replace(chart, "'", "''")}'  
+AND  sd_ymd = '{Replace(ymd, "'", "''")}'  "
 
         My_EXECUTE(myCon, SQL, WSREC.DBDir)
     End Sub
