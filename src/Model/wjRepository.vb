@@ -15,14 +15,14 @@ wj_etc4, wj_etc5, wj_etc6, wj_etc7, wj_etc8, wj_juso,
 wj_ptseq, wj_etc9 , wj_etc10, wj_etc15, wj_enctype, wj_sex,
 wj_rtf, wj_etc13, wj_etc14, wj_etc16, wj_etc19, wj_etc20, wj_etc21, wj_etc22, wj_etc25) 
 VALUES ( 
-NULL, '{wjR.Chart}', '{wjR.suname}', '{wjR.cSuname}', {Encryptsql(wjR.Jumin)}, '{wjR.Tel}',
-'{wjR.Post}', '{wjR.Bunji}', '{wjR.Gongje}', '{wjR.Fymd}', '{wjR.Lymd}', '{wjR.Chamgo}', 
+NULL, '{wjR.Chart}', '{SqlStr(wjR.suname, 0)}', '{SqlStr(wjR.cSuname, 0)}', {Encryptsql(wjR.Jumin)}, '{SqlStr(wjR.Tel, 0)}',
+'{wjR.Post}', '{SqlStr(wjR.Bunji, 0)}', '{wjR.Gongje}', '{wjR.Fymd}', '{wjR.Lymd}', '{SqlStr(wjR.Chamgo, 0)}', 
 '{wjR.Kwamok}', '{wjR.Jinchal}', '{wjR.pDoctor}', '{wjR.Xray}', '{wjR.ibDC}', '{wjR.weDC}', '{wjR.Mansung}', 
-'{jUsrR.ID}', '{wjR.hpTel}', '{wjR.Email}', '{wjR.Hanbang}', '{wjR.bigupChk}', '{wjR.Marry}',
-'{wjR.motherJumin}', '{wjR.Um}', '{wjR.Black}', '{wjR.Memo}', '{wjR.Wekuk}', '{wjR.birthDay}',
-'{wjR.Etc4}', '{wjR.HpNo}', '{wjR.motherName}', '{wjR.Pregnant}', '{wjR.Etc8}', '{wjR.Juso} {wjR.Bunji}',
+'{jUsrR.ID}', '{SqlStr(wjR.hpTel, 0)}', '{wjR.Email}', '{wjR.Hanbang}', '{wjR.bigupChk}', '{wjR.Marry}',
+'{wjR.motherJumin}', '{wjR.Um}', '{wjR.Black}', '{SqlStr(wjR.Memo, 0)}', '{wjR.Wekuk}', '{wjR.birthDay}',
+'{wjR.Etc4}', '{wjR.HpNo}', '{wjR.motherName}', '{wjR.Pregnant}', '{wjR.Etc8}', '{SqlStr(wjR.Juso, 0)} {SqlStr(wjR.Bunji, 0)}',
 {wjR.ptSeq}, '{wjR.Etc9}', '{wjR.Etc10}', '{wjR.Etc15}', '{WSREC.Setup237}', '{wjR.Sex}',
-'{wjR.Rtf}', '{wjR.Etc13}', '{wjR.Etc14}', '{ddocdocID}', '{wjR.MediHomeNoSend}', '{wjR.Etc20}' , '{wjR.Etc21}', {If(wjR.Etc22 = "", "''", Encryptsql(wjR.Etc22))}, '{wjR.Etc25}'
+'{SqlStr(wjR.Rtf, 0)}', '{wjR.Etc13}', '{wjR.Etc14}', '{ddocdocID}', '{wjR.MediHomeNoSend}', '{wjR.Etc20}' , '{wjR.Etc21}', {If(wjR.Etc22 = "", "''", Encryptsql(wjR.Etc22))}, '{wjR.Etc25}'
 )"
         My_EXECUTE(myCon, SQL, WSREC.DBDir, wjR.Auto)
         Return wjR.Auto
@@ -35,13 +35,13 @@ UPDATE  wj SET
   wj_enctype = '{WSREC.Setup237}' 
 , wj_jumin = {Encryptsql(wjR.Jumin)}
 , wj_sex = '{wjR.Sex}'
-, wj_suname = '{wjR.suname}' 
-, wj_csuname = '{wjR.cSuname}' 
+, wj_suname = '{SqlStr(wjR.suname, 0)}' 
+, wj_csuname = '{SqlStr(wjR.cSuname, 0)}' 
 , wj_tel = '{SqlStr(wjR.Tel, 0)}' 
 , wj_post = '{wjR.Post}'
-, wj_bunji = '{wjR.Bunji}' 
+, wj_bunji = '{SqlStr(wjR.Bunji, 0)}' 
 , wj_ptseq = {wjR.ptSeq}
-, wj_juso = '{SqlStr(wjR.Juso, 0)} {wjR.Bunji}'
+, wj_juso = '{SqlStr(wjR.Juso, 0)} {SqlStr(wjR.Bunji, 0)}'
 , wj_fymd = '{wjR.Fymd}' "
         If wjR.Lymd <> "" Then
             SQL &= $" , wj_lymd = '{wjR.Lymd}' "
@@ -85,8 +85,8 @@ UPDATE  wj SET
 
         If isChamgoUpdate Then
             SQL &= $"
-, wj_chamgo = '{wjR.Chamgo}' 
-, wj_rtf = '{wjR.Rtf}' "
+, wj_chamgo = '{SqlStr(wjR.Chamgo, 0)}' 
+, wj_rtf = '{SqlStr(wjR.Rtf, 0)}' "
         End If
 
         If ddocdocID <> "" Then

@@ -40,6 +40,11 @@ Public Class ReceptionWindowTests
             Assert.Equal("8502152345678", Replace(dt.Rows(0)("jumin"), "-", ""))
             Assert.DoesNotContain("2345678", dt.Rows(0)("raw").ToString)
             Assert.NotEqual(chart, NewPatient(w, "Kim Second", "8502152345679"))
+            ' An apostrophe in the name and the address is stored as typed.
+            w.btnNewChart_Click(w.btnNewChart, EventArgs.Empty)
+            w.txtSuname.Text = "O'Hara" : w.txtJumin.Text = "8502152345670" : w.txtJuso.Text = "서울 King's Road" : w.txtBunji.Text = "3'rd"
+            Raise(w, "btnSave_Click", w.btnSave, EventArgs.Empty)
+            Assert.Equal("서울 King's Road 3'rd", Value("SELECT wj_juso FROM wj WHERE wj_chart = @p0 AND wj_suname = 'O''Hara'", w.txtChartNum.Text))
             w.Close()
         End Using
     End Sub
