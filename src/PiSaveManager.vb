@@ -26,7 +26,9 @@ Friend Class PiSaveManager
     End Function
 
     Private Function ImageToBytes(img As Image) As Byte()
-        Return Image2Byte(New Bitmap(img), System.Drawing.Imaging.ImageFormat.Jpeg)
+        Using bmp As New Bitmap(img)
+            Return Image2Byte(bmp, System.Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
     End Function
 
     Private Function EMRSignRequest(signFile As String) As Boolean
