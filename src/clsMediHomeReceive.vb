@@ -29,7 +29,7 @@ Public Class clsMediHomeReceive
         ' midnight.
         strYmdHms = Now.AddMinutes(-5).ToString("yyyyMMddHHmmss")
 
-        sql = String.Format(" SELECT * FROM brsmslist WHERE sms_sendymd >= '{0}' and sms_sendymd like '{1}%' ", strYmdHms, Left(strYmdHms, 8))
+        sql = String.Format(" SELECT * FROM brsmslist WHERE sms_sendymd >= '{0}' and sms_sendymd like '{1}%' ", strYmdHms, Now.ToString("yyyyMMdd"))
 
         mRS = My_SELECT(myCon, sql, WSREC.DBDir)
         If mRS.AsEnumerable().Any(Function(r) r("sms_chart") & "" = Chart) Then
@@ -57,10 +57,11 @@ Public Class clsMediHomeReceive
             Return False
         End If
         Dim receivedMessage As String = ""
+        Dim client As Socket = Nothing
         Try
             ' 소켓 생성
             Dim endPoint As New IPEndPoint(IPAddress.Parse(BaseListR.실손보험청구.IP), BaseListR.실손보험청구.Port)
-            Dim client As New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp) With {
+            client = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp) With {
                 .SendTimeout = 5000,
                 .ReceiveTimeout = 5000
             }
@@ -89,6 +90,10 @@ Public Class clsMediHomeReceive
             client.Close()
         Catch ex As Exception
             Console.WriteLine($"에러 발생: {ex.Message}")
+        Finally
+            If client IsNot Nothing Then
+                client.Close()
+            End If
         End Try
         Return receivedMessage
     End Function
@@ -212,10 +217,10 @@ Public Class clsMediHomeReceive
             End Select
 
             Dim sresponsData As Byte() = Encoding.UTF8.GetBytes(sresponsMessage)
-            ' Any parse or send failure ends here silently.
+            ' Any parse or send failure ends here and is logged.
             client.Send(sresponsData)
         Catch ex As Exception
-
+            Console.WriteLine($"에러 발생: {ex.Message}")
         End Try
     End Sub
 
