@@ -23,8 +23,8 @@ Public Class clsMediHomeReceiveAsync
         ' stays inside the quoted literal.
         Dim safeChart As String = If(Chart, "").Replace("\", "\\").Replace("'", "''")
         ' Both filters compare text, which works because the fixed-width yyyyMMddHHmmss form sorts
-        ' in time order. The LIKE limits matches to the calendar day of retDate.
-        Dim strSQL As String = $" SELECT * FROM brsmslist WHERE sms_sendymd >= '{retDate}' and sms_sendymd like '{Strings.Left(retDate, 8)}%' AND sms_chart = '{safeChart}' "
+        ' in time order. The LIKE limits matches to the calendar day of retDate or of now.
+        Dim strSQL As String = $" SELECT * FROM brsmslist WHERE sms_sendymd >= '{retDate}' and (sms_sendymd like '{Strings.Left(retDate, 8)}%' or sms_sendymd like '{nowDate:yyyyMMdd}%') AND sms_chart = '{safeChart}' "
         Dim dt As DataTable = My_SELECT(myCon, strSQL, WSREC.DBDir)
         If dt.Rows.Count <> 0 Then
             Return True
@@ -48,16 +48,24 @@ Public Class clsMediHomeReceiveAsync
     ''' </summary>
     Private Shared Function SendAsync(socket As Socket, args As SocketAsyncEventArgs) As Task
         Dim tcs = New TaskCompletionSource(Of Boolean)()
-        AddHandler args.Completed, Sub(s, e) tcs.SetResult(True)
-        If Not socket.SendAsync(args) Then tcs.SetResult(True)
+        AddHandler args.Completed, Sub(s, e) CompleteArgs(tcs, e)
+        If Not socket.SendAsync(args) Then CompleteArgs(tcs, args)
         Return tcs.Task
     End Function
     Private Shared Function ReceiveAsync(socket As Socket, args As SocketAsyncEventArgs) As Task
         Dim tcs = New TaskCompletionSource(Of Boolean)()
-        AddHandler args.Completed, Sub(s, e) tcs.SetResult(True)
-        If Not socket.ReceiveAsync(args) Then tcs.SetResult(True)
+        AddHandler args.Completed, Sub(s, e) CompleteArgs(tcs, e)
+        If Not socket.ReceiveAsync(args) Then CompleteArgs(tcs, args)
         Return tcs.Task
     End Function
+
+    Private Shared Sub CompleteArgs(tcs As TaskCompletionSource(Of Boolean), args As SocketAsyncEventArgs)
+        If args.SocketError = SocketError.Success Then
+            tcs.SetResult(True)
+        Else
+            tcs.SetException(New SocketException(CInt(args.SocketError)))
+        End If
+    End Sub
 
     Private Shared Sub MediHomeReceiveWrapper(obj As String, client As Socket)
         ' Send runs MediHomeReceive synchronously on the captured context, so Msg and the reply
@@ -78,7 +86,7 @@ Public Class clsMediHomeReceiveAsync
             Dim tempOBJ = New JObject
             Dim returnJSon As String = ""
 
-            ' A missing TITLE throws here. The empty catch swallows it, and no reply is sent.
+            ' A missing TITLE throws here. The catch logs it, and no reply is sent.
             Select Case jsonOBJ.SelectToken("TITLE").ToString
                 Case "SendSMSData"
                     Dim model As SMSDto =
@@ -125,7 +133,7 @@ Newtonsoft.Json.JsonConvert.DeserializeObject(Of MHClientSendRqSVCDto)(json)
             client.Send(returnMsg)
 
         Catch ex As Exception
-
+            Console.WriteLine($"에러 발생: {ex.Message}")
         End Try
     End Sub
 
@@ -152,18 +160,20 @@ Newtonsoft.Json.JsonConvert.DeserializeObject(Of MHClientSendRqSVCDto)(json)
                 Console.WriteLine("서버에 연결되었습니다.")
 
                 Dim sendBuffer As Byte() = Encoding.UTF8.GetBytes(message)
-                Dim sendArgs As SocketAsyncEventArgs = New SocketAsyncEventArgs()
-                sendArgs.SetBuffer(sendBuffer, 0, sendBuffer.Length)
-                Await SendAsync(socket, sendArgs)
+                Using sendArgs As SocketAsyncEventArgs = New SocketAsyncEventArgs()
+                    sendArgs.SetBuffer(sendBuffer, 0, sendBuffer.Length)
+                    Await SendAsync(socket, sendArgs)
+                End Using
                 Console.WriteLine($"서버로 전송: {message}")
 
                 ' New Byte(1024) gives 1025 bytes. Only one receive is made, so a reply longer
                 ' than that, or one split across packets, is cut off.
                 Dim receiveBuffer As Byte() = New Byte(1024) {}
-                Dim receiveArgs As SocketAsyncEventArgs = New SocketAsyncEventArgs()
-                receiveArgs.SetBuffer(receiveBuffer, 0, receiveBuffer.Length)
-                Await ReceiveAsync(socket, receiveArgs)
-                resRMSG = Encoding.UTF8.GetString(receiveArgs.Buffer, 0, receiveArgs.BytesTransferred)
+                Using receiveArgs As SocketAsyncEventArgs = New SocketAsyncEventArgs()
+                    receiveArgs.SetBuffer(receiveBuffer, 0, receiveBuffer.Length)
+                    Await ReceiveAsync(socket, receiveArgs)
+                    resRMSG = Encoding.UTF8.GetString(receiveArgs.Buffer, 0, receiveArgs.BytesTransferred)
+                End Using
                 Console.WriteLine($"서버로부터 응답: {resRMSG}")
 
                 ' The callback runs before shutdown because it may reply on this same socket.
@@ -295,7 +305,7 @@ Public Class RichTextExFontManager
             End If
 
             If style = FontStyle.Underline AndAlso selectionFont.Underline = True Then
-                selectionFontStyle = selectionFontStyle Or style
+                selectionFontStyle -= style
             ElseIf style = FontStyle.Underline Then
                 selectionFontStyle = selectionFontStyle Or style
             End If
