@@ -54,7 +54,7 @@ Public Class frmChartDuplicate
     End Sub
 
     Private Sub sprList_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles sprList.CellDoubleClick
-        If e.RowHeader = True Then Exit Sub
+        If e.RowHeader = True OrElse e.ColumnHeader = True Then Exit Sub
         Dim SH As SheetView = sprList.Sheets(0)
 
         Chart = Trim(CellX(SH, e.Row, "차트번호").Value)
