@@ -173,7 +173,9 @@ Public Class frmDaegiP
     Private Sub btnSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetting.Click
         Dim PrintWindow As New PrintDialog
 
-        PrintWindow.ShowDialog()
+        If PrintWindow.ShowDialog() = DialogResult.OK Then
+            sprJd.ActiveSheet.PrintInfo.Printer = PrintWindow.PrinterSettings.PrinterName
+        End If
 
     End Sub
 
@@ -216,7 +218,7 @@ Public Class frmDaegiP
             .RowCount = 0
         End With
 
-        strJinchal = cmbGubun.Text.Substring(0, 2)
+        strJinchal = Mid(cmbGubun.Text, 1, 2)
 
         strSymd = Replace(dtpSymd.Text, "-", "")
         strEymd = Replace(dtpEymd.Text, "-", "")
@@ -285,6 +287,9 @@ Public Class frmDaegiP
                     Else
                         strHui = RSet("", 2)           '나이
                     End If
+                Else
+                    strAge = "0"
+                    strHui = "0"
                 End If
                 If Trim(strAge) <> "0" Or Trim(strHui) <> "0" Then
                     .Cells(nRow, 7).Text = strAge & "세" & strHui '나이
@@ -427,6 +432,9 @@ Public Class frmDaegiP
                         Else
                             strHui = RSet("", 2)           '나이
                         End If
+                    Else
+                        strAge = "0"
+                        strHui = "0"
                     End If
                     If Trim(strAge) <> "0" Or Trim(strHui) <> "0" Then
                         .Cells(nRow, 8).Text = strAge & "세" & strHui '나이
@@ -460,7 +468,7 @@ Public Class frmDaegiP
         strSQL = strSQL & " WHERE (( doctor_jungji = '' AND doctor_ymd <= '" & strChartDate & "' ) "
         strSQL = strSQL & " OR ( doctor_jungji <> '' AND doctor_ymd <= '" & strChartDate & "' AND doctor_jungji >= '" & strChartDate & "' )) "
 
-        strSQL = strSQL & " ORDER BY doctor_code ASC, doctor_ymd DESC "
+        strSQL = strSQL & " ORDER BY doctor_saup ASC "
 
         '조건에 맞는 데이터가 있으면 콤보박스를 추가시킨다.
         '아니면 기본 콤보 00모두 하나만..

@@ -324,6 +324,7 @@ Namespace FarPoint.Win.Spread
             Dim starts As New List(Of Integer), pageH As New List(Of Integer), scale = 1.0F, page = 0
             Using doc As New PrintDocument()
                 doc.DocumentName = If(pi.JobName, s.SheetName)
+                If pi.Printer <> "" Then doc.PrinterSettings.PrinterName = pi.Printer
                 doc.DefaultPageSettings.Landscape = pi.Orientation = PrintOrientation.Landscape
                 doc.DefaultPageSettings.Margins = New Margins(pi.Margin.Left, pi.Margin.Right, pi.Margin.Top, pi.Margin.Bottom)
                 AddHandler doc.BeginPrint, Sub()

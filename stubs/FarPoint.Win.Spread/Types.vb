@@ -515,6 +515,7 @@ Namespace FarPoint.Win.Spread
         Public Property SmartPrintPagesTall As Integer = 1
         Public Property Preview As Boolean
         Public Property JobName As String
+        Public Property Printer As String
         Public ColStart, ColEnd, RowStart, RowEnd, PageStart, PageEnd As Integer
         Public Property ZoomFactor As Single = 1
     End Class
