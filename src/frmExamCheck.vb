@@ -265,8 +265,8 @@ Public Class frmExamCheck
         ' The order sheet is emptied first, so pressing OK again does not duplicate rows.
         public_Main.sprGumjin.Sheets(0).RowCount = 0
 
+        Dim sbchk As Boolean = False
         For i As Integer = 0 To flPanel.Controls.Count - 1
-            Dim sbchk As Boolean = False
             ' Every control in flPanel must be a UserGumjinInfo, or the cast throws.
             Dim gji As UserGumjinInfo = CType(flPanel.Controls.Item(i), UserGumjinInfo)
 
@@ -291,8 +291,8 @@ Public Class frmExamCheck
 
         If flPanel.Controls.Count = 0 Then Exit Sub
 
+        Dim sbchk As Boolean = False
         For i As Integer = 0 To flPanel.Controls.Count - 1
-            Dim sbchk As Boolean = False
             Dim gji As UserGumjinInfo = CType(flPanel.Controls.Item(i), UserGumjinInfo)
 
             Dim chk As Boolean = gji.GumjinCheck
