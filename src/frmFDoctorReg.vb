@@ -26,7 +26,7 @@ Public Class frmFDoctorReg
                     " FROM doctor " & _
                     " WHERE (( doctor_jungji = '' AND doctor_ymd <= '" & todayYmd & "' ) " & _
                     " OR ( doctor_jungji <> '' AND doctor_ymd <= '" & todayYmd & "' AND doctor_jungji >= '" & todayYmd & "' )) " & _
-                    " ORDER BY doctor_code ASC, doctor_ymd DESC "
+                    " ORDER BY doctor_code ASC "
 
         dT = My_SELECT(myCon, strOraSQL, WSREC.DBDir)
 
