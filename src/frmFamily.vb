@@ -310,14 +310,13 @@ Public Class frmFamily
         End If
         Dim rows() As DataRow = rs.Select()
         Chart = Trim(rows(0).Item("wj_chart"))
-        ' Without a bh insurance type, the method returns before the name and phone are filled, so
-        ' those boxes keep their earlier values.
+        ' Without a bh insurance type, the type box is cleared and the name and phone are still
+        ' filled.
         If IsDBNull(rows(0).Item("bh_yuhyung")) = False Then
             yuhyung = rows(0).Item("bh_yuhyung")
             TxtYuhyung.Text = CodeMyungSeek("유형", yuhyung, False, "", False)
         Else
-            rs = Nothing
-            Return
+            TxtYuhyung.Text = ""
         End If
 
         TxtSuname.Text = Trim(rows(0).Item("wj_suname") & "")
