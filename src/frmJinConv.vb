@@ -149,6 +149,7 @@ Public Class frmJinConv
         If IsNothing(jdR.Chart) Then
             MsgBox(" 변환할 자료가 없습니다.!!!")
             Me.Close()
+            Exit Sub
         End If
         MainForm.JupYmd(Jupsu)
         lblBlack.Text = ""
@@ -217,6 +218,7 @@ Public Class frmJinConv
         If jdR.Chart = "" Then Exit Sub
 
         Jinchal = Mid(cmbJinchal.Text, 1, 2)  '진료실
+        If Jinchal = "" Then Exit Sub
         Dim Er As String = jdR.Er
         If chkEr.CheckState = CheckState.Checked Then
             Er = "Y"
@@ -233,7 +235,7 @@ Public Class frmJinConv
             If dt.Rows.Count > 0 Then
                 Dim drT As DataRow() = dt.Select
                 Saup = Trim(drT(0).Item("doctor_saup") & "")
-                JdDoctor = If(Trim(CStr(drT(0).Item("doctor_kwamok"))), "")
+                JdDoctor = Trim(drT(0).Item("doctor_kwamok") & "")
             End If
             dt = Nothing
         End If
@@ -258,9 +260,9 @@ Public Class frmJinConv
         NewJd = NewJd & " ( jd_ymd, jd_time, jd_chart, jd_jinchal, jd_saup, jd_check, jd_suname, jd_jumin, jd_sex, jd_nai, jd_boryu, jd_yuhyung, jd_chymd, jd_sayu, jd_username, "
         NewJd = NewJd & " jd_er, jd_chojae, jd_gongsang, jd_yewe, jd_etc1, jd_etc2, jd_etc3, jd_etc6, jd_etc9, jd_etc12, jd_etc17 ) "
         NewJd = NewJd & " VALUES ( "
-        NewJd = NewJd & " '" & jdR.Ymd & "', '" & jdR.Time & "', '" & jdR.Chart & "', '" & Jinchal & "', '" & Saup & "', '0', '" & jdR.Suname & "', '', '" & jdR.Sex & "', "
-        NewJd = NewJd & " '" & jdR.Nai & "', '" & jdR.Boryu & "', '" & jdR.Yuhyung & "', '" & jdR.Chymd & "', '" & jdR.Sayu & "', '" & jUsrR.ID & "', '" & Er & "', '" & jdR.Chojae & "', '" & jdR.Gongsang & "', "
-        NewJd = NewJd & " '" & jdR.Yewe & "', '" & JdDoctor & "', '', '', '" & jdR.Etc6 & "', '" & jdR.Etc9 & "',  '" & jdR.Etc12 & "', '" & jdR.Etc17 & "' )"
+        NewJd = NewJd & " '" & SqlText(jdR.Ymd) & "', '" & SqlText(jdR.Time) & "', '" & SqlText(jdR.Chart) & "', '" & SqlText(Jinchal) & "', '" & SqlText(Saup) & "', '0', '" & SqlText(jdR.Suname) & "', '', '" & SqlText(jdR.Sex) & "', "
+        NewJd = NewJd & " '" & SqlText(jdR.Nai) & "', '" & SqlText(jdR.Boryu) & "', '" & SqlText(jdR.Yuhyung) & "', '" & SqlText(jdR.Chymd) & "', '" & SqlText(jdR.Sayu) & "', '" & SqlText(jUsrR.ID & "") & "', '" & SqlText(Er) & "', '" & SqlText(jdR.Chojae) & "', '" & SqlText(jdR.Gongsang) & "', "
+        NewJd = NewJd & " '" & SqlText(jdR.Yewe) & "', '" & SqlText(JdDoctor) & "', '', '', '" & SqlText(jdR.Etc6) & "', '" & SqlText(jdR.Etc9) & "',  '" & SqlText(jdR.Etc12) & "', '" & SqlText(jdR.Etc17) & "' )"
 
         My_EXECUTE(myCon, NewJd, WSREC.DBDir)
 
@@ -303,6 +305,10 @@ Public Class frmJinConv
         MainForm.timer1.start()
         Me.Close()
     End Sub
+
+    Private Function SqlText(ByVal s As String) As String
+        Return Replace(s & "", "'", "''")
+    End Function
 
     Private Sub OptometryUpdate(ByVal saup As Object, ByVal chart As Object, ByVal ymd As Object, ByVal jinchal As Object)
 
