@@ -121,7 +121,7 @@ Partial Public Class frmPIFormMake
             End If
 
             If ar > .RowCount Then
-                .RowCount = ar
+                .RowCount = ar + 1
             ElseIf ar = .RowCount Then
                 .RowCount += 1
             End If
