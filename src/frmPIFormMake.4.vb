@@ -94,6 +94,7 @@ Partial Public Class frmPIFormMake
                     Range = sheet.GetSelection(CellRowCnt)
                     If Range.RowCount > 0 Then
                         For i As Integer = 0 To sheet.SelectionCount - 1
+                            Range = sheet.GetSelection(i)
                             For j As Integer = 0 To Range.RowCount - 1
                                 For k As Integer = 0 To Range.ColumnCount - 1
                                     Dim X As Integer = Range.Row + j
@@ -128,7 +129,7 @@ Partial Public Class frmPIFormMake
             Dim tCol As Integer = .ActiveColumnIndex
             .AddColumns(tCol, 1)
             Dim tStartCol As Integer = .ActiveColumnIndex
-            Dim tEndCol As Integer = .ColumnCount
+            Dim tEndCol As Integer = .ColumnCount - 1
             ' Columns from the insertion point rightward are reset to width 20.
             For tCol = tStartCol To tEndCol
                 .SetColumnWidth(tCol, 20)
@@ -268,9 +269,9 @@ Partial Public Class frmPIFormMake
 
                 Dim setPrint As FarPoint.Win.Spread.PrintInfo = sprForm.ActiveSheet.PrintInfo
                 If Trim(showBorder) = "1" Then
-                    setPrint.ShowBorder = False
-                Else
                     setPrint.ShowBorder = True
+                Else
+                    setPrint.ShowBorder = False
                 End If
                 setPrint.ShowColor = True
 
@@ -440,10 +441,11 @@ Partial Public Class frmPIFormMake
         Dim tnode As System.Xml.XmlElement
         Dim AttrR As FormAttribute
         With sprAttribute.ActiveSheet
-            ' Every row up to the last one holding data is written, including blank rows in
-            ' between.
+            ' Every row with a name, up to the last one holding data, is written, and blank rows in
+            ' between are skipped.
             For varRow As Long = 0 To .GetLastNonEmptyRow(NonEmptyItemFlag.Data)
                 AttrR.Name = Trim(.GetText(varRow, .Columns("Name").Index))
+                If AttrR.Name = "" Then Continue For
                 AttrR.Type = Trim(.GetText(varRow, .Columns("Type").Index))
                 AttrR.inputType = Trim(.GetText(varRow, .Columns("InputType").Index))
                 AttrR.Row = 0 : If IsNumeric(.GetText(varRow, .Columns("Row").Index)) = True Then AttrR.Row = CLng(.GetText(varRow, .Columns("Row").Index))
@@ -453,8 +455,8 @@ Partial Public Class frmPIFormMake
 
                 ' Only CHECK fields whose names do not start with CS take their value from the
                 ' form cell at their Row and Col, and all other fields get an empty Value. A name
-                ' shorter than two characters makes Substring throw, and that ends the whole save.
-                If UCase(AttrR.Name.Substring(0, 2)) <> "CS" And UCase(AttrR.Type) = "CHECK" Then
+                ' shorter than two characters is compared as it is.
+                If UCase(Microsoft.VisualBasic.Left(AttrR.Name, 2)) <> "CS" And UCase(AttrR.Type) = "CHECK" Then
                     AttrR.Value = checkValueSeek(AttrR.Row, AttrR.Col)
                 Else
                     AttrR.Value = ""
@@ -464,7 +466,7 @@ Partial Public Class frmPIFormMake
                 rootNode.AppendChild(tnode)
                 InsertAttribute(xmlDoc, tnode, "Name", AttrR.Name)
                 InsertAttribute(xmlDoc, tnode, "Type", AttrR.Type)
-                InsertAttribute(xmlDoc, tnode, "InputType", AttrR.Type)
+                InsertAttribute(xmlDoc, tnode, "InputType", AttrR.inputType)
                 InsertAttribute(xmlDoc, tnode, "Value", AttrR.Value)
                 InsertAttribute(xmlDoc, tnode, "Row", AttrR.Row)
                 InsertAttribute(xmlDoc, tnode, "Col", AttrR.Col)
@@ -597,7 +599,7 @@ Partial Public Class frmPIFormMake
     End Sub
 
     ''' <summary>
-    ''' The passed name is compared, ignoring case, with each row's Type column. On a match the user
+    ''' The passed name is compared, ignoring case, with each row's Name column. On a match the user
     ''' is told, AttributeDelete runs for tRow and tCol, and True is returned.
     ''' </summary>
     Private Function AttributeNameCheck(tRow As Integer, tCol As Integer, attType As String) As Boolean
@@ -615,7 +617,7 @@ Partial Public Class frmPIFormMake
                 If IsNumeric(.Cells(idx, .Columns("Col").Index).Value) Then
                     iCol = Val(.Cells(idx, .Columns("Col").Index).Value)
                 End If
-                Dim ctrlType As String = Trim(.Cells(idx, .Columns("Type").Index).Value)
+                Dim ctrlType As String = Trim(.Cells(idx, .Columns("Name").Index).Value)
                 ' Rows without a numeric Row or Col are ignored in the comparison.
                 If iRow = -1 Or iCol = -1 Then
                 Else
