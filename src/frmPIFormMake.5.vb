@@ -66,7 +66,7 @@ Partial Public Class frmPIFormMake
     ''' TEXTAREA. Input elements are mapped by inputType. Any type or inputType not listed is left
     ''' unchanged.
     ''' </summary>
-    Public Sub HTMLTypeToControlType(ByVal tType As String, inputType As String)
+    Public Sub HTMLTypeToControlType(ByRef tType As String, ByRef inputType As String)
         '속성부여한 것을 실제 컨트롤 타입으로 변환하기 위함
         '변환이 필요없는 것은 그대로 통과
 
@@ -113,8 +113,8 @@ Partial Public Class frmPIFormMake
                     tmpStr = System.Text.Encoding.UTF8.GetString(OutByte)
             End Select
 
-            ' OpenOrCreate opens an existing file without truncating it first.
-            Dim NewFile As FileStream = New FileStream(blobFile, IO.FileMode.OpenOrCreate, FileAccess.Write)
+            ' Create truncates an existing file before writing.
+            Dim NewFile As FileStream = New FileStream(blobFile, IO.FileMode.Create, FileAccess.Write)
             ' The StreamWriter re-encodes the decoded text as UTF-8, whichever encoding was used
             ' to read it.
             Dim WritefileStream As IO.StreamWriter = New IO.StreamWriter(NewFile)
@@ -232,7 +232,7 @@ Partial Public Class frmPIFormMake
             'Excel과 다르게 신규추가된 행/열이 현재 행 열 위치이다.
             'MDI환자관리에서는 이전행 열로서 복사 규칙이 있을 것이다.
 
-            For selIdx = .ActiveColumnIndex To .ColumnCount
+            For selIdx = .ActiveColumnIndex To .ColumnCount - 1
                 .SetColumnWidth(selIdx, 20)
             Next
         End With
