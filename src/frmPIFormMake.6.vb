@@ -120,7 +120,7 @@ Partial Public Class frmPIFormMake
         formDelete = True
     End Function
 
-    Private Sub ifRecordClear(ByVal oifR As ilbanFromRecord)
+    Private Sub ifRecordClear(ByRef oifR As ilbanFromRecord)
         With oifR
             .Gubun = "" : .Code = ""
             .Myung = "" : .Dup = 0
@@ -366,6 +366,7 @@ ORDER BY mrf_code ASC ", toDay)
             End If
         Catch ex As Exception
             modCommon.Msg("Xml파일 형식이 올바르지 않습니다." & vbCrLf & "Attribute 불러오는데 실패하였습니다.", MessageBoxButtons.OK, 1, "")
+            DeleteFiles(fssFullFileName, xmlFullFileName)
             Return
         End Try
 
@@ -470,6 +471,7 @@ ORDER BY mrf_code ASC ", toDay)
             If answer = Windows.Forms.DialogResult.Cancel Then
                 Return False
             End If
+            Return True
         End If
 
         ' Except also drops duplicates, so a name entered twice is still listed at most once.
@@ -494,7 +496,7 @@ ORDER BY mrf_code ASC ", toDay)
     Private Sub sprFormList_Leave(sender As Object, e As EventArgs) Handles sprFormList.Leave
         ' The panel stays open while focus moves between the load button and the list. It hides
         ' once focus goes anywhere else.
-        If pnlMrFormList.Focused = False Then
+        If btnLoadForm.Focused = False Then
             pnlMrFormList.Visible = False
         End If
     End Sub
