@@ -217,7 +217,7 @@ Partial Public Class frmPIInformation
             sSuname = Suname
         End If
         modCommon.ErrLog2("11")
-        If PIInformationExist(Yoyangkiho, Jumin, inShow, , notFirst) Then
+        If PIInformationExist(Yoyangkiho, Jumin, inShow, Ymd, notFirst) Then
             modCommon.ErrLog2("33")
             If inShow Then
                 Return True
