@@ -60,7 +60,7 @@ Partial Public Class frmPIInformation
                 ' Index 4 saves as a cancel: piCancel forces the checkboxes to False and is passed
                 ' on to the save.
                 If Index = 4 Then piCancel = True
-                ConsentSave()
+                If Not ConsentSave() AndAlso Index = 4 Then piCancel = False
             Case 1
                 ConsentPrint()
             Case 2
@@ -106,6 +106,7 @@ Partial Public Class frmPIInformation
                 bitmap = New Bitmap(temp)
             End Using
             .Cells(mAttr.Row, mAttr.Col).Value = New Bitmap(bitmap)
+            bitmap.Dispose()
             .Cells(mAttr.Row, mAttr.Col).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
 
         End With
@@ -134,8 +135,8 @@ Partial Public Class frmPIInformation
         mDirPat = BasePath & "\temp\F0000000001P.xml"
         xDoc.Load(mDir)
 
-        ' An exception inside this block stops reading the remaining fields, but the file below is
-        ' still saved and Ymd is still built from the parts read so far.
+        ' An exception inside this block stops reading the remaining fields and returns "" without
+        ' saving the file.
         Try
             mXNList = xDoc.SelectNodes("F0000000001")
             If mXNList Is Nothing Then
@@ -253,7 +254,9 @@ Partial Public Class frmPIInformation
             End If
 
         Catch ex As System.Exception
-
+            MsgBox(ex.Message)
+            xmlSave = ""
+            Exit Function
         End Try
 
         mXNList = Nothing
@@ -333,6 +336,7 @@ Partial Public Class frmPIInformation
         ' The temp file is rewritten before the date check, so it is updated even when the save
         ' stops on an invalid date.
         Dim resultXmlPath As String = xmlSave(formAttr, tmpYmd, signIndex)
+        If resultXmlPath = "" Then Return False
         Dim signType = GetSignType(signIndex)
 
         Dim xmlString As String = GetXmlStringFromFile(resultXmlPath)
