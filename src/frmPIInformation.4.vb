@@ -84,7 +84,7 @@ Partial Public Class frmPIInformation
 
     End Sub
 
-    Public Sub HTMLTypeToControlType(tType As String, inputType As String)
+    Public Sub HTMLTypeToControlType(ByRef tType As String, ByRef inputType As String)
 
         Select Case UCase(tType)
             ' Only HTMLINPUTELEMENT goes on to the inputType check. Every other type returns here.
@@ -145,7 +145,7 @@ Partial Public Class frmPIInformation
         End If
 
         For Each itemObj As Object In rnl(0).ChildNodes
-            If UCase(itemObj.baseName) = UCase(elName) Then
+            If UCase(itemObj.LocalName) = UCase(elName) Then
                 rN = itemObj
                 Exit For
             End If
@@ -182,12 +182,13 @@ Partial Public Class frmPIInformation
             If dup > 0 Then SQL = SQL & " AND form_dup = " & dup & " "
             SQL = SQL & " ORDER BY form_dup DESC LIMIT 1 "
 
-            ' If the query throws, the error is logged and the method still copies the template
-            ' and returns True. It returns False only when no row matches.
+            ' If the query throws, the error is logged and the method returns False. It also
+            ' returns False when no row matches.
             If My_SELECT(myCon, SQL, WSREC.DBDir).Rows.Count = 0 Then Return False
 
         Catch ex As Exception
             ErrLog("talteVio", "OneFormLoad", ex.Message, True)
+            Return False
         End Try
 
         ' The old temp copy is removed first, so if FormCopyToTemp finds no source, no stale
@@ -260,6 +261,7 @@ Partial Public Class frmPIInformation
 
         Catch ex As Exception
             ErrLog("talteVio", "LoadPreviewFile", ex.Message, True)
+            Return False
         End Try
 
         oSet = Nothing
