@@ -108,8 +108,8 @@ ORDER BY pcl_ymd ASC, pcl_suname ASC "
                 modComSpread.CellX(sprList.Sheets(0), r, "확인일시").Value = Format(Val(pcl.inDate), "0000-00-00 00:00:00")
 
                 ' Percent of rows filled so far, e.g. row 3 of 12 gives 25.
-                Me.Bar.Properties.EditValueChangedDelay = CLng(nCount / dt.Rows.Count * 100) 'Progressbar의 value 표현
-                Me.Bar.Text = CStr(Me.Bar.Properties.EditValueChangedDelay) & " %"
+                Me.Bar.Position = CInt(nCount / dt.Rows.Count * 100) 'Progressbar의 value 표현
+                Me.Bar.Text = CStr(Me.Bar.Position) & " %"
             Next
         End With
 

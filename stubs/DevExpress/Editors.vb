@@ -35,7 +35,6 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemProgressBar
         Inherits RepositoryItem
-        Public Property EditValueChangedDelay As Integer
     End Class
 
     ''' <summary>CheckEdit settings: Caption is the owner's text, Appearance goes to the owner.</summary>
@@ -149,6 +148,14 @@ Namespace DevExpress.XtraEditors
     Public Class ProgressBarControl
         Inherits ProgressBar
         Public ReadOnly Property Properties As New Repository.RepositoryItemProgressBar
+        Public Property Position As Integer
+            Get
+                Return Value
+            End Get
+            Set(v As Integer)
+                Value = v
+            End Set
+        End Property
     End Class
 
 End Namespace
