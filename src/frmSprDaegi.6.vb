@@ -84,6 +84,7 @@ Partial Public Class frmSprDaegi
     ' <param name="url">요청할 URL</param>
     Private Async Sub GetClickDeskUsedFromUrlAsync(url As String)
         Using client As New Net.Http.HttpClient()
+          Try
             Dim jsonObject As Newtonsoft.Json.Linq.JObject
             ' 응답 결과 읽기
             Dim response As Net.Http.HttpResponseMessage = Await client.GetAsync(url)
@@ -99,6 +100,9 @@ Partial Public Class frmSprDaegi
                     sheet.Columns("본인확인").Visible = True
                 Next
             End If
+          Catch ex As Exception
+            ' If the request or the reply cannot be read, the column stays hidden.
+          End Try
         End Using
     End Sub
 End Class
