@@ -70,7 +70,7 @@ Public Class frmSprGunsu
                         ' queries.
                         Application.DoEvents()
                         MainForm.dBar1.Visible = False
-                        MainForm.dBar.Visible = False
+                        MainForm.dBar.Visible = True
                         MainForm.dBar.Value = 0
                         ' DayGunsu must run first, because it clears sheet 0 and writes the day
                         ' labels. The bar ends at 10 + 6 × 15 = 100.
@@ -115,7 +115,7 @@ Public Class frmSprGunsu
                         MainForm.dBar1.Value = 0
                         For JobGubun = 1 To 6
                             Call DayMonthCount(JobGubun, Saup, WorkDir)
-                            MainForm.dBar1.Value = MainForm.dBar1.Value + 15
+                            MainForm.dBar1.Value = Math.Min(MainForm.dBar1.Maximum, MainForm.dBar1.Value + 15)
                         Next
 
                         MainForm.dBar1.Visible = False
