@@ -36,12 +36,12 @@ Public Class frmSprIt
             SetActiveCell_RClick(sender, e)
             Dim sheet As FpSpread = sprIt
             Dim view As SheetView = sheet.Sheets(2)
-            If e.Column = 0 And e.RowHeader = True Then
+            If e.Column = 0 And e.ColumnHeader = True Then
                 txtIbSearch1.Visible = True
                 txtIbSearch1.Text = ""
                 txtIbSearch2.Visible = False
                 txtIbSearch1.Focus()
-            ElseIf e.Column = 2 And e.Row = -1 Then
+            ElseIf e.Column = 2 And e.ColumnHeader = True Then
                 txtIbSearch1.Visible = False
                 txtIbSearch2.Visible = True
                 txtIbSearch2.Text = "" '환자성명
@@ -243,6 +243,8 @@ Public Class frmSprIt
                     Rs2 = My_SELECT(myCon, strSQL2, WSREC.DBDir)
                     If Rs2.Rows.Count > 0 Then
                         StrYuhyung = Trim(Rs2.Select()(0).Item("ch_yuhyung"))
+                    Else
+                        StrYuhyung = ""
                     End If
                     Rs2.Dispose()
 
@@ -315,6 +317,8 @@ Public Class frmSprIt
                     strIbymd = Trim(ps1.Item("it_ibymd") & "")
                     If Trim(ps1.Item("it_birthday") & "") <> "" Then
                         strAge = Val(AgeCalculate(strJYmd, Trim(ps1.Item("it_birthday") & "")).Substring(0, 3))
+                    Else
+                        strAge = ""
                     End If
 
                     strSex = Trim(ps1.Item("it_sex") & "")   'it_sex
@@ -327,6 +331,8 @@ Public Class frmSprIt
                     Rs3 = My_SELECT(myCon, strSQL3, WSREC.DBDir)
                     If Rs3.Rows.Count > 0 Then
                         StrYuhyung = Trim(Rs3.Select()(0).Item("ch_yuhyung"))
+                    Else
+                        StrYuhyung = ""
                     End If
                     Rs3 = Nothing
                     .Cells(Row, 1).Text = StrYuhyung '유형
@@ -419,6 +425,8 @@ Public Class frmSprIt
 
                         If Rs2.Rows.Count > 0 Then
                             stryuhyung = Trim(Rs2.Select()(0).Item("ch_yuhyung"))
+                        Else
+                            stryuhyung = ""
                         End If
                         Rs2 = Nothing
                         .Cells(Row, 1).Text = stryuhyung

@@ -110,6 +110,9 @@ Public Class WardAndStatisticsTests
             it.sprIt.ActiveSheetIndex = 2
             Raise(it, "sprIt_SheetTabClick", it.sprIt, New SheetTabClickEventArgs(2))
             Assert.True(it.sprIt.Sheets(2).RowCount > 0)
+            ' A right click on the first header opens the chart search box.
+            Raise(it, "sprIt_CellClick", it.sprIt, New CellClickEventArgs(it.sprIt.Sheets(2), 0, 0, 0, 0, MouseButtons.Right, True, False))
+            Assert.True(it.txtIbSearch1.Visible)
             it.txtIbSearch1.Text = CStr(Val(chart))
             Raise(it, "txtIbSearchKeyDown", it.txtIbSearch1, New KeyEventArgs(Keys.Enter))
             With it.sprIt.Sheets(2)
