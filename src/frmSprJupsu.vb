@@ -161,7 +161,7 @@ Public Class frmSprJupsu
             Case Windows.Forms.Keys.Enter
                 ' The cases below place the cursor themselves; the grid's own Enter (next row) must not follow.
                 e.Handled = True
-                If sprJubsu.ActiveSheetIndex >= 0 Then
+                If sprJubsu.ActiveSheetIndex = 0 Then
                     With sprJubsu.Sheets(0)
                         i = .ActiveRowIndex
                         k = .ActiveColumnIndex
@@ -249,9 +249,9 @@ Public Class frmSprJupsu
 
                                 ' This is a second lookup with an empty category: a blank code
                                 ' then defaults the row to "4 보험" and moves to column 6. A
-                                ' non-blank code that is still unmatched reaches
-                                ' MainForm.SaupkihoAdd a second time.
-                                If JhChkQuery(1, Code, SelGu) = True Then
+                                ' non-blank code that is still unmatched is not looked up
+                                ' again.
+                                If Trim(Code) = "" AndAlso JhChkQuery(1, Code, SelGu) = True Then
                                     .SetActiveCell(i, 6)
                                     sprJubsu.Focus()
                                 Else
@@ -803,7 +803,7 @@ Public Class frmSprJupsu
         End With
 
         With MainForm
-            .dtpchYmd.value = bohum.jYmd
+            If Trim(bohum.jYmd & "") <> "" Then .dtpchYmd.value = bohum.jYmd
 
             With .cmbYuhyung
                 For i = 0 To (.items.count - 1)
