@@ -84,7 +84,7 @@ Partial Public Class frmSprKicho
                         ' A room matches when the cell equals the first two characters of a combo
                         ' item. The first match wins, and no match leaves the selection unchanged.
                         For k = 0 To .cmbJinchal.Items.Count - 1
-                            If objSpr.Cells(objSpr.ActiveRowIndex, objSpr.Columns("진료실").Index).Value = Strings.Left(.cmbJinchal.Items(k).value, 2) Then
+                            If objSpr.Cells(j, objSpr.Columns("진료실").Index).Value = Strings.Left(.cmbJinchal.Items(k).value, 2) Then
                                 .cmbJinchal.SelectedIndex = k
                                 Exit For
                             End If
@@ -100,12 +100,14 @@ Partial Public Class frmSprKicho
                     sql = sql & " ORDER BY bh_chymd DESC"
                     dt = My_SELECT(myCon, sql, WSREC.DBDir)
                     ' The newest bh_chymd comes first because of the DESC order. With no history,
-                    ' today's date is used, e.g. "2024-03-05" for 5 March 2024. A null date leaves
-                    ' tmpYkymd as the previous row set it, or "" on the first row.
+                    ' today's date is used, e.g. "2024-03-05" for 5 March 2024. A null date sets
+                    ' tmpYkymd to "".
                     If dt.Rows.Count > 0 Then
                         Dim dr() As DataRow = dt.Select()
                         If IsDBNull(dr(0)("bh_chymd")) = False Then
                             tmpYkymd = Trim(dr(0)("bh_chymd"))    '--> 최종접수내역
+                        Else
+                            tmpYkymd = ""
                         End If
                     Else
                         tmpYkymd = Format(Today, "yyyy-MM-dd")
@@ -227,12 +229,12 @@ Partial Public Class frmSprKicho
             Exit Sub
         End If
 
-        Dim ActiveSheetIndex2 As Integer
+        Dim ActiveSheetIndex2 As Integer = ActiveSheetIndex
         Dim objSpr As FarPoint.Win.Spread.SheetView
-        ' The target sheet follows the control's active sheet.
-        If sprKicho.ActiveSheetIndex = 2 Then  '--> 외래예약
+        ' The target sheet follows the passed sheet index.
+        If ActiveSheetIndex = 2 Then  '--> 외래예약
             ActiveSheetIndex2 = 2
-        ElseIf sprKicho.ActiveSheetIndex = 3 Then
+        ElseIf ActiveSheetIndex = 3 Then
             ActiveSheetIndex2 = 3
         End If
 

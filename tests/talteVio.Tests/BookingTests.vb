@@ -110,6 +110,13 @@ Public Class BookingTests
             Assert.Equal("admin", Value("SELECT yk_canceluser FROM yk WHERE yk_auto = @p0", auto))
             Assert.Equal("1", Value("SELECT COUNT(*) FROM yklog WHERE yk_auto = @p0", auto))
             Assert.Equal(-1, RowOf(k.sprKicho.Sheets(3), auto))
+            ' A health-checkup booking is cancelled from its own sheet.
+            Dim checkup = Book(chart, "Yk Cancel", "5", "235900")
+            k.YeyakListLoad(4)
+            k.sprKicho.ActiveSheetIndex = 4
+            k.sprKicho.Sheets(4).SetActiveCell(RowOf(k.sprKicho.Sheets(4), checkup), 0)
+            Raise(k, "mnuYCan_Click", EventArgs.Empty)
+            Assert.Equal("1", Value("SELECT yk_dc FROM yk WHERE yk_auto = @p0", checkup))
             w.Close()
         End Using
     End Sub
