@@ -472,15 +472,15 @@ Partial Public Class frmSprKicho
         With Me.sprKicho
             .ActiveSheetIndex = 2
             With sprKicho.ActiveSheet
-                ' The loop always exits on its first pass: row 0 is reused if its chart matches,
-                ' otherwise the row after the last one is used; with LastRow of 0 or less, row 1
+                ' The first row whose chart matches is reused, otherwise the row after the last
+                ' one is used; with LastRow of 0 or less, row 1
                 ' is used.
                 Dim LastRow As Integer = .GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data)
                 If LastRow > 0 Then
                     For i = 0 To LastRow
                         If .Cells(i, .Columns("차트번호").Index).Text = Chart Then
                             Exit For
-                        Else
+                        ElseIf i = LastRow Then
                             i = LastRow + 1
                             Exit For
                         End If
@@ -491,12 +491,12 @@ Partial Public Class frmSprKicho
 
                 ' The Rowcnt argument is ignored and overwritten.
                 Rowcnt = i
-                ' RowCount is cut to end at the written row, so any rows below it are dropped.
-                .RowCount = Rowcnt + 1
+                ' RowCount grows to reach the written row and is never cut back.
+                If .RowCount < Rowcnt + 1 Then .RowCount = Rowcnt + 1
                 .Cells(Rowcnt, .Columns("수진자명").Index).Text = Suname
                 .Cells(Rowcnt, .Columns("차트번호").Index).Text = Chart
-                .Cells(Rowcnt, .Columns("생년월일").Index).Text = Format(Val(YkYmd), "0000-00-00")
-                .Cells(Rowcnt, .Columns("예약일자").Index).Text = YkTime
+                .Cells(Rowcnt, .Columns("예약일자").Index).Text = Format(Val(YkYmd), "0000-00-00")
+                .Cells(Rowcnt, .Columns("예약시간").Index).Text = YkTime
                 .Cells(Rowcnt, .Columns("예약사유").Index).Text = Trim(Sayu)
                 .Cells(Rowcnt, .Columns("진료실").Index).Text = Jinchal
                 .Cells(Rowcnt, .Columns("예약코드").Index).Text = Sayucode
