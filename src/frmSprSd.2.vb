@@ -69,6 +69,7 @@ Partial Public Class frmSprSd
         dr.FixRows(True)
 
         With sprSd.Sheets(0)
+            Try
             .ClearRange(0, 0, .RowCount, .ColumnCount, False)
             ' Resetting RowCount to 0 leaves the sheet empty when the query returns no rows.
             .RowCount = 0
@@ -137,7 +138,7 @@ Partial Public Class frmSprSd
                             Age2 = Mid(modCommon.AgeCalculate(row!sd_ymd, row!wj_birthday), 2, 2)
                         End If
                     End If
-                    If Not row!sd_Sunapkumak Is Nothing Then
+                    If Not IsDBNull(row!sd_Sunapkumak) Then
                         SpreadNumericDisplay(sprSd_수납대기, k, .Columns("수납금액").Index, Trim(row("sd_sunapkumak")))
                     End If
                     If Not IsDBNull(row!sd_suname) Then
@@ -277,7 +278,9 @@ Partial Public Class frmSprSd
 
             End If
 
-            dr.FixRows(False)
+            Finally
+                dr.FixRows(False)
+            End Try
 
         End With
     End Sub
@@ -317,6 +320,7 @@ Partial Public Class frmSprSd
 
         Dim ojAllList = New JObject 'Required to use JObject
 
+        Try
         JinchalOLD = dr("sd_jinchal")
         ChartOLD = dr("sd_chart")
 
@@ -354,7 +358,6 @@ Partial Public Class frmSprSd
         ojAllList.Add("CUSTOM1", CustomTime)
         Dim result As String = ojAllList.ToString
 
-        Try
             clsMediHomeReceive.MHClientSendNotification("SendNotification", "1", ChartOLD,
                                       modCommon.WKSREC(Val(Saup)).Yoyangno,
                                       "HPN_0001", result, JinchalOLD, MatchKEY)
