@@ -33,6 +33,7 @@ Partial Public Class frmSprSd
 
         REC = My_SELECT(myCon, SQL, WSREC.DBDir)
 
+        sprSunap.ActiveSheet.RowCount = 0
         If REC.Rows.Count > 0 Then
             With sprSunap.ActiveSheet
                 i = 0
@@ -97,7 +98,7 @@ Partial Public Class frmSprSd
             ' Weibgu codes are "1" for inpatient and "2" for everything else. DddQuery uses the
             ' same mapping.
             If Trim(.Cells(.ActiveRowIndex, .Columns("외입").Index).Text) = "입원" Then strYoung = "1"
-            strYmd = .Cells(.ActiveRowIndex, .Columns("수납일자").Index).Text
+            strYmd = Replace(.Cells(.ActiveRowIndex, .Columns("수납일자").Index).Text, "-", "")
             strNum1 = .Cells(.ActiveRowIndex, .Columns("snnum1").Index).Text
             ' CInt and CDbl throw when these cells are empty or not numeric.
             num2 = CInt(.Cells(.ActiveRowIndex, .Columns("snnum2").Index).Text)
@@ -248,9 +249,9 @@ Partial Public Class frmSprSd
             With sprJy.ActiveSheet
                 For Each rec_Row As DataRow In REC.Rows
                     .RowCount = i + 1
-                    .Cells(i, 0).Value = If(Trim(CStr(rec_Row("dd_code"))), "")
-                    .Cells(i, 1).Value = If(Trim(CStr(rec_Row("dd_myung"))), "")
-                    .Cells(i, 2).Value = If(Trim(CStr(rec_Row("dd_yewe"))), "")
+                    .Cells(i, 0).Value = Trim(rec_Row("dd_code") & "")
+                    .Cells(i, 1).Value = Trim(rec_Row("dd_myung") & "")
+                    .Cells(i, 2).Value = Trim(rec_Row("dd_yewe") & "")
 
                     ' In this mode the function returns True as soon as one B item has no yewe
                     ' code. The list stays partly filled and the name label is not set.
