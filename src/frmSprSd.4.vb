@@ -117,6 +117,7 @@ Partial Public Class frmSprSd
                     Dim sGubun As String = ""
                     sBirth = wjBirthSeek(DBsnChart, sGubun, sPano)
                     sSex = Trim(DBRow("wj_sex") & "")
+                    sGbHj0 = ""
                     ' If the age result starts with "1", its first three characters are kept.
                     ' Otherwise the first character is dropped and the next two are kept, so "105"
                     ' stays "105" and "045" becomes "45".
@@ -207,6 +208,7 @@ Partial Public Class frmSprSd
                     .Cells(sRows, .Columns("진료실").Index).Value = Trim(DBRow("sn_jinchal")) & ""
 
                     sKwamok = Trim(.Cells(sRows, .Columns("진료실").Index).Text)
+                    sKwa = ""
                     If sKwamok <> "" Then
                         sKwa = KwamokSeek(myCon, sKwamok, SnDate) '진료과 명
                     End If
