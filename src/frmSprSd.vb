@@ -109,7 +109,7 @@ Partial Public Class frmSprSd
         ' is passed as Nothing.
         Dim dgChoiceJin As System.Collections.Specialized.StringCollection = New My.MySettings().DgChoiceJin
 
-        If dgChoiceJin IsNot Nothing Then
+        If dgChoiceJin IsNot Nothing AndAlso dgChoiceJin.Count > 0 Then
             strwork1 = Split(dgChoiceJin(0), " ")
         End If
         ' MainForm is typed Object, so dgchoices is resolved late, at run time.
