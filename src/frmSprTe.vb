@@ -66,17 +66,17 @@ Public Class frmSprTe
 
                 For Each row As DataRow In Rs.Rows
                     .Cells(n, 0).Text = Trim(row("jsd_chart") & "") '차트번호
-                    .Cells(n, 1).Text = CodeMyungSeek("유형", Trim(row("jsd_yuhyung")) & "", False, "", False)   ' 유형
-                    .Cells(n, 2).Text = Trim(row("jsd_jinchal")) & ""  ' 진료실
-                    .Cells(n, 3).Text = Trim(row("jsd_suname")) ' 수진자명
-                    .Cells(n, 4).Text = Trim(row("jsd_Sex")) & ""  ' 성별
-                    .Cells(n, 5).Text = Trim(row("jsd_nai")) & ""  ' 나이
+                    .Cells(n, 1).Text = CodeMyungSeek("유형", Trim(row("jsd_yuhyung") & ""), False, "", False)   ' 유형
+                    .Cells(n, 2).Text = Trim(row("jsd_jinchal") & "")  ' 진료실
+                    .Cells(n, 3).Text = Trim(row("jsd_suname") & "") ' 수진자명
+                    .Cells(n, 4).Text = Trim(row("jsd_Sex") & "")  ' 성별
+                    .Cells(n, 5).Text = Trim(row("jsd_nai") & "")  ' 나이
                     .Cells(n, 6).Text = Dtrim(row("birth")) '생년월일
                     .Cells(n, 7).Text = Dtrim(row("it_ibymd")) '입원날짜
                     ' Val turns non-numeric codes into 0, which shows as "000/0000/00"; 1234567
                     ' shows as "001/2345/67".
-                    .Cells(n, 8).Text = Format(Val(Trim(row("it_bscode")) & ""), "000/0000/00") '병실
-                    .Cells(n, 9).Text = Trim(row("jsd_kwamok")) & "" '과
+                    .Cells(n, 8).Text = Format(Val(Trim(row("it_bscode") & "")), "000/0000/00") '병실
+                    .Cells(n, 9).Text = Trim(row("jsd_kwamok") & "") '과
                     n = n + 1
                 Next
                 Rs = Nothing
