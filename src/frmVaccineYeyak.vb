@@ -39,7 +39,7 @@ Public Class frmVaccineYeyak
             Dim Juminno As String, Newon As String
 
             ' Name, ID and the next value must sit in adjacent columns 5, 6 and 7.
-            If e.Column = 5 Or e.Column = 6 Then
+            If (e.Column = 5 Or e.Column = 6) And e.Row >= 3 Then
                 If e.Column = 5 Then
                     txtName.Text = .Cells(e.Row, e.Column).Value
                     txtJumin.Text = .Cells(e.Row, e.Column + 1).Value
@@ -244,6 +244,8 @@ Public Class frmVaccineYeyak
         Catch ex As Exception
             Msg(ex.Message)
 
+        Finally
+            ofDialog.Dispose()
         End Try
     End Sub
 
