@@ -53,9 +53,9 @@ Public Class frmYKchg
 
         If Trim(ykR.sayucode) <> "" Then
             For ix As Integer = 0 To dTs.Rows.Count - 1
-                ' The key is rebuilt as "code,gubun," with an empty subcode part, so only rows
-                ' built without the ",1" suffix can match.
-                If dTs.Rows(ix)("코드,구분,구분서브코드").ToString() = ykR.sayucode + "," + ykR.gubun + "," Then
+                ' The key is rebuilt as "code,gubun,subcode", with the subcode part "1" or empty,
+                ' the same way the rows were built.
+                If dTs.Rows(ix)("코드,구분,구분서브코드").ToString() = ykR.sayucode + "," + ykR.gubun + "," + If(ykR.GubunSubcode = "1", "1", "") Then
                     ' The auto value equals the row's position, because the table is new, starts
                     ' at 0, steps by 1 and rows are added in order. So it can serve as the combo
                     ' index.
