@@ -30,9 +30,9 @@ Module modCapture
 
     Public Sub DisConnect(ByRef objCap As VidGrab.VideoGrabber)
         With objCap
-            ' Preview and capture are stopped only while IsRecordingPaused is True; otherwise
+            ' Preview and capture are stopped only while IsRecordingPaused is False; otherwise
             ' nothing happens.
-            If .IsRecordingPaused Then
+            If Not .IsRecordingPaused Then
                 .StopPreview()
                 .Stop()
             End If
@@ -47,8 +47,8 @@ Module modCapture
         Dim j As Integer = 0
         For Each item As String In ilt
             ' Entries from CRLFDelimitedStringToIList already carry a prefix, so a line "Cam" at
-            ' index 0 shows as "00 00 Cam".
-            Dest.Items.Add(Format(j, "00") & Space(1) & item)
+            ' index 0 shows as "00 Cam".
+            Dest.Items.Add(item)
             j += 1
         Next
 
