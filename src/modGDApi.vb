@@ -46,8 +46,9 @@ Module modGDApi
         Dim returnvalue As String = ""
 
         For Each DtlString In ArrayStr
-            ' Only line feeds are removed here, unlike JsonLineRead, which also strips CR and NUL.
+            ' Line feeds and carriage returns are removed here, unlike JsonLineRead, which also strips NUL.
             DtlString = Replace(DtlString, ChrW(&HA), "")
+            DtlString = Replace(DtlString, Chr(&HD), "")
             If Left(DtlString, 1) = "{" Then
                 DtlString = Mid(DtlString, 2)
             End If
@@ -125,9 +126,9 @@ Module modGDApi
         ' One slot per name in Variable; more JSON fields than names raises an index error.
         ReDim Preserve ReadValue(Variable.Count - 1)
         For Each item As String In Items
-            ' A value with its own colon keeps only the part before it, and a field with no colon
+            ' Only the first colon separates key from value, and a field with no colon
             ' fails on DataSet(1).
-            Dim DataSet() As String = Split(item, ":")
+            Dim DataSet() As String = Split(item, ":", 2)
             Dim itemCount As Integer = DataSet.Length
             ' With eventId 1, a first field that is not cellphone leaves slot 0 empty, is stored
             ' with its quotes, and sets purposes to 1.
