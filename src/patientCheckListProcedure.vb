@@ -136,13 +136,14 @@ Public Class patientCheckListProcedure
                 PclSQL = " UPDATE patientchecklist SET "
                 Select Case pclIndex
                     ' Index 3 changes only the end date and etc1. All other indexes change only
-                    ' exCheck and exception.
+                    ' exCheck and exception, plus etc1 when it is "1".
                     Case 3
                         PclSQL = PclSQL & vbLf & " pcl_eymd = '" & SqlText(.Eymd) & "', "
                         PclSQL = PclSQL & vbLf & " pcl_etc1 = '" & SqlText(.Etc1) & "', "
                     Case Else
                         PclSQL = PclSQL & vbLf & " pcl_excheck = '" & SqlText(.exCheck) & "', "
                         PclSQL = PclSQL & vbLf & " pcl_exception = '" & SqlText(.Exception) & "', "
+                        If Trim(.Etc1 & "") = "1" Then PclSQL = PclSQL & vbLf & " pcl_etc1 = '" & SqlText(.Etc1) & "', "
                 End Select
                 PclSQL = PclSQL & vbLf & " pcl_upuser = '" & SqlText(USERNAME) & "', "
                 PclSQL = PclSQL & vbLf & " pcl_update = DATE_FORMAT(now(),'%Y%m%d%H%i%s') "
@@ -335,8 +336,8 @@ Public Class patientCheckListProcedure
                 .exCheck = "0"
                 .Exception = rexCeption
                 .Etc1 = "1"
-                ' Index 0 updates an in-range ordinary record's exCheck and exception without
-                ' writing Etc1. Etc1 "1" is stored only on insert.
+                ' Index 0 updates an in-range ordinary record's exCheck, exception and Etc1, or
+                ' inserts a new record.
                 pclTableSave(CallM)
             End With
         End If
@@ -350,6 +351,7 @@ Public Class patientCheckListProcedure
         frs.ShowDialog()
 
         patCheckShow = frs.Exception
+        frs.Dispose()
     End Function
     Public Shared Function patientCheckListInsert(ByVal Ymd As String, ByVal Jumin As String, ByVal Suname As String) As Boolean
         Dim PatCheckListM As New PatientCheckListModel
@@ -415,6 +417,7 @@ Public Class patientCheckListProcedure
         frc.ShowDialog()
 
         multiChartShow = frc.Chart
+        frc.Dispose()
     End Function
     Public Shared Function QRScanShow() As String
         Dim fqr As New frmQRScan
@@ -425,6 +428,7 @@ Public Class patientCheckListProcedure
 
         ' Returns "" when the dialog sets no code.
         QRScanShow = fqr.QRCode
+        fqr.Dispose()
     End Function
     Public Shared Sub patientCheckListShow()
         Dim frp As New frmPatientCheckList
