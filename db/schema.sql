@@ -280,7 +280,7 @@ CREATE TABLE IF NOT EXISTS bhlog (
   KEY ix_bhlog (bh_chart, bh_yuhyung, bh_chymd, bh_chk)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- payment waiting (수납대기). sd_saup is compared unquoted in SdData.Update (frmSprSd.2.vb:265): works with CHAR via implicit cast. etc1 disability amount, 5 medihome flag(1/2), 6/7 type detail; other etc [inferred]
+-- payment waiting (수납대기). sd_saup is compared unquoted in SdData.Update (frmSprSd.WaitingList.vb:265): works with CHAR via implicit cast. etc1 disability amount, 5 medihome flag(1/2), 6/7 type detail; other etc [inferred]
 CREATE TABLE IF NOT EXISTS sd (
   sd_auto INT NOT NULL AUTO_INCREMENT,  -- [inferred]
   sd_saup VARCHAR(2) NOT NULL DEFAULT '',
@@ -489,7 +489,7 @@ CREATE TABLE IF NOT EXISTS piinformation (
   KEY ix_pi_jumin (pi_jumin)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- consent form versions. COLUMN ORDER MATTERS: frmPIFormMake.4.vb:330 does REPLACE INTO ilbanform VALUES(17 values) without a column list
+-- consent form versions. COLUMN ORDER MATTERS: frmPIFormMake.SheetEditAndSave.vb:330 does REPLACE INTO ilbanform VALUES(17 values) without a column list
 CREATE TABLE IF NOT EXISTS ilbanform (
   form_gubun VARCHAR(3) NOT NULL DEFAULT '',
   form_code VARCHAR(10) NOT NULL DEFAULT '',
@@ -510,7 +510,7 @@ CREATE TABLE IF NOT EXISTS ilbanform (
   form_etc5 VARCHAR(100) NOT NULL DEFAULT '',
   PRIMARY KEY (form_gubun, form_code, form_dup)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
--- frmPIInformation.2.vb baseFormLoad spells it ilbanForm, and table names are case-sensitive here
+-- frmPIInformation.LoadAndWebSign.vb baseFormLoad spells it ilbanForm, and table names are case-sensitive here
 CREATE OR REPLACE VIEW ilbanForm AS SELECT * FROM ilbanform;
 
 -- identity-check list (본인확인). pcl_exception 4 flag chars
@@ -710,7 +710,7 @@ CREATE TABLE IF NOT EXISTS jh (
   PRIMARY KEY (jh_saupkiho)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- code table; '16'+kwamok = subject name; 6200-6300 = patient class with kt_username holding an ARGB colour string (frmSprDaegi.5.vb:87-100)
+-- code table; '16'+kwamok = subject name; 6200-6300 = patient class with kt_username holding an ARGB colour string (frmSprDaegi.SheetsAndCounts.vb:87-100)
 CREATE TABLE IF NOT EXISTS kt (
   kt_code VARCHAR(10) NOT NULL DEFAULT '',
   kt_myung VARCHAR(100) NOT NULL DEFAULT '',
@@ -787,7 +787,7 @@ CREATE TABLE IF NOT EXISTS nmessage2 (
   KEY ix_msg2 (msg2_jumin, msg2_ymd)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- registered rare/severe disease entries (자격확인내역), frmSprKicho.3/.4
+-- registered rare/severe disease entries (자격확인내역), frmSprKicho.BasicMeasurements/.BookingList
 CREATE TABLE IF NOT EXISTS nmsgdis (
   ndis_jumin VARBINARY(255) NOT NULL DEFAULT '',
   ndis_index VARCHAR(10) NOT NULL DEFAULT '',
@@ -829,7 +829,7 @@ CREATE TABLE IF NOT EXISTS mhalimresult (
   PRIMARY KEY (mr_auto)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- [inferred table name] used only through the missing OptometryData (op_ columns from frmSprDaegi.4.vb:139, frmJinConv.vb:312)
+-- [inferred table name] used only through the missing OptometryData (op_ columns from frmSprDaegi.ListLoad.vb:139, frmJinConv.vb:312)
 CREATE TABLE IF NOT EXISTS optometry (
   op_auto INT NOT NULL AUTO_INCREMENT,  -- [inferred]
   op_chart VARCHAR(8) NOT NULL DEFAULT '',
@@ -857,7 +857,7 @@ CREATE TABLE IF NOT EXISTS baselist (
   PRIMARY KEY (bl_gubun, bl_code)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- [inferred table name] EMR form list used through missing MRFormData (frmPIFormMake.6.vb:304-357)
+-- [inferred table name] EMR form list used through missing MRFormData (frmPIFormMake.FormListAndControls.vb:304-357)
 CREATE TABLE IF NOT EXISTS mrform (
   mrf_code VARCHAR(10) NOT NULL DEFAULT '',
   mrf_name VARCHAR(100) NOT NULL DEFAULT '',
@@ -865,7 +865,7 @@ CREATE TABLE IF NOT EXISTS mrform (
   mrf_file LONGBLOB NULL,  -- [inferred]
   mrf_xml LONGTEXT NULL,  -- [inferred]
   mrf_etc3 VARCHAR(100) NOT NULL DEFAULT '',  -- [inferred]
-  mrf_etc6 VARCHAR(10) NOT NULL DEFAULT '',  -- option flags read by frmPIFormMake.6
+  mrf_etc6 VARCHAR(10) NOT NULL DEFAULT '',  -- option flags read by frmPIFormMake.FormListAndControls
   PRIMARY KEY (mrf_code)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -955,7 +955,7 @@ CREATE TABLE IF NOT EXISTS tpl_birthinfolist LIKE birthinfolist;
 
 USE jinryo01;
 
--- TEMPLATE for <JinryoDir><Saup>.kb<YYYYMM> (prescriptions, read by modEMRJupsu.PrescriptionExist and frmSprSd.2 GyobuQuery)
+-- TEMPLATE for <JinryoDir><Saup>.kb<YYYYMM> (prescriptions, read by modEMRJupsu.PrescriptionExist and frmSprSd.WaitingList GyobuQuery)
 CREATE TABLE IF NOT EXISTS tpl_kb (
   kb_auto INT NOT NULL AUTO_INCREMENT,  -- [inferred]
   kb_saup VARCHAR(2) NOT NULL DEFAULT '',
