@@ -768,7 +768,7 @@ Public Class frmJupsu
     End Sub
 #End Region
 
-#Region " 자격·검진·기타 (later issues write these in full) "
+#Region " 자격·검진·기타 "
     ''' <summary>자격조회 of the patient shown; True when qualified.</summary>
     Function JagyokSeek() As Boolean
         Dim ymd As String = ""
