@@ -602,7 +602,7 @@ Partial Public Class frmPIFormMake
     ''' The passed name is compared, ignoring case, with each row's Name column. On a match the user
     ''' is told, AttributeDelete runs for tRow and tCol, and True is returned.
     ''' </summary>
-    Private Function AttributeNameCheck(tRow As Integer, tCol As Integer, attType As String) As Boolean
+    Private Function AttributeNameCheck(tRow As Integer, tCol As Integer, attName As String) As Boolean
         Dim bSame As Boolean
         Dim vcRow As Integer
 
@@ -617,12 +617,12 @@ Partial Public Class frmPIFormMake
                 If IsNumeric(.Cells(idx, .Columns("Col").Index).Value) Then
                     iCol = Val(.Cells(idx, .Columns("Col").Index).Value)
                 End If
-                Dim ctrlType As String = Trim(.Cells(idx, .Columns("Name").Index).Value)
+                Dim ctrlName As String = Trim(.Cells(idx, .Columns("Name").Index).Value)
                 ' Rows without a numeric Row or Col are ignored in the comparison.
                 If iRow = -1 Or iCol = -1 Then
                 Else
-                    If LCase(attType) = LCase(ctrlType) Then
-                        Msg("변수명: `" & attType & "`은 이미 존재합니다.", MessageBoxButtons.OK, 1, "")
+                    If LCase(attName) = LCase(ctrlName) Then
+                        Msg("변수명: `" & attName & "`은 이미 존재합니다.", MessageBoxButtons.OK, 1, "")
                         AttributeDelete(tRow, tCol, -1)
                         bSame = True
                         GoTo getOut

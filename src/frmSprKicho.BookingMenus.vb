@@ -229,16 +229,9 @@ Partial Public Class frmSprKicho
             Exit Sub
         End If
 
-        Dim ActiveSheetIndex2 As Integer = ActiveSheetIndex
         Dim objSpr As FarPoint.Win.Spread.SheetView
         ' The target sheet follows the passed sheet index.
-        If ActiveSheetIndex = 2 Then  '--> 외래예약
-            ActiveSheetIndex2 = 2
-        ElseIf ActiveSheetIndex = 3 Then
-            ActiveSheetIndex2 = 3
-        End If
-
-        objSpr = sprKicho.Sheets(ActiveSheetIndex2)
+        objSpr = sprKicho.Sheets(ActiveSheetIndex)
         If Gubun = 0 Then
             vFDate = objSpr.GetLastNonEmptyRow(NonEmptyItemFlag.Data) '--> 마지막 행번호
             vTDate = 0                                               '--> 첫번째 행번호
@@ -250,7 +243,7 @@ Partial Public Class frmSprKicho
         ' Each booking is deleted through YeDelete before any grid row is removed, so the row
         ' indices stay aligned.
         For i = vTDate To vFDate
-            YeDelete(i, ActiveSheetIndex2)
+            YeDelete(i, ActiveSheetIndex)
 
         Next
 

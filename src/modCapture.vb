@@ -44,12 +44,10 @@ Module modCapture
 
         Dim ilt As IList(Of String) = CRLFDelimitedStringToIList(CRLFString)
 
-        Dim j As Integer = 0
         For Each item As String In ilt
             ' Entries from CRLFDelimitedStringToIList already carry a prefix, so a line "Cam" at
             ' index 0 shows as "00 Cam".
             Dest.Items.Add(item)
-            j += 1
         Next
 
         ' An out-of-range Indx leaves the combo box with no selection.
