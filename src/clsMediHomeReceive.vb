@@ -87,7 +87,6 @@ Public Class clsMediHomeReceive
 
             ' 소켓 닫기
             client.Shutdown(SocketShutdown.Both)
-            client.Close()
         Catch ex As Exception
             Console.WriteLine($"에러 발생: {ex.Message}")
         Finally

@@ -260,9 +260,9 @@ Public Class frmJinConv
         NewJd = NewJd & " ( jd_ymd, jd_time, jd_chart, jd_jinchal, jd_saup, jd_check, jd_suname, jd_jumin, jd_sex, jd_nai, jd_boryu, jd_yuhyung, jd_chymd, jd_sayu, jd_username, "
         NewJd = NewJd & " jd_er, jd_chojae, jd_gongsang, jd_yewe, jd_etc1, jd_etc2, jd_etc3, jd_etc6, jd_etc9, jd_etc12, jd_etc17 ) "
         NewJd = NewJd & " VALUES ( "
-        NewJd = NewJd & " '" & SqlText(jdR.Ymd) & "', '" & SqlText(jdR.Time) & "', '" & SqlText(jdR.Chart) & "', '" & SqlText(Jinchal) & "', '" & SqlText(Saup) & "', '0', '" & SqlText(jdR.Suname) & "', '', '" & SqlText(jdR.Sex) & "', "
-        NewJd = NewJd & " '" & SqlText(jdR.Nai) & "', '" & SqlText(jdR.Boryu) & "', '" & SqlText(jdR.Yuhyung) & "', '" & SqlText(jdR.Chymd) & "', '" & SqlText(jdR.Sayu) & "', '" & SqlText(jUsrR.ID & "") & "', '" & SqlText(Er) & "', '" & SqlText(jdR.Chojae) & "', '" & SqlText(jdR.Gongsang) & "', "
-        NewJd = NewJd & " '" & SqlText(jdR.Yewe) & "', '" & SqlText(JdDoctor) & "', '', '', '" & SqlText(jdR.Etc6) & "', '" & SqlText(jdR.Etc9) & "',  '" & SqlText(jdR.Etc12) & "', '" & SqlText(jdR.Etc17) & "' )"
+        NewJd = NewJd & " '" & SqlStr(jdR.Ymd) & "', '" & SqlStr(jdR.Time) & "', '" & SqlStr(jdR.Chart) & "', '" & SqlStr(Jinchal) & "', '" & SqlStr(Saup) & "', '0', '" & SqlStr(jdR.Suname) & "', '', '" & SqlStr(jdR.Sex) & "', "
+        NewJd = NewJd & " '" & SqlStr(jdR.Nai) & "', '" & SqlStr(jdR.Boryu) & "', '" & SqlStr(jdR.Yuhyung) & "', '" & SqlStr(jdR.Chymd) & "', '" & SqlStr(jdR.Sayu) & "', '" & SqlStr(jUsrR.ID) & "', '" & SqlStr(Er) & "', '" & SqlStr(jdR.Chojae) & "', '" & SqlStr(jdR.Gongsang) & "', "
+        NewJd = NewJd & " '" & SqlStr(jdR.Yewe) & "', '" & SqlStr(JdDoctor) & "', '', '', '" & SqlStr(jdR.Etc6) & "', '" & SqlStr(jdR.Etc9) & "',  '" & SqlStr(jdR.Etc12) & "', '" & SqlStr(jdR.Etc17) & "' )"
 
         My_EXECUTE(myCon, NewJd, WSREC.DBDir)
 
@@ -305,10 +305,6 @@ Public Class frmJinConv
         MainForm.timer1.start()
         Me.Close()
     End Sub
-
-    Private Function SqlText(ByVal s As String) As String
-        Return Replace(s & "", "'", "''")
-    End Function
 
     Private Sub OptometryUpdate(ByVal saup As Object, ByVal chart As Object, ByVal ymd As Object, ByVal jinchal As Object)
 

@@ -105,8 +105,7 @@ Partial Public Class frmPIInformation
             Using temp As New Bitmap(New MemoryStream(File.ReadAllBytes(mDir)))
                 bitmap = New Bitmap(temp)
             End Using
-            .Cells(mAttr.Row, mAttr.Col).Value = New Bitmap(bitmap)
-            bitmap.Dispose()
+            .Cells(mAttr.Row, mAttr.Col).Value = bitmap
             .Cells(mAttr.Row, mAttr.Col).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
 
         End With

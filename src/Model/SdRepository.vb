@@ -19,10 +19,10 @@ AND sd_ymd =  '{ymd}'  "
     Friend Shared Sub SdUpdateWithJupsuSave(chart As String, ymd As String, suname As String, userId As String)
         Dim SQL As String = $"
 UPDATE sd SET 
-  sd_suname = '{Replace(suname, "'", "''")}' 
-, sd_username = '{Replace(userId, "'", "''")}'  
-WHERE sd_chart = '{Replace(chart, "'", "''")}'  
-AND  sd_ymd = '{Replace(ymd, "'", "''")}'  "
+  sd_suname = '{SqlStr(suname, 0)}' 
+, sd_username = '{SqlStr(userId, 0)}'  
+WHERE sd_chart = '{SqlStr(chart, 0)}'  
+AND  sd_ymd = '{SqlStr(ymd, 0)}'  "
 
         My_EXECUTE(myCon, SQL, WSREC.DBDir)
     End Sub
