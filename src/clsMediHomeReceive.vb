@@ -50,7 +50,8 @@ Public Class clsMediHomeReceive
 
     ''' <summary>
     ''' Returns False without connecting when no IP is set. Otherwise it returns the reply text, or
-    ''' "" if connecting, sending or receiving fails; both timeouts are 5 s.
+    ''' what had arrived ("" if nothing) when connecting, sending or receiving fails; both timeouts
+    ''' are 5 s.
     ''' </summary>
     Public Shared Function SendToMdServer(message As String, callback As MdServerResponseDelegate)
         If BaseListR.실손보험청구.IsIPExists = False Then
@@ -77,10 +78,15 @@ Public Class clsMediHomeReceive
 
             ' 응답 받기
             Dim buffer(1024) As Byte
-            ' Only one Receive is read, at most 1025 bytes, because the VB array bound 1024 is
-            ' inclusive.
-            Dim bytesRead As Integer = client.Receive(buffer)
-            receivedMessage = Encoding.UTF8.GetString(buffer, 0, bytesRead)
+            ' The server keeps the socket open for the answer, so the reply is read until it is
+            ' whole JSON, however many packets it takes, or until the server closes.
+            Dim received As New IO.MemoryStream()
+            Dim bytesRead As Integer
+            Do
+                bytesRead = client.Receive(buffer)
+                received.Write(buffer, 0, bytesRead)
+                receivedMessage = Encoding.UTF8.GetString(received.ToArray())
+            Loop Until bytesRead = 0 OrElse IsWholeJson(receivedMessage)
             ' Runs while the socket is still open, so the callback can write its answer before
             ' Shutdown.
             callback.Invoke(receivedMessage, client)
@@ -95,6 +101,16 @@ Public Class clsMediHomeReceive
             End If
         End Try
         Return receivedMessage
+    End Function
+
+    ''' <summary>True when text parses as one JSON value, so a reply read so far is complete.</summary>
+    Friend Shared Function IsWholeJson(text As String) As Boolean
+        Try
+            JToken.Parse(text)
+            Return True
+        Catch ex As JsonReaderException
+            Return False
+        End Try
     End Function
 
     ''' <summary>

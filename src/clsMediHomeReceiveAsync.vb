@@ -166,14 +166,20 @@ Newtonsoft.Json.JsonConvert.DeserializeObject(Of MHClientSendRqSVCDto)(json)
                 End Using
                 Console.WriteLine($"서버로 전송: {message}")
 
-                ' New Byte(1024) gives 1025 bytes. Only one receive is made, so a reply longer
-                ' than that, or one split across packets, is cut off.
+                ' New Byte(1024) gives 1025 bytes a receive. The reply is read until it is whole
+                ' JSON, however many packets it takes, or until the server closes.
                 Dim receiveBuffer As Byte() = New Byte(1024) {}
-                Using receiveArgs As SocketAsyncEventArgs = New SocketAsyncEventArgs()
-                    receiveArgs.SetBuffer(receiveBuffer, 0, receiveBuffer.Length)
-                    Await ReceiveAsync(socket, receiveArgs)
-                    resRMSG = Encoding.UTF8.GetString(receiveArgs.Buffer, 0, receiveArgs.BytesTransferred)
-                End Using
+                Dim received As New IO.MemoryStream()
+                Dim bytesRead As Integer
+                Do
+                    Using receiveArgs As SocketAsyncEventArgs = New SocketAsyncEventArgs()
+                        receiveArgs.SetBuffer(receiveBuffer, 0, receiveBuffer.Length)
+                        Await ReceiveAsync(socket, receiveArgs)
+                        bytesRead = receiveArgs.BytesTransferred
+                        received.Write(receiveBuffer, 0, bytesRead)
+                    End Using
+                    resRMSG = Encoding.UTF8.GetString(received.ToArray())
+                Loop Until bytesRead = 0 OrElse clsMediHomeReceive.IsWholeJson(resRMSG)
                 Console.WriteLine($"서버로부터 응답: {resRMSG}")
 
                 ' The callback runs before shutdown because it may reply on this same socket.

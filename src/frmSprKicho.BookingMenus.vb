@@ -174,10 +174,11 @@ Partial Public Class frmSprKicho
         Next
 
 
-        ' Rows are removed only after the loop so the indices used inside it stay valid. Rows that
-        ' only opened the new-chart form are removed too.
+        ' Rows are removed only after the loop so the indices used inside it stay valid. A single
+        ' row that only opened the new-chart form is removed too; after a bulk admission the list
+        ' is read again, so the first-visit rows, which no admission took, stay on it.
         If Gubun = 0 Then
-            objSpr.RowCount = 0
+            YkQuery(ActiveSheetIndex - 2)
         Else
             If objSpr.RowCount > 0 Then
                 objSpr.Rows(RowIdx).Remove()

@@ -332,7 +332,7 @@ Module modEMRJupsu
     ''' regsvr32 dialog.
     ''' </summary>
     Friend Sub DllReg()
-        Shell("regsvr32.exe /s " & BasePath & "\prjeXec.dll", vbNormalFocus)
+        Shell("regsvr32.exe /s """ & BasePath & "\prjeXec.dll""", vbNormalFocus, True)
 
         CreateObject("prjeXec.clseXec").exec(BasePath & "\prjAutoReg.exe N prjJupsu.exe")
     End Sub
@@ -785,12 +785,12 @@ goodLoginLog:
             ' The prompt defaults to WSREC.Setup5. A cancelled prompt returns an empty string,
             ' which counts as invalid.
             GhTime = InputBox(Snymd.Substring(0, 4) & "년 " & Snymd.Substring(4, 2) & "월 " & Snymd.Substring(6, 2) & "일 병원 개문(Open)시각을 입력하세요(24시각제).!!(Ex. 08:30)", "개문시각입력", WSREC.Setup5)
-            If newGh = True Then
-                openTimeSeek = False
-                Exit Function
-            End If
-
             If Not (IsNumeric(Replace(GhTime, ":", "")) And Len(Replace(GhTime, ":", "")) = 4) Then
+                ' A second answer that is not a time either gives up for now.
+                If newGh = True Then
+                    openTimeSeek = False
+                    Exit Function
+                End If
                 newGh = True
             Else
                 GhTime = Replace(GhTime, ":", "")
@@ -1925,7 +1925,7 @@ dbError:
     ''' any other value are left alone.
     ''' </summary>
     Private Function SMSSend_Click(ByVal dR As DataRow, ByVal svCon As MySql.Data.MySqlClient.MySqlConnection) As Boolean
-        On Error Resume Next
+        On Error GoTo chkState
         SMSSend_Click = True
         Dim TextSql As String
         Dim MsgSql As String
@@ -1988,8 +1988,8 @@ chkState:
             Dim Branchno As String
 
             Dim tempArg() As String = Split(WSREC.Setup219, ",")
-            ' Setup219 needs at least three comma-separated fields.
-            If UBound(tempArg) < 2 Then Exit Function
+            ' Setup219 needs at least three comma-separated fields; without them nothing is sent.
+            If UBound(tempArg) < 2 Then GoTo chkState
             Branchno = tempArg(2)
 
             Dim SMSFlag As Boolean = False

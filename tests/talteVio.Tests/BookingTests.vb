@@ -77,6 +77,15 @@ Public Class BookingTests
             Assert.Equal("1", Value("SELECT yk_check FROM yk WHERE yk_auto = @p0", auto))
             k.YeyakListLoad(2)
             Assert.Equal(-1, RowOf(k.sprKicho.Sheets(2), auto))
+            ' 모두접수: the booked patient is received; the first-visit rows, which need a new chart first, stay on the
+            ' list, the last of them in the new-chart form.
+            Dim firstA = Book("", "초진 하나", "2", "235800"), firstB = Book("", "초진 둘", "2", "235900")
+            Dim booked = Book(NewPatient(w, "Yk All", "8102021234568"), "Yk All", "2", "235900")
+            k.YeyakListLoad(2)
+            Raise(k, "mnuYJupAll_Click", EventArgs.Empty)
+            Assert.Equal("1", Value("SELECT yk_check FROM yk WHERE yk_auto = @p0", booked))
+            Assert.True(RowOf(k.sprKicho.Sheets(2), firstA) >= 0 AndAlso RowOf(k.sprKicho.Sheets(2), firstB) >= 0)
+            Assert.Equal("초진 둘", w.txtSuname.Text)
             w.Close()
         End Using
     End Sub

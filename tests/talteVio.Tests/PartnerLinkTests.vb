@@ -140,6 +140,23 @@ Public Class PartnerLinkTests
                                  Dim s As String = Nothing
                                  While SmsCentreServer.Log.TryDequeue(s) : End While
                                  While MediHomeServer.Log.TryDequeue(s) : End While
+                                 ' A relay that refuses the text (its table gone) leaves both steps to do; a branch setting
+                                 ' short of its third field holds back the centre step alone.
+                                 Exec("RENAME TABLE cpm.smslist TO cpm.smslist_off")
+                                 Try
+                                     clsMediHomeReceive.MHClientSendSMS("SendSMS", WKSREC(1).Yoyangno, NewPatient(w, "010-5557-0001"), "01", "")
+                                 Finally
+                                     Exec("RENAME TABLE cpm.smslist_off TO cpm.smslist")
+                                 End Try
+                                 Assert.Equal("T T", Value("SELECT CONCAT(sms_click, ' ', sms_center) FROM brsmslist WHERE sms_chart = @p0", chart))
+                                 Dim branch = WSREC.Setup219
+                                 WSREC.Setup219 = "BR01"
+                                 Try
+                                     clsMediHomeReceive.MHClientSendSMS("SendSMS", WKSREC(1).Yoyangno, NewPatient(w, "010-5557-0002"), "01", "")
+                                 Finally
+                                     WSREC.Setup219 = branch
+                                 End Try
+                                 Assert.Equal("Y T", Value("SELECT CONCAT(sms_click, ' ', sms_center) FROM brsmslist WHERE sms_chart = @p0", chart))
                                  Dim otherPhone = "010-5556-" & Format(Now.Ticks Mod 10000, "0000")
                                  Dim other = NewPatient(w, otherPhone)
                                  clsMediHomeReceive.MHClientSendSMS("SendSMS", WKSREC(1).Yoyangno, other, "01", "")
@@ -161,15 +178,18 @@ Public Class PartnerLinkTests
     Public Sub KakaoAndInterimPayment_TheProgramEchoesTheServersReport_AndShowsTheDeleteResult()
         Using d As New Dialogs, srv = New Disposer(MediHome(
             <REPLIES>
-                <REPLY title="SendKakao">{"TITLE":"SendKakao","Chart":"{Chart}","SMSgubun":"{SMSgubun}","Extra":"x"}</REPLY>
+                <REPLY title="SendKakao">{"TITLE":"SendKakao","Chart":"{Chart}","SMSgubun":"{SMSgubun}","Extra":"<%= New String("가"c, 600) %>"}</REPLY>
                 <REPLY title="MHMidSunapSMSsend">{"TITLE":"MHMidSunapSMSsend","Chart":"{Chart}","SunapKumak":"{SunapKumak}"}</REPLY>
                 <REPLY title="snDelete">{"TITLE":"snDeleteRequest","RESULT":"True"}</REPLY>
             </REPLIES>))
             Dim w = Open()
             clsMediHomeReceive.MHClientKaKaoSend("SendKakao", "12345678", "K001", "01", "", "2")
+            ' The reply, 1,800 bytes of Hangul, takes more than one read; both senders read it whole.
             Dim echo = Logged("< ", """K001""")
             Assert.Contains("""SMSgubun"":""2""", echo)
             Assert.DoesNotContain("Extra", echo)
+            Dim sent = clsMediHomeReceiveAsync.MHClientKaKaoSendAsync("SendKakao", "12345678", "K004", "01", "", "3")
+            Assert.Contains("""SMSgubun"":""3""", Logged("< ", """K004"""))
             clsMediHomeReceive.MHMiddleSunapSMS("MHMidSunapSMSsend", "K002", "Kim", "12345678", "", "1", "01", "Dr", "", "15000", "", "01012345678", "N")
             Assert.Contains("""SunapKumak"":""15000""", Logged("< ", """K002"""))
             clsMediHomeReceive.MHClientSendRqSVC("snDelete", "12345678", "K003", "")

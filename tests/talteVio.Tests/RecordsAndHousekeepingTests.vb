@@ -272,12 +272,19 @@ Public Class RecordsAndHousekeepingTests
         Dim keep = (WKSREC(1).Yoyangno, WKSREC(1).kSetup10, WKSREC(1).kSetup11)
         WKSREC(1).Yoyangno = If(keep.Yoyangno = "", "12345678", keep.Yoyangno) : WKSREC(1).kSetup10 = "L" : WKSREC(1).kSetup11 = "Y"
         Try
+            ' A first answer that is not a time asks again, and the second answer counts.
+            Dim again As Answer(Of Form) = Nothing
             Using a As New Answer(Of Form)(Sub(f)
-                                               f.Controls.OfType(Of TextBox).Single().Text = "08:30"
+                                               f.Controls.OfType(Of TextBox).Single().Text = "8시"
                                                f.AcceptButton.PerformClick()
+                                               again = New Answer(Of Form)(Sub(g)
+                                                                               g.Controls.OfType(Of TextBox).Single().Text = "08:30"
+                                                                               g.AcceptButton.PerformClick()
+                                                                           End Sub)
                                            End Sub)
                 Assert.True(modEMRJupsu.openTimeSeek())
             End Using
+            again.Dispose()
             Assert.Equal("0830", My_SELECT(myCon, $"SELECT gh_doctor FROM gh WHERE gh_saup = '99' AND gh_ymd = '{Today}'").Rows(0)(0))
             Assert.True(modEMRJupsu.openTimeSeek())
         Finally
